@@ -1,0 +1,4 @@
+Partial Class Wizard
+    Inherits System.Windows.Forms.Form
+
+End Class
