@@ -235,6 +235,17 @@ Partial Public Class BARICENTRI
 
     End Sub
 
+    ''' <summary>
+    ''' Fits the view to all the polygons; PROFILARIO calls it after an export.
+    ''' </summary>
+    Public Sub btnZoomTutto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnZoomTutto.Click
+        If POLIGONI.Count = 0 OrElse POLIGONI(0).Vertici.Count = 0 Then Exit Sub
+        Ingombro()
+        ' Paint draws Y negated, so the drawn box runs from -MaxYs to -MinYs.
+        _Rectangle = New Rectangle(MinXs, -MaxYs, Math.Max(MaxXs - MinXs, 1), Math.Max(MaxYs - MinYs, 1))
+        _ZoomActions.ZoomAll(_Rectangle)
+    End Sub
+
     Private Sub GrigliaCoordinate_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GrigliaCoordinate.CellEnter
         ' Repaints the whole form, drawing included, each time a coordinate cell is entered.
         Me.Refresh()

@@ -614,7 +614,9 @@ Imports System.Drawing.Imaging
 
         winX = CSng(x)
         winY = CSng(y)
-        Gl.glReadPixels(winX, winY, 1, 1, Gl.GL_DEPTH_COMPONENT, Gl.GL_FLOAT, winZ)
+        Dim zBuffer(0) As Single
+        Gl.glReadPixels(CInt(winX), CInt(winY), 1, 1, Gl.GL_DEPTH_COMPONENT, Gl.GL_FLOAT, zBuffer)
+        winZ = zBuffer(0)
 
         Esito = Glu.gluUnProject(winX, winY, winZ, mvmatrix, projmatrix, Viewport, objX, objY, objZ)
 

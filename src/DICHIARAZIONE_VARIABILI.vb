@@ -155,4 +155,15 @@ Module DICHIARAZIONE_VARIABILI
 	Public MLOADBindingSource As New BindingSource
 	Public SOLLECITAZIONIBindingSource As New BindingSource
 	Public SPOSTAMENTIBindingSource As New BindingSource
+
+	''' <summary>
+	''' The structural model that the generators fill and SOLUTORE.RISOLVI takes ByRef, with its results.
+	''' </summary>
+	Public NODI As New List(Of Nodo)
+	Public ASTE As New List(Of Asta)
+	Public CONDIZIONI As New List(Of CONDIZIONE)
+	Public CONCENTRATI As New List(Of NLOAD)
+	Public RIPARTITI As New List(Of MLOAD)
+	Public RisultatiAste As New List(Of Risultato_asta)
+	Public RisultatiNodi As New List(Of Risultato_nodo)
 End Module

@@ -188,7 +188,7 @@ Partial Class Form_sezioni
         'SezioniBindingSource
         '
         Me.SezioniBindingSource.AllowNew = True
-        Me.SezioniBindingSource.DataSource = GetType(CALNEVEX.SEZIONI)
+        Me.SezioniBindingSource.DataSource = GetType(CALNEVEX.Sezione)
         '
         'btnElimina
         '
