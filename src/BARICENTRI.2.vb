@@ -31,14 +31,16 @@ Partial Public Class BARICENTRI
         nuovo.ModuloElastico = 210000
         nuovo.Color = Color.LightBlue
         nuovo.Foro = False
-        DICHIARAZIONE_VARIABILI.POLIGONI.Add(nuovo)
+        ' The BindingSource adds the new polygon to POLIGONI once this handler returns, so the
+        ' grids are rebuilt after that.
+        e.NewObject = nuovo
         ' Discards any partly drawn outline and leaves drawing mode, so the new polygon starts
         ' empty on the canvas.
         curvePoints.Clear()
-        ToolStripLabel1.Text = POLIGONI.Count
+        ToolStripLabel1.Text = POLIGONI.Count + 1
 
         Drawing = False
-        aggiorna_griglia()
+        BeginInvoke(New MethodInvoker(AddressOf aggiorna_griglia))
         Box1.Invalidate()
         btnPoligono.Checked = False
         LblMsg.Text = ""
@@ -70,6 +72,8 @@ Partial Public Class BARICENTRI
         VerticiBindingSource.DataSource = PoligoniBindingSource
         VerticiBindingSource.DataMember = "Vertici"
 
+        ' As above: under Mono the columns are made again only for a new data source.
+        GrigliaCoordinate.DataSource = Nothing
         GrigliaCoordinate.DataSource = VerticiBindingSource
         BindingNavigator2.BindingSource = VerticiBindingSource
 
@@ -147,7 +151,7 @@ Partial Public Class BARICENTRI
 
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim culture As System.Globalization.CultureInfo
 
@@ -200,6 +204,8 @@ Partial Public Class BARICENTRI
 
         aggiorna_griglia()
 
+        ' Until there are polygons to fit, the view shows about a metre around the origin.
+        _Rectangle = New Rectangle(-10, -110, 120, 120)
         _ZoomActions.ZoomAll(_Rectangle)
         LblMsg.Text = ""
 
@@ -244,6 +250,153 @@ Partial Public Class BARICENTRI
         ' Paint draws Y negated, so the drawn box runs from -MaxYs to -MinYs.
         _Rectangle = New Rectangle(MinXs, -MaxYs, Math.Max(MaxXs - MinXs, 1), Math.Max(MaxYs - MinYs, 1))
         _ZoomActions.ZoomAll(_Rectangle)
+    End Sub
+
+    Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton9.Click
+        _ZoomActions.ZoomPlus()
+    End Sub
+    Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton6.Click
+        _ZoomActions.ZoomLess()
+    End Sub
+    Private Sub ToolStripButton10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton10.Click
+        _ZoomActions.ZoomWindow()
+    End Sub
+    Private Sub btnPan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPan.Click
+        If btnPan.Checked Then
+            _ZoomActions.Pan()
+        Else
+            _ZoomActions.Annulla_zoom()
+            Me.Box1.Cursor = Cursors.Default
+        End If
+    End Sub
+    Private Sub TrackBar1_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs) Handles TrackBar1.MouseMove
+        ' While the thumb is dragged, each step right zooms in and each step left zooms out.
+        If e.Button <> MouseButtons.Left Then Exit Sub
+        If TrackBar1.Value > posTrac Then _ZoomActions.ZoomPlus()
+        If TrackBar1.Value < posTrac Then _ZoomActions.ZoomLess()
+        posTrac = TrackBar1.Value
+    End Sub
+    Private Sub TrackBar1_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs) Handles TrackBar1.MouseUp
+        ' The thumb springs back to the centre, and the canvas gets the focus again.
+        TrackBar1.Value = 0
+        posTrac = 0
+        Box1.Focus()
+    End Sub
+
+    Private Sub btnPoligono_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPoligono.Click
+        curvePoints.Clear()
+        Drawing = False
+        If btnPoligono.Checked Then
+            btnCancella.Checked = False
+            LblMsg.Text = "Doppio click per chiudere il poligono."
+        Else
+            LblMsg.Text = ""
+        End If
+        Box1.Invalidate()
+    End Sub
+    Private Sub btnCancella_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancella.Click
+        If btnCancella.Checked Then
+            btnPoligono.Checked = False
+            LblMsg.Text = "Clicca sul contorno del poligono da cancellare."
+        Else
+            LblMsg.Text = ""
+        End If
+    End Sub
+    Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
+        ToolStripButton5.Checked = False
+        If MsgBox("Cancellare tutti i poligoni?", vbCritical + vbQuestion + MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
+            POLIGONI.Clear()
+            curvePoints.Clear()
+            aggiorna_griglia()
+            Box1.Invalidate()
+        End If
+    End Sub
+    Private Sub BindingNavigatorDeleteItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BindingNavigatorDeleteItem.Click
+        ' The navigator removes the polygon after this handler, so the grids are rebuilt afterwards.
+        BeginInvoke(New MethodInvoker(AddressOf aggiorna_griglia))
+        Box1.Invalidate()
+    End Sub
+
+    ''' <summary>
+    ''' Turns every polygon about the origin; angolo in radians, counter-clockwise.
+    ''' </summary>
+    Private Sub Ruota(ByVal angolo As Single)
+        For Each poligono As DominioPoligonale In POLIGONI
+            For Each v As Vertice In poligono.Vertici
+                Dim xP As Single = v.X * Math.Cos(angolo) - v.Y * Math.Sin(angolo)
+                v.Y = v.X * Math.Sin(angolo) + v.Y * Math.Cos(angolo)
+                v.X = xP
+            Next
+        Next
+        VerticiBindingSource.ResetBindings(False)
+        Box1.Invalidate()
+    End Sub
+    ''' <summary>
+    ''' "verticale" mirrors about the Y axis (X changes sign), "orizzontale" about the X axis.
+    ''' </summary>
+    Private Sub Rifletti(ByVal direzione As String)
+        For Each poligono As DominioPoligonale In POLIGONI
+            For Each v As Vertice In poligono.Vertici
+                If direzione = "verticale" Then v.X = -v.X Else v.Y = -v.Y
+            Next
+        Next
+        VerticiBindingSource.ResetBindings(False)
+        Box1.Invalidate()
+    End Sub
+    Private Sub btnRuotaA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRuotaA.Click
+        Call Ruota(CDbl(txtAngolo.Text) * Math.PI / 180)
+    End Sub
+    Private Sub btnRuotaO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRuotaO.Click
+        Call Ruota(CDbl(txtAngolo.Text) * -Math.PI / 180)
+    End Sub
+    Private Sub btnRiflettiV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRiflettiV.Click
+        Call Rifletti("verticale")
+    End Sub
+    Private Sub btnRiflettiO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRiflettiO.Click
+        Call Rifletti("orizzontale")
+    End Sub
+
+    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
+        SplitContainer1.Panel1Collapsed = Not ToolStripButton2.Checked
+    End Sub
+    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
+        SplitContainer2.Visible = ToolStripButton3.Checked
+    End Sub
+    Private Sub SplitContainer1_SplitterMoved(ByVal sender As System.Object, ByVal e As System.Windows.Forms.SplitterEventArgs) Handles SplitContainer1.SplitterMoved
+        ' Any failure of the refit is ignored, so moving the splitter never raises an error.
+        Try
+            btnZoomTutto_Click(sender, e)
+        Catch ex As Exception
+        End Try
+    End Sub
+    ''' <summary>
+    ''' The view options, the totals to show, the homogenisation polygon and the grids' values are
+    ''' all read by Paint, which recomputes the properties and the report.
+    ''' </summary>
+    Private Sub Ridisegna(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNumeraVertici.Click, mnuQuote.Click, _
+        mnuGriglia.Click, btnRighello.Click, AntialiasToolStripMenuItem.Click, btnOMO.Click, btnNonOMO.Click, _
+        cmbOMO.SelectedIndexChanged, GrigliaCoordinate.CellValueChanged, PoligoniGrid.CellValueChanged
+        Box1.Invalidate()
+    End Sub
+    Private Sub txtPasso_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPasso.TextChanged
+        ' Non-numeric or non-positive text leaves the grid step unchanged.
+        Try
+            If CSng(txtPasso.Text) > 0 Then
+                passo_griglia = CSng(txtPasso.Text)
+                ' The grid is drawn 100 steps either side of the origin.
+                GRD_lim = 100 * passo_griglia
+                Box1.Invalidate()
+            End If
+        Catch ex As Exception
+        End Try
+    End Sub
+
+    Private Sub btnESCI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnESCI.Click
+        Me.Close()
+    End Sub
+    Private Sub BARICENTRI_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        ' The hidden splash screen is the application's main form: closing it ends the program.
+        SplashScreen.Close()
     End Sub
 
     Private Sub GrigliaCoordinate_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GrigliaCoordinate.CellEnter

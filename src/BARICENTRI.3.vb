@@ -44,7 +44,89 @@ Partial Public Class BARICENTRI
         End If
     End Sub
 
+    ''' <summary>
+    ''' With btnPoligono checked each click adds a vertex (on the grid when mnuGriglia is checked);
+    ''' with btnCancella checked the polygon whose outline is clicked is deleted.
+    ''' </summary>
+    Private Sub Box1_Click(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Box1.MouseClick
+        Dim punto As PointF = Punto_sezione(e.Location)
+        If btnPoligono.Checked And e.Button = MouseButtons.Left Then
+            curvePoints.Add(punto)
+            ' The rubber band starts from the last vertex, in drawing coordinates (Y down).
+            StartPoint = New Point(punto.X, -punto.Y)
+            Drawing = True
+        ElseIf btnCancella.Checked Then
+            For Each poligono As DominioPoligonale In POLIGONI
+                If poligono.Vertici.Count > 0 AndAlso poligono.HitTest3(_Tranform.Elements(0), _Tranform.Elements(3), _Tranform.Elements(4), _Tranform.Elements(5), e.Location, 5) Then
+                    POLIGONI.Remove(poligono)
+                    btnCancella.Checked = False
+                    LblMsg.Text = ""
+                    aggiorna_griglia()
+                    Exit For
+                End If
+            Next
+        End If
+        Box1.Invalidate()
+    End Sub
+
+    ''' <summary>
+    ''' With no tool active, a vertex within 5 pixels is picked up and follows the mouse until the
+    ''' button is released.
+    ''' </summary>
+    Private Sub Box1_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Box1.MouseDown
+        Box1.Focus()
+        If e.Button <> MouseButtons.Left Or btnPoligono.Checked Or btnPan.Checked Or btnCancella.Checked Then Exit Sub
+        For Each poligono As DominioPoligonale In POLIGONI
+            For i As Integer = 0 To poligono.Vertici.Count - 1
+                Dim x As Single = poligono.Vertici(i).X * _Tranform.Elements(0) + _Tranform.Elements(4)
+                Dim y As Single = -poligono.Vertici(i).Y * _Tranform.Elements(3) + _Tranform.Elements(5)
+                If Math.Abs(x - e.X) <= 5 And Math.Abs(y - e.Y) <= 5 Then
+                    _topDominio = poligono
+                    n_vertice = i
+                    _dragging = True
+                    poligono.selezionata = True
+                    Exit Sub
+                End If
+            Next
+        Next
+    End Sub
+
+    Private Sub Box1_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Box1.MouseMove
+        Dim punto As PointF = Punto_sezione(e.Location)
+        lblStatus.Text = "X= " & Format(punto.X, "0.00") & " ; Y= " & Format(punto.Y, "0.00")
+        If btnPoligono.Checked And Drawing Then
+            EndPoint = e.Location
+            Box1.Invalidate()
+        ElseIf _dragging Then
+            _topDominio.Vertici(n_vertice).X = punto.X
+            _topDominio.Vertici(n_vertice).Y = punto.Y
+            ' DominioPoligonale.Draw puts the grip here, in drawing coordinates (Y down).
+            Vertice_selezionato = New PointF(punto.X, -punto.Y)
+            Box1.Invalidate()
+        End If
+    End Sub
+
+    Private Sub Box1_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Box1.MouseUp
+        If _dragging Then
+            _dragging = False
+            _topDominio.selezionata = False
+            VerticiBindingSource.ResetBindings(False)
+            Box1.Invalidate()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The section point (Y up) under a pixel of Box1, on the grid when mnuGriglia is checked.
+    ''' </summary>
+    Private Function Punto_sezione(ByVal pixel As Point) As PointF
+        Dim punto As PointF = _ZoomActions.PointFromDeviceToAbsolute(pixel, _Tranform)
+        punto.Y = -punto.Y
+        If mnuGriglia.Checked Then Cattura_snap(punto)
+        Return punto
+    End Function
+
     Private Sub Stampa_risultati()
+
         Dim fontPrint As New Font("Century Gothic", 8, FontStyle.Regular)
         ' The report is always written to the same file in Cartella_dati, and each run overwrites
         ' it.
@@ -66,8 +148,6 @@ Partial Public Class BARICENTRI
             Proprietà_poligoni(rtfGen, 8)
 
             rtfGen.Generate()
-
-            writer.WriteLine(writer.ToString())
         End Using
 
         TXTPAD.LoadFile(fname)
@@ -147,17 +227,17 @@ Partial Public Class BARICENTRI
 
                 .DeclareCell(Wcol - 100, -16777216, RtfAnsiTextWriter.VerticalAlign.Middle, 10, 10, 10, 10)
                 .BeginCell()
-                .WriteString(FormatNumber(p.Area, "0.00"))
+                .WriteString(FormatNumber(p.Area, 2))
                 .EndCell()
 
                 .DeclareCell(Wcol - 300, -16777216, RtfAnsiTextWriter.VerticalAlign.Middle, 10, 10, 10, 10)
                 .BeginCell()
-                .WriteString(FormatNumber(p.xg, "0.00"))
+                .WriteString(FormatNumber(p.xg, 2))
                 .EndCell()
 
                 .DeclareCell(Wcol - 300, -16777216, RtfAnsiTextWriter.VerticalAlign.Middle, 10, 10, 10, 10)
                 .BeginCell()
-                .WriteString(FormatNumber(p.yg, "0.00"))
+                .WriteString(FormatNumber(p.yg, 2))
                 .EndCell()
 
                 .DeclareCell(Wcol, -16777216, RtfAnsiTextWriter.VerticalAlign.Middle, 10, 10, 10, 10)
@@ -198,15 +278,15 @@ Partial Public Class BARICENTRI
                 .Bold = False
                 .WriteString(" A  =   ")
                 .InsertTab()
-                .WriteString(FormatNumber(A_N, "0.00") & " cm2")
+                .WriteString(FormatNumber(A_N, 2) & " cm2")
                 .NewParagraph()
                 .WriteString(" xg =  ")
                 .InsertTab()
-                .WriteString(FormatNumber(Xg_N, "0.00") & " cm")
+                .WriteString(FormatNumber(Xg_N, 2) & " cm")
                 .NewParagraph()
                 .WriteString(" yg =  ")
                 .InsertTab()
-                .WriteString(FormatNumber(Yg_N, "0.00") & " cm")
+                .WriteString(FormatNumber(Yg_N, 2) & " cm")
                 .NewParagraph()
                 .NewParagraph()
                 .Italic = False
@@ -219,23 +299,23 @@ Partial Public Class BARICENTRI
                 .Bold = False
                 .WriteString(" Sx  = ")
                 .InsertTab()
-                .WriteString(FormatNumber(Sx_N, "0.00") & " cm3")
+                .WriteString(FormatNumber(Sx_N, 2) & " cm3")
                 .NewParagraph()
                 .WriteString(" Sy  = ")
                 .InsertTab()
-                .WriteString(FormatNumber(Sy_N, "0.00") & " cm3")
+                .WriteString(FormatNumber(Sy_N, 2) & " cm3")
                 .NewParagraph()
                 .WriteString(" Ix  =  ")
                 .InsertTab()
-                .WriteString(FormatNumber(Ix_N, "0.00") & " cm4")
+                .WriteString(FormatNumber(Ix_N, 2) & " cm4")
                 .NewParagraph()
                 .WriteString(" Iy  =  ")
                 .InsertTab()
-                .WriteString(FormatNumber(Iy_N, "0.00") & " cm4")
+                .WriteString(FormatNumber(Iy_N, 2) & " cm4")
                 .NewParagraph()
                 .WriteString(" Ixy = ")
                 .InsertTab()
-                .WriteString(FormatNumber(Ixy_N, "0.00") & " cm4")
+                .WriteString(FormatNumber(Ixy_N, 2) & " cm4")
                 .NewParagraph()
                 .NewParagraph()
                 .Italic = False
@@ -248,15 +328,15 @@ Partial Public Class BARICENTRI
                 .Bold = False
                 .WriteString(" Ixg  = ")
                 .InsertTab()
-                .WriteString(FormatNumber(Ixg_N, "0.00") & " cm4")
+                .WriteString(FormatNumber(Ixg_N, 2) & " cm4")
                 .NewParagraph()
                 .WriteString(" Iyg  = ")
                 .InsertTab()
-                .WriteString(FormatNumber(Iyg_N, "0.00") & " cm4")
+                .WriteString(FormatNumber(Iyg_N, 2) & " cm4")
                 .NewParagraph()
                 .WriteString(" Ixyg = ")
                 .InsertTab()
-                .WriteString(FormatNumber(IxyG_N, "0.00") & " cm4")
+                .WriteString(FormatNumber(IxyG_N, 2) & " cm4")
                 .NewParagraph()
                 .NewParagraph()
                 .Italic = False
@@ -271,25 +351,25 @@ Partial Public Class BARICENTRI
                 ' principal axes. ChrW(&H3C1) is ρ, used for the radii of gyration.
                 .WriteString(" I" & ChrW(&H3BE) & " =    ")
                 .InsertTab()
-                .WriteString(FormatNumber(Iu_N, "0.00") & " cm4")
+                .WriteString(FormatNumber(Iu_N, 2) & " cm4")
                 .NewParagraph()
                 .WriteString(" I" & ChrW(&H3B7) & " =   ")
                 .InsertTab()
-                .WriteString(FormatNumber(Iv_N, "0.00") & " cm4")
+                .WriteString(FormatNumber(Iv_N, 2) & " cm4")
                 .NewParagraph()
                 .WriteString(" " & ChrW(&H3C1) & ChrW(&H3BE) & " =  ")
                 .InsertTab()
-                .WriteString(FormatNumber(Ru_N, "0.00") & " cm")
+                .WriteString(FormatNumber(Rv_N, 2) & " cm")
                 .NewParagraph()
                 .WriteString(" " & ChrW(&H3C1) & ChrW(&H3B7) & " =  ")
                 .InsertTab()
-                .WriteString(FormatNumber(Rv_N, "0.00") & " cm")
+                .WriteString(FormatNumber(Ru_N, 2) & " cm")
                 .NewParagraph()
                 ' ChrW(&H3B8) is θ, the angle of the principal axes, and ChrW(&HB0) is the degree
                 ' sign.
                 .WriteString(" " & ChrW(&H3B8) & "  =    ")
                 .InsertTab()
-                .WriteString(FormatNumber(Teta_N, "0.00") & " " & ChrW(&HB0))
+                .WriteString(FormatNumber(Teta_N, 2) & " " & ChrW(&HB0))
                 .NewParagraph()
             End If
 
@@ -312,21 +392,21 @@ Partial Public Class BARICENTRI
                 .Bold = False
                 .WriteString(" A  =   ")
                 .InsertTab()
-                .WriteString(FormatNumber(A_O, "0.00") & " cm2")
+                .WriteString(FormatNumber(A_O, 2) & " cm2")
                 .NewParagraph()
                 .WriteString(" xg =  ")
                 .InsertTab()
-                .WriteString(FormatNumber(Xg_O, "0.00") & " cm")
+                .WriteString(FormatNumber(Xg_O, 2) & " cm")
                 .NewParagraph()
                 .WriteString(" yg =  ")
                 .InsertTab()
-                .WriteString(FormatNumber(Yg_O, "0.00") & " cm")
+                .WriteString(FormatNumber(Yg_O, 2) & " cm")
                 .NewParagraph()
                 .WriteString(" Modulo di omogeneizzazione =  ")
                 .InsertTab()
                 ' The modulus is reported in MPa, while the geometric values are in cm, cm2, cm3
                 ' and cm4.
-                .WriteString(FormatNumber(E_omo, "0.00") & " MPa")
+                .WriteString(FormatNumber(E_omo, 2) & " MPa")
                 .NewParagraph()
                 .NewParagraph()
                 .Italic = False
@@ -339,23 +419,23 @@ Partial Public Class BARICENTRI
                 .Bold = False
                 .WriteString(" Sx  = ")
                 .InsertTab()
-                .WriteString(FormatNumber(Sx_O, "0.00") & " cm3")
+                .WriteString(FormatNumber(Sx_O, 2) & " cm3")
                 .NewParagraph()
                 .WriteString(" Sy  = ")
                 .InsertTab()
-                .WriteString(FormatNumber(Sy_O, "0.00") & " cm3")
+                .WriteString(FormatNumber(Sy_O, 2) & " cm3")
                 .NewParagraph()
                 .WriteString(" Ix  =  ")
                 .InsertTab()
-                .WriteString(FormatNumber(Ix_O, "0.00") & " cm4")
+                .WriteString(FormatNumber(Ix_O, 2) & " cm4")
                 .NewParagraph()
                 .WriteString(" Iy  =  ")
                 .InsertTab()
-                .WriteString(FormatNumber(Iy_O, "0.00") & " cm4")
+                .WriteString(FormatNumber(Iy_O, 2) & " cm4")
                 .NewParagraph()
                 .WriteString(" Ixy = ")
                 .InsertTab()
-                .WriteString(FormatNumber(Ixy_O, "0.00") & " cm4")
+                .WriteString(FormatNumber(Ixy_O, 2) & " cm4")
                 .NewParagraph()
                 .NewParagraph()
                 .Italic = False
@@ -368,15 +448,15 @@ Partial Public Class BARICENTRI
                 .Bold = False
                 .WriteString(" Ixg  = ")
                 .InsertTab()
-                .WriteString(FormatNumber(Ixg_O, "0.00") & " cm4")
+                .WriteString(FormatNumber(Ixg_O, 2) & " cm4")
                 .NewParagraph()
                 .WriteString(" Iyg  = ")
                 .InsertTab()
-                .WriteString(FormatNumber(Iyg_O, "0.00") & " cm4")
+                .WriteString(FormatNumber(Iyg_O, 2) & " cm4")
                 .NewParagraph()
                 .WriteString(" Ixyg = ")
                 .InsertTab()
-                .WriteString(FormatNumber(IxyG_O, "0.00") & " cm4")
+                .WriteString(FormatNumber(IxyG_O, 2) & " cm4")
                 .NewParagraph()
                 .NewParagraph()
                 .Italic = False
@@ -389,23 +469,23 @@ Partial Public Class BARICENTRI
                 .Bold = False
                 .WriteString(" I" & ChrW(&H3BE) & " =    ")
                 .InsertTab()
-                .WriteString(FormatNumber(Iu_O, "0.00") & " cm4")
+                .WriteString(FormatNumber(Iu_O, 2) & " cm4")
                 .NewParagraph()
                 .WriteString(" I" & ChrW(&H3B7) & " =   ")
                 .InsertTab()
-                .WriteString(FormatNumber(Iv_O, "0.00") & " cm4")
+                .WriteString(FormatNumber(Iv_O, 2) & " cm4")
                 .NewParagraph()
                 .WriteString(" " & ChrW(&H3C1) & ChrW(&H3BE) & " =  ")
                 .InsertTab()
-                .WriteString(FormatNumber(Ru_O, "0.00") & " cm")
+                .WriteString(FormatNumber(Rv_O, 2) & " cm")
                 .NewParagraph()
                 .WriteString(" " & ChrW(&H3C1) & ChrW(&H3B7) & " =  ")
                 .InsertTab()
-                .WriteString(FormatNumber(Rv_O, "0.00") & " cm")
+                .WriteString(FormatNumber(Ru_O, 2) & " cm")
                 .NewParagraph()
                 .WriteString(" " & ChrW(&H3B8) & "  =    ")
                 .InsertTab()
-                .WriteString(FormatNumber(Teta_O, "0.00") & " " & ChrW(&HB0))
+                .WriteString(FormatNumber(Teta_O, 2) & " " & ChrW(&HB0))
                 .NewParagraph()
             End If
 

@@ -99,8 +99,9 @@ Partial Public Class BARICENTRI
             Ixy_O += poligono_singolo.ModuloElastico / E_omo * (poligono_singolo.Ixy)
         Next
         'CALCOLO IL TETA (ANGOLO DI INCLINAZIONE DEGLI ASSI PRINCIPALI CENTRALI DI INERZIA)
-        If (Ixg_O - Iyg_O) = 0 Then
-            ' When Ixg equals Iyg, θ is fixed at π/2 (90°) whatever IxyG is.
+        If (Ixg_O - Iyg_O) = 0 And IxyG_O = 0 Then
+            ' Every axis is principal, and θ is fixed at π/2 (90°). With IxyG ≠ 0 the division
+            ' below gives ±∞, so θ is ±45°.
             Teta_O = Math.Atan(1) * 2
         Else
             ' tan(2θ) = 2·IxyG/(Iyg - Ixg), and Atan keeps θ between -45° and 45°. Example: Ixg 2,
@@ -144,7 +145,7 @@ Partial Public Class BARICENTRI
             Ixy_N += poligono_singolo.Ixy
         Next
         'CALCOLO IL TETA (ANGOLO DI INCLINAZIONE DEGLI ASSI PRINCIPALI CENTRALI DI INERZIA)
-        If (Ixg_N - Iyg_N) = 0 Then
+        If (Ixg_N - Iyg_N) = 0 And IxyG_N = 0 Then
             Teta_N = Math.Atan(1) * 2
         Else
             Teta_N = 0.5 * Math.Atan((2 * IxyG_N) / (Iyg_N - Ixg_N))
@@ -397,7 +398,7 @@ Partial Public Class BARICENTRI
         End If
 
         'DISEGNA_UCS
-        DISEGNO.Disegna_UCS(e, New PointF(0, 0), 0, 50 / scala, Color.Red, 1)
+        If btnRighello.Checked Then DISEGNO.Disegna_UCS(e, New PointF(0, 0), 0, 50 / scala, Color.Red, 1)
 
         If (POLIGONI.Count > 0) Then
 
@@ -493,21 +494,20 @@ Partial Public Class BARICENTRI
 
     End Sub
     ''' <summary>
-    ''' Moves punto onto the first candidate point within passo_griglia/5 of it. Candidates start at
-    ''' Int(coordinate - 3*passo_griglia) and step by passo_griglia. If no candidate is close
-    ''' enough, punto is left unchanged. Example with passo_griglia 1: (2.1, 3.9) gives rows from
-    ''' Int(0.9)=0 to Int(6.9)=6, and columns from Int(-0.9)=-1 to 5. Node (2,4) is 0.141 away,
-    ''' which is within 0.2, so punto becomes (2,4).
+    ''' Moves punto onto the first grid node within passo_griglia/5 of it. Candidates are the grid
+    ''' nodes (multiples of passo_griglia) from 3 steps below the coordinate. If no candidate is
+    ''' close enough, punto is left unchanged. Example with passo_griglia 10: (21, 39) gives rows
+    ''' from 0 and columns from -10; node (20,40) is 1.41 away, within 2, so punto becomes (20,40).
     ''' </summary>
     Private Sub Cattura_snap(ByRef punto As PointF)
         '...definisci un quadrato che abbia centro nel punto e semilato: 3 volte il passo della griglia
         Dim lato As Single = 3 * DICHIARAZIONE_VARIABILI.passo_griglia
-        ' Int rounds toward negative infinity, so Int(-0.9) is -1; the outer loop walks Y and the
-        ' inner loop walks X.
-        Dim por_x1 As Single = Int(punto.Y - lato)
+        ' Int rounds toward negative infinity, so the first candidate is the grid node at or below
+        ' coordinate - lato; the outer loop walks Y and the inner loop walks X.
+        Dim por_x1 As Single = Int((punto.Y - lato) / DICHIARAZIONE_VARIABILI.passo_griglia) * DICHIARAZIONE_VARIABILI.passo_griglia
         Dim por_y1 As Single = Int(punto.Y + lato)
         For j As Single = por_x1 To por_y1 Step DICHIARAZIONE_VARIABILI.passo_griglia
-            Dim por_x0 As Single = Int(punto.X - lato)
+            Dim por_x0 As Single = Int((punto.X - lato) / DICHIARAZIONE_VARIABILI.passo_griglia) * DICHIARAZIONE_VARIABILI.passo_griglia
             Dim por_x2 As Single = Int(punto.X + lato)
 
             'Incremento il ciclo for

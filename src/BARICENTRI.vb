@@ -121,8 +121,7 @@ Partial Public Class BARICENTRI
     Public StartPoint As System.Drawing.Point
     Dim EndPoint As System.Drawing.Point
     ''' <summary>
-    ''' This list is Nothing until an instance is assigned. Calling Add or Count on it before that
-    ''' raises a NullReferenceException.
+    ''' The outline being drawn, in section coordinates (Y up); the constructor creates it.
     ''' </summary>
     Dim curvePoints As List(Of PointF) 'Dichiaro una lista generica su punti di tipo PointF
     Dim Vertice_selezionato As PointF
@@ -192,4 +191,18 @@ Partial Public Class BARICENTRI
     ''' This field is Nothing until a file is chosen.
     ''' </summary>
     Dim theSourceFile As FileInfo
+
+    Sub New()
+
+        InitializeComponent()
+        _Tranform = New Matrix
+        _Tranform2 = New Matrix
+        ' Paint reads _Tranform, so zoom state reaches the drawing only through this matrix
+        ' instance.
+        _ZoomActions = New ZoomActions(Box1, _Tranform)
+        _ZoomActions.Fattore_di_zoom = 1.1
+        curvePoints = New List(Of PointF)
+
+    End Sub
 End Class
+

@@ -6,6 +6,8 @@ Public NotInheritable Class SplashScreen
     Private Sub SplashScreen1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         'Impostare il testo Informazioni sulla versione dell'applicazione da visualizzare nella schermata iniziale.
         Version.Text = ("Versione: " + My.Application.Info.Version.ToString)
+        ' Program-wide defaults; BARICENTRI's Load then sets its own panels again.
+        Inizializzazione_dati()
     End Sub
 
     Private Sub MainLayoutPanel_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)

@@ -1,6 +1,9 @@
 Imports System.IO
 Imports CALNEVEX
 
+' The forms and the program's globals are shared, so the tests run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 Public Class ProprietàTests
 
     Private Shared Function Calcola(ByVal punti As PointF()) As Single()
