@@ -543,4 +543,134 @@ Partial Public Class BARICENTRI
 
     End Sub
 
+#Region "salva e apri sezione"
+    Private Sub btnSalva_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSalva.Click
+        Dim dialogSave As New SaveFileDialog
+        dialogSave.InitialDirectory = Cartella_dati
+        dialogSave.Filter = "DataSet (*.xml)|*.xml|Tutti i file (*.*)|*.*"
+        ' Cancel saves nothing.
+        If dialogSave.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then Salva_sezione(dialogSave.FileName)
+    End Sub
+
+    Private Sub btnApri_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApri.Click
+        Dim dialogOpen As New OpenFileDialog
+        dialogOpen.InitialDirectory = Cartella_dati
+        dialogOpen.Filter = "DataSet (*.xml)|*.xml|Tutti i file (*.*)|*.*"
+        If dialogOpen.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+            Try
+                Apri_sezione(dialogOpen.FileName)
+            Catch ex As Exception
+                MsgBox("Il file non contiene una sezione: " & ex.Message, MsgBoxStyle.Exclamation)
+            End Try
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Writes the DataSet "SEZIONE": a "Poligoni" table with one row per polygon (hole, ARGB
+    ''' colour, E, line type) and a "Vertici" table with the polygon's index, number, X and Y.
+    ''' </summary>
+    Private Sub Salva_sezione(ByVal NomeFile As String)
+        Dim dataSet1 As New System.Data.DataSet
+        dataSet1.DataSetName = "SEZIONE"
+        Dim tabPoligoni As DataTable = dataSet1.Tables.Add("Poligoni")
+        For Each colonna As String In {"Foro", "Colore", "ModuloElastico", "Tipolinea"}
+            tabPoligoni.Columns.Add(colonna)
+        Next
+        Dim tabVertici As DataTable = dataSet1.Tables.Add("Vertici")
+        For Each colonna As String In {"Poligono", "N_ro", "X", "Y"}
+            tabVertici.Columns.Add(colonna)
+        Next
+        For i As Integer = 0 To POLIGONI.Count - 1
+            With POLIGONI(i)
+                tabPoligoni.Rows.Add(CStr(.Foro), CStr(.Color.ToArgb), CStr(.ModuloElastico), .Tipolinea)
+                For Each V As Vertice In .Vertici
+                    tabVertici.Rows.Add(CStr(i), CStr(V.N_ro), CStr(V.X), CStr(V.Y))
+                Next
+            End With
+        Next
+        dataSet1.WriteXml(NomeFile)
+    End Sub
+
+    ''' <summary>
+    ''' Replaces POLIGONI with the section written by Salva_sezione, read with the same culture.
+    ''' </summary>
+    Private Sub Apri_sezione(ByVal NomeFile As String)
+        Dim ds As New DataSet
+        ds.ReadXml(NomeFile)
+        Dim letti As New List(Of DominioPoligonale)
+        For Each riga As DataRow In ds.Tables("Poligoni").Rows
+            Dim pol As New DominioPoligonale
+            pol.Foro = CBool(riga("Foro"))
+            pol.Color = Color.FromArgb(CInt(riga("Colore")))
+            pol.ModuloElastico = CSng(riga("ModuloElastico"))
+            pol.Tipolinea = riga("Tipolinea")
+            letti.Add(pol)
+        Next
+        If ds.Tables.Contains("Vertici") Then
+            For Each riga As DataRow In ds.Tables("Vertici").Rows
+                letti(CInt(riga("Poligono"))).Vertici.Add(New Vertice(CInt(riga("N_ro")), CSng(riga("X")), CSng(riga("Y"))))
+            Next
+        End If
+        POLIGONI.Clear()
+        POLIGONI.AddRange(letti)
+        curvePoints.Clear()
+        ToolStripLabel1.Text = POLIGONI.Count
+        aggiorna_griglia()
+        btnZoomTutto_Click(Me, EventArgs.Empty)
+        Box1.Invalidate()
+    End Sub
+#End Region
+
+    Private Sub btnDXF_IN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDXF_IN.Click
+        btnDXF_IN.Checked = False
+        Dim dialogOpen As New OpenFileDialog
+        dialogOpen.InitialDirectory = Cartella_dati
+        dialogOpen.Filter = "Disegno DXF (*.dxf)|*.dxf|Tutti i file (*.*)|*.*"
+        If dialogOpen.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then Importa_poligono_dxf(dialogOpen.FileName)
+    End Sub
+
+    ''' <summary>
+    ''' Adds the polyline of a DXF file as a new polygon, read by PROFILARIO's reader.
+    ''' </summary>
+    Private Sub Importa_poligono_dxf(ByVal NomeFile As String)
+        Using lettore As New PROFILARIO
+            lettore.Importa_dxf(NomeFile)
+            If lettore.prf Is Nothing OrElse lettore.prf.Vertici.Count = 0 Then
+                MsgBox("Nessuna polilinea nel file " & NomeFile, MsgBoxStyle.Exclamation)
+                Exit Sub
+            End If
+            PoligoniBindingSource.AddNew()
+            POLIGONI(POLIGONI.Count - 1).Vertici = lettore.prf.Vertici
+        End Using
+        btnZoomTutto_Click(Me, EventArgs.Empty)
+    End Sub
+
+    Private Sub btnProfilario_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProfilario.Click
+        PROFILARIO.ShowDialog(Me)
+    End Sub
+
+    Private Sub ToolStripButton14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton14.Click
+        Dim bmp As Bitmap = Hardcopy.CreateBitmap(Box1)
+        ' Not disposed: under Mono the clipboard keeps this bitmap and reads it at each request.
+        Clipboard.SetImage(bmp)  'salvo l'immagine negli appunti
+    End Sub
+
+    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
+        Avvia_tastiera("\DaltarexKeyboard.exe")
+    End Sub
+    Private Sub ToolStripButton16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton16.Click
+        Avvia_tastiera("\PiliKeyboard.exe")
+    End Sub
+    ''' <summary>
+    ''' The on-screen keyboards are Windows programs in the data folder; where one is missing the
+    ''' user is told so.
+    ''' </summary>
+    Private Sub Avvia_tastiera(ByVal programma As String)
+        If File.Exists(Cartella_dati & programma) Then
+            System.Diagnostics.Process.Start(Cartella_dati & programma)
+        Else
+            MsgBox("Tastiera virtuale non trovata: " & Cartella_dati & programma, MsgBoxStyle.Information)
+        End If
+    End Sub
+
 End Class

@@ -16,21 +16,13 @@ Module Module3
     End Class
 
     ''' <summary>
-    ''' Copies the control's window, including its frame, from the screen. Anything covering it at
-    ''' that moment ends up in the bitmap. The caller owns the returned Bitmap.
+    ''' Has the control draw itself into a bitmap of its size, so windows covering it are not
+    ''' copied. The caller owns the returned Bitmap.
     ''' </summary>
     Public Class Hardcopy
         Public Shared Function CreateBitmap(ByVal Control As Control) As Bitmap
-            Dim hWnd As Integer = Control.Handle.ToInt32()
             Dim bitmap As Bitmap = New Bitmap(Control.Width, Control.Height)
-            Dim dstGraphics As Graphics = Graphics.FromImage(bitmap)
-            Dim srcDC As Integer = Win32.GetWindowDC(hWnd)
-            Dim dstDC As IntPtr = dstGraphics.GetHdc()
-            Win32.BitBlt(dstDC.ToInt32(), 0, 0, Control.Width, Control.Height, srcDC, 0, 0, Win32.SRCCOPY)
-            ' The destination HDC must be released before the Graphics or the bitmap is used
-            ' again. The window DC is returned after the copy.
-            dstGraphics.ReleaseHdc(dstDC)
-            Win32.ReleaseDC(hWnd, srcDC)
+            Control.DrawToBitmap(bitmap, New Rectangle(0, 0, Control.Width, Control.Height))
             Return bitmap
         End Function
     End Class

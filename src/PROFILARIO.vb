@@ -8,9 +8,39 @@ Public Class PROFILARIO
     Public prf As Profilato
     Public NomeProfilo As String
     Dim theSourceFile As System.IO.FileInfo
-    Private Sub PROFILARIO_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Crea_sommario()
+    Sub New()
 
+        InitializeComponent()
+        _Tranform = New Drawing2D.Matrix
+        _Tranform2 = New Drawing2D.Matrix
+        _ZoomActions = New ZoomActions(Box1, _Tranform)
+        _ZoomActions.Fattore_di_zoom = 1.1
+
+    End Sub
+    Private Sub PROFILARIO_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Opened from BARICENTRI, the profile can be exported into it as from Form_sezioni.
+        If BARICENTRI.Visible Then btnEsporta.Visible = True
+        Try
+            Crea_sommario()
+        Catch ex As System.IO.DirectoryNotFoundException
+            MessageBox.Show("Cartella dei profili non trovata: " & DICHIARAZIONE_VARIABILI.Cartella_dati & "\PROFILI\")
+        End Try
+
+    End Sub
+    Private Sub Sommario_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles Sommario.AfterSelect
+        ' Only the profiles, not the family folders, are files.
+        If e.Node.Parent Is Nothing Then Exit Sub
+        NomeProfilo = e.Node.Text
+        Importa_dxf(DICHIARAZIONE_VARIABILI.Cartella_dati & "\PROFILI\" & e.Node.Parent.Text & "\" & e.Node.Text & ".dxf")
+        If prf IsNot Nothing AndAlso prf.Vertici.Count = 0 Then MessageBox.Show("Nessuna polilinea nel profilo " & NomeProfilo & "!")
+        ToolStripButton11_Click(sender, e)
+    End Sub
+    Private Sub ToolStripButton11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton11.Click
+        If prf Is Nothing OrElse prf.Vertici.Count = 0 Then Exit Sub
+        Ingombro()
+        ' Paint draws Y negated, so the drawn box runs from -MaxYs to -MinYs.
+        _Rectangle = New Rectangle(MinXs, -MaxYs, Math.Max(MaxXs - MinXs, 1), Math.Max(MaxYs - MinYs, 1))
+        _ZoomActions.ZoomAll(_Rectangle)
     End Sub
     Private Sub Box1_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Box1.MouseMove
         Dim PuntoAssoluto As PointF
@@ -64,11 +94,11 @@ Public Class PROFILARIO
             prf.Iy = proprieta_inerziali(5)
             prf.Ixy = proprieta_inerziali(6)
 
-            If prf.Ixg - prf.Iyg = 0 Then
+            If prf.Ixg - prf.Iyg = 0 And prf.Ixyg = 0 Then
                 prf.θ = Math.Atan(1) * 2
             Else
-                ' When Ixg equals Iyg the formula below would divide by zero, so θ is set to
-                ' Atan(1)*2, which is π/2 (90°).
+                ' When Ixg equals Iyg and Ixyg does not vanish, the division gives ±∞ and θ is ±45°;
+                ' with Ixyg = 0 too every axis is principal and θ is set to π/2 (90°) above.
                 prf.θ = 0.5 * Math.Atan((2 * prf.Ixyg) / (prf.Iyg - prf.Ixg))
             End If
 
@@ -103,12 +133,12 @@ Public Class PROFILARIO
         Dim files As System.IO.FileInfo
         Dim dirs As System.IO.DirectoryInfo
 
-        For Each dirs In dir.GetDirectories
+        For Each dirs In dir.GetDirectories.OrderBy(Function(d) d.Name)
             Sommario.Nodes.Add(dirs.Name)
             ' iP - 1 is always the folder node just added, and files are attached under it.
             iP = Sommario.Nodes.Count
             Sommario.Nodes(iP - 1).NodeFont = New Font(Sommario.Font.Name, Sommario.Font.Size, FontStyle.Bold)
-            For Each files In dirs.GetFiles
+            For Each files In dirs.GetFiles.OrderBy(Function(f) f.Name)
                 iP = Sommario.Nodes.Count
                 If files.Extension = ".dxf" Then
                     ' The node text is the file name with its four-character ".dxf" extension
@@ -141,7 +171,7 @@ Public Class PROFILARIO
         Next
 
     End Sub
-    Private Sub Importa_dxf(ByVal textFile As String)
+    Friend Sub Importa_dxf(ByVal textFile As String)
         Dim line1 As String = "0", line2 As String = "0", fsstring As Int64 = 0
 
         theSourceFile = New System.IO.FileInfo(textFile)
@@ -168,7 +198,7 @@ Public Class PROFILARIO
             If line1 = "0" And line2 = "POLYLINE" Then
                 PolylineModule(reader)
             End If
-        Loop While line2 <> "EOF"
+        Loop While line2 <> "EOF" AndAlso line2 IsNot Nothing
 
 
         reader.DiscardBufferedData()
@@ -228,7 +258,7 @@ Public Class PROFILARIO
                 NumVert = NumVert + 1
             End If
 
-        Loop While NumVert < Chiuso
+        Loop While NumVert < Chiuso AndAlso line2 IsNot Nothing
 
     End Sub
     Private Sub PolylineModule(ByVal reader As System.IO.StreamReader)
@@ -250,7 +280,7 @@ Public Class PROFILARIO
                 NumVert = NumVert + 1
             End If
 
-        Loop While line2 <> "ENDSEC"
+        Loop While line2 <> "ENDSEC" AndAlso line2 IsNot Nothing
 
     End Sub
 
@@ -261,12 +291,14 @@ Public Class PROFILARIO
         _ZoomActions.ZoomPlus()
     End Sub
     Private Sub ToolStripButton10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEsporta.Click
-        If BARICENTRI.Visible Then
+        If BARICENTRI.Visible AndAlso prf IsNot Nothing AndAlso prf.Vertici.Count > 0 Then
             BARICENTRI.PoligoniBindingSource.AddNew()
+            ' AddNew's polygon starts with a vertex at the origin, which is not part of the profile.
+            POLIGONI(POLIGONI.Count - 1).Vertici.Clear()
             For Each v As Vertice In prf.Vertici
                 ' The vertices go to the last entry of POLIGONI, the polygon meant to be created
                 ' by AddNew just above.
-                POLIGONI(POLIGONI.Count - 1).Vertici.Add(v)
+                POLIGONI(POLIGONI.Count - 1).Vertici.Add(New Vertice(v.N_ro, v.X, v.Y))
             Next
             Me.Close()
             BARICENTRI.btnZoomTutto_Click(sender, e)
@@ -278,7 +310,8 @@ Public Class PROFILARIO
     Private Sub ToolStripButton14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton14.Click
         Dim bmp As Bitmap = Hardcopy.CreateBitmap(Box1)
         Clipboard.SetImage(bmp)  'salvo l'immagine negli appunti
-        bmp.Dispose()
+        ' Under Mono the clipboard keeps this very bitmap and serialises it on each request, so it
+        ' is not disposed here.
     End Sub
     Private Sub PROFILARIO_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         Try

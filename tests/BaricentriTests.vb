@@ -168,4 +168,49 @@ Public Class BaricentriTests
         Assert.Equal(40, POLIGONI(0).Vertici(2).X, 0)
         Assert.Equal(60, POLIGONI(0).Vertici(2).Y, 0)
     End Sub
+
+    Private Sub Chiama(metodo As String, ParamArray argomenti() As Object)
+        GetType(BARICENTRI).GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, argomenti)
+    End Sub
+
+    <Fact>
+    Public Sub Salva_e_riapri_ridanno_gli_stessi_poligoni()
+        POLIGONI.Add(Rettangolo(0, 0, 30, 50, E:=30000))
+        POLIGONI.Add(Rettangolo(5.5, 10, 10, 10, foro:=True))
+        POLIGONI(0).Color = Color.Orange
+        Ridisegna()
+        Dim A As Single = Campo("A_N"), I As Single = Campo("Ixg_N")
+        Dim nome As String = IO.Path.GetTempFileName()
+        Chiama("Salva_sezione", nome)
+        POLIGONI.Clear()
+        Chiama("Apri_sezione", nome)
+        Ridisegna()
+        Assert.Equal(2, POLIGONI.Count)
+        Assert.True(POLIGONI(1).Foro)
+        Assert.Equal(30000, POLIGONI(0).ModuloElastico)
+        Assert.Equal(Color.Orange.ToArgb, POLIGONI(0).Color.ToArgb)
+        Assert.Equal(5.5, POLIGONI(1).Vertici(0).X, 3)
+        Assert.Equal(A, Campo("A_N"), 2)
+        Assert.Equal(I, Campo("Ixg_N"), 0)
+    End Sub
+
+    <Fact>
+    Public Sub Dxf_con_un_rettangolo_diventa_un_poligono()
+        Dim nome As String = IO.Path.GetTempFileName()
+        IO.File.WriteAllText(nome, String.Join(vbLf, {"0", "SECTION", "2", "ENTITIES", "0", "LWPOLYLINE", "90", "4", "70", "1",
+            "10", "0.0", "20", "0.0", "10", "30.0", "20", "0.0", "10", "30.0", "20", "50.0", "10", "0.0", "20", "50.0",
+            "0", "ENDSEC", "0", "EOF"}))
+        Chiama("Importa_poligono_dxf", nome)
+        Ridisegna()
+        Assert.Equal(1, POLIGONI.Count)
+        Assert.Equal(4, POLIGONI(0).Vertici.Count)
+        Assert.Equal(1500, Campo("A_N"), 1)
+        Assert.Equal(312500, Campo("Ixg_N"), 0)
+    End Sub
+
+    <Fact>
+    Public Sub Esci_chiude_la_finestra()
+        form.btnESCI.PerformClick()
+        Assert.True(form.IsDisposed OrElse Not form.Visible)
+    End Sub
 End Class
