@@ -213,4 +213,16 @@ Public Class BaricentriTests
         form.btnESCI.PerformClick()
         Assert.True(form.IsDisposed OrElse Not form.Visible)
     End Sub
+
+    <Fact>
+    Public Sub Lettere_in_una_coordinata_sono_rifiutate_senza_errore()
+        POLIGONI.Add(Rettangolo(0, 0, 30, 50))
+        Aggiorna_griglie()
+        Application.DoEvents()
+        form.GrigliaCoordinate.CurrentCell = form.GrigliaCoordinate(1, 0)
+        form.GrigliaCoordinate.BeginEdit(True)
+        form.GrigliaCoordinate.EditingControl.Text = "abc"
+        form.GrigliaCoordinate.EndEdit()
+        Assert.Equal(0, POLIGONI(0).Vertici(0).X)
+    End Sub
 End Class
