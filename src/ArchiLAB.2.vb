@@ -4,7 +4,7 @@ Imports System.IO
 Partial Public Class ArchiLAB
     Inherits Form
 
-    Private Sub Box1_Click(sender As Object, e As MouseEventArgs)
+    Private Sub Box1_Click(sender As Object, e As MouseEventArgs) Handles Box1.MouseClick
         ' Focus lets Escape reach Box1_KeyDown.
         Box1.Focus()
 
@@ -204,7 +204,7 @@ Partial Public Class ArchiLAB
     ''' Escape leaves every tool, drops the outline vertices drawn so far and clears all selection
     ''' and current items.
     ''' </summary>
-    Private Sub Box1_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub Box1_KeyDown(sender As Object, e As KeyEventArgs) Handles Box1.KeyDown
         If (e.KeyCode = Keys.Escape) Then
             btnPoligono.Checked = False
             btnCancella.Checked = False
@@ -233,7 +233,7 @@ Partial Public Class ArchiLAB
         End If
     End Sub
 
-    Private Sub Slezione_automatica(sender As Object, e As MouseEventArgs)
+    Private Sub Slezione_automatica(sender As Object, e As MouseEventArgs) Handles Box1.MouseMove
 
         ' Hover highlighting runs only outside outline drawing and panning, and not while
         ' _dragging is set.
@@ -654,16 +654,16 @@ Partial Public Class ArchiLAB
         Loop While value <> "ENDSEC"
     End Sub
 
-    Private Sub TrackBar1_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub TrackBar1_MouseDown(sender As Object, e As MouseEventArgs) Handles TrackBar1.MouseDown
         posTrac = TrackBar1.Value
     End Sub
 
-    Private Sub TrackBar1_MouseUp(sender As Object, e As MouseEventArgs)
+    Private Sub TrackBar1_MouseUp(sender As Object, e As MouseEventArgs) Handles TrackBar1.MouseUp
         ' Returns focus to the canvas so Escape keeps working after zooming.
         Box1.Focus()
     End Sub
 
-    Private Sub TrackBar1_Scroll(sender As Object, e As EventArgs)
+    Private Sub TrackBar1_Scroll(sender As Object, e As EventArgs) Handles TrackBar1.Scroll
         ' Direction is measured from the value at MouseDown, not the previous tick: while the
         ' thumb is below its start each event zooms out, otherwise in, equal included.
         If TrackBar1.Value - posTrac < 0 Then

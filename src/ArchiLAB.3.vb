@@ -104,13 +104,13 @@ Partial Public Class ArchiLAB
 
     End Sub
 
-    Private Sub btnRiflettiV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnRiflettiV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRiflettiV.Click
 
         Call Rifletti("verticale")
 
     End Sub
 
-    Private Sub btnRiflettiO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnRiflettiO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRiflettiO.Click
 
         Call Rifletti("orizzontale")
 
@@ -212,7 +212,7 @@ Partial Public Class ArchiLAB
 
     End Sub
 
-    Private Sub btnRuotaA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnRuotaA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRuotaA.Click
         Dim angolo As Single
 
         ' Degrees to radians, e.g. 90 becomes about 1.5708. CDbl throws if the box is empty or
@@ -223,7 +223,7 @@ Partial Public Class ArchiLAB
 
     End Sub
 
-    Private Sub btnRuotaO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnRuotaO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRuotaO.Click
         Dim angolo As Single
 
         ' Same as btnRuotaA_Click with the sign reversed, so the same typed angle turns the other

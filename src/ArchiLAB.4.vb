@@ -215,7 +215,7 @@ Partial Public Class ArchiLAB
         ' same file.
         dataSet1.WriteXml(Cartella_dati & "\ARCHILAB\AMBIENTI\" & VN.Nome & ".xml")
     End Sub
-    Private Sub btnSalvaAmbiente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSalvaAmbiente_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSalvaAmbiente.Click
 
         If SCHEMA.Count <> 0 Then
 
@@ -264,9 +264,17 @@ Partial Public Class ArchiLAB
         ' The summary is rebuilt even when there are no rooms.
         Crea_sommario_AMBIENTI()
     End Sub
+    Private Sub Crea_sommario_AMBIENTI()
+        Sommario_AMBIENTI.Nodes.Clear()
+        Dim dir As New System.IO.DirectoryInfo(DICHIARAZIONE_VARIABILI.Cartella_dati & "\ARCHILAB\AMBIENTI\")
+        For Each files As System.IO.FileInfo In dir.GetFiles("*.xml")
+            ' The node text is the room name, the file name without its ".xml" extension.
+            Sommario_AMBIENTI.Nodes.Add(files.Name.Substring(0, files.Name.Length - 4))
+        Next
+    End Sub
 #End Region
 
-    Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
         ' The lists are emptied before Invalidate so the redraw shows a blank plan. The tool
         ' buttons are unchecked so no mode stays active on an empty drawing.
         If MsgBox("Cancellare tutti gli ambienti e gli arredi presenti?", vbCritical + vbQuestion + MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then
@@ -278,13 +286,13 @@ Partial Public Class ArchiLAB
             btnPoligono.Checked = False
         End If
     End Sub
-    Private Sub ToolStripButton14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton14.Click
         Dim bmp As Bitmap = Module3.Hardcopy.CreateBitmap(Me.Box1)
         Clipboard.SetImage(bmp)
         bmp.Dispose()
     End Sub
 
-    Private Sub btnSchede_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSchede_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSchede.Click
         If btnSchede.Checked Then
             Me.SplitContainer4.Panel2Collapsed = False
             Me.Crea_sommario_SCHEDE()
@@ -298,14 +306,29 @@ Partial Public Class ArchiLAB
         PanY = 0
         _ZoomActions.ZoomAll(_Rectangle)
     End Sub
+    ''' <summary>
+    ''' One node per room, with its area, holding its windows and doors, then its furniture.
+    ''' </summary>
+    Private Sub Crea_sommario_SCHEDE()
+        Sommario_schede.Nodes.Clear()
+        For Each vano As PoliVANO In SCHEMA
+            Dim nodo As TreeNode = Sommario_schede.Nodes.Add(vano.Nome & " - " & CStr(vano.Area) & " mq")
+            For Each infisso As Infisso In vano.Infissi
+                nodo.Nodes.Add(infisso.Nome)
+            Next
+            For Each arredo As PoliARREDO In vano.Arredi
+                nodo.Nodes.Add(arredo.Nome)
+            Next
+        Next
+    End Sub
 
-    Private Sub ArchiLAB_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub ArchiLAB_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         SCHEMA.Clear()
         ARREDAMENTO.Clear()
         ProprietàVani.Close()
-        Arredo_preview.Polilinee.Clear()
+        If Arredo_preview IsNot Nothing Then Arredo_preview.Polilinee.Clear()
     End Sub
-    Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPoligono.Click
         ' The top room and all selections are dropped before entering polygon mode.
         _topVano = Nothing
         deseleziona_tutte()
@@ -314,20 +337,20 @@ Partial Public Class ArchiLAB
             btnCancella.Checked = False
         End If
     End Sub
-    Private Sub ToolStripButton26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancella.Click
         aggiorna_cursore()
     End Sub
 
-    Private Sub btnFinestre_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnFinestre_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFinestre.Click
         ' Windows and doors are mutually exclusive. Unchecking one leaves both off.
         If btnFinestre.Checked Then btnPorte.Checked = False
     End Sub
 
-    Private Sub btnPorte_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPorte_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPorte.Click
         If btnPorte.Checked Then btnFinestre.Checked = False
     End Sub
 
-    Private Sub SplitContainer1_SplitterMoved(ByVal sender As System.Object, ByVal e As System.Windows.Forms.SplitterEventArgs)
+    Private Sub SplitContainer1_SplitterMoved(ByVal sender As System.Object, ByVal e As System.Windows.Forms.SplitterEventArgs) Handles SplitContainer1.SplitterMoved
         ' Any failure of the refit is ignored, so moving the splitter never raises an error.
         Try
             PanX = 0
@@ -336,10 +359,10 @@ Partial Public Class ArchiLAB
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub AntialiasToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AntialiasToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AntialiasToolStripMenuItem.Click
         Me.Box1.Invalidate()
     End Sub
-    Private Sub btnPan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPan.Click
         If btnPan.Checked Then
             _ZoomActions.Pan()
         Else
@@ -347,7 +370,7 @@ Partial Public Class ArchiLAB
             Me.Box1.Cursor = Cursors.Cross
         End If
     End Sub
-    Private Sub txtPasso_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtPasso_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPasso.TextChanged
         Try
             ' Setting Text raises TextChanged again, so the handler runs a second time with the
             ' corrected value. For example, "-2" becomes "2" and the step is set to 2. Zero
@@ -359,7 +382,7 @@ Partial Public Class ArchiLAB
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub txtAngolo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtAngolo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtAngolo.TextChanged
         Try
             ' The angle is only made non-negative here and is not stored. Zero is accepted.
             If CDbl(txtAngolo.Text) < 0 Then txtAngolo.Text = -1 * CDbl(txtAngolo.Text)
@@ -372,10 +395,10 @@ Partial Public Class ArchiLAB
             PL.selezionata = False
         Next
     End Sub
-    Private Sub ToolStripButton16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton16.Click
         System.Diagnostics.Process.Start(Cartella_dati & "\PiliKeyboard.exe")
     End Sub
-    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
         If ToolStripButton2.Checked Then
             Me.SplitContainer1.Panel1Collapsed = False
         Else
@@ -386,7 +409,7 @@ Partial Public Class ArchiLAB
         PanY = 0
         _ZoomActions.ZoomAll(_Rectangle)
     End Sub
-    Private Sub ArchiLAB_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ArchiLAB_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         ' Errors from refitting during a resize are ignored.
         Try
             PanX = 0
@@ -395,10 +418,10 @@ Partial Public Class ArchiLAB
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEsci.Click
         Me.Close()
     End Sub
-    Private Sub btnSalva_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSalva_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSalva.Click
         ' This changes the working directory for the whole process, which affects every relative
         ' path resolved afterwards.
         Environment.CurrentDirectory = Cartella_dati

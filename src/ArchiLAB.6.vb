@@ -162,7 +162,7 @@ Partial Public Class ArchiLAB
         End Try
     End Sub
 
-    Private Sub BTNdxfOUT_Click(sender As Object, e As EventArgs)
+    Private Sub BTNdxfOUT_Click(sender As Object, e As EventArgs) Handles BTNdxfOUT.Click
         DXF_Schema()
     End Sub
 

@@ -113,11 +113,10 @@ Partial Public Class ArchiLAB
 
 
     ''' <summary>
-    ''' Declared without New, so both lists are Nothing until some code assigns them. They must not
-    ''' be enumerated or added to before that.
+    ''' Both lists start empty, so the handlers can enumerate and clear them before anything is drawn.
     ''' </summary>
-    Public SCHEMA As List(Of PoliVANO)
-    Public ARREDAMENTO As List(Of PoliARREDO)
+    Public SCHEMA As New List(Of PoliVANO)
+    Public ARREDAMENTO As New List(Of PoliARREDO)
 
 
     ''' <summary>
@@ -145,7 +144,7 @@ Partial Public Class ArchiLAB
     Dim _ZoomActions As ZoomActions
     Dim _ZoomActions2 As ZoomActions
     Dim _ZoomActions3 As ZoomActions
-    Dim _Tranform As System.Drawing.Drawing2D.Matrix
+    Dim _Tranform As New System.Drawing.Drawing2D.Matrix
     Dim _Tranform2 As System.Drawing.Drawing2D.Matrix
     Dim _Tranform3 As System.Drawing.Drawing2D.Matrix
     Dim MaxXs As Single
@@ -163,10 +162,7 @@ Partial Public Class ArchiLAB
     Public StartPoint As Point
     Dim EndPoint As Point
 
-    ''' <summary>
-    ''' Like the lists above, curvePoints is Nothing until a List is created and assigned.
-    ''' </summary>
-    Dim curvePoints As List(Of PointF)
+    Dim curvePoints As New List(Of PointF)
 
     Dim Vertice_selezionato As PointF
     Dim n_vertice As Integer

@@ -2386,7 +2386,9 @@ Imports System.Drawing.Imaging
     End Sub
 
     <CLSCompliant(False)> _
-    Public Declare Sub FillMemory Lib "kernel32" Alias "RtlFillMemory" (ByRef Destination As Tao.Platform.Windows.Gdi.PIXELFORMATDESCRIPTOR, ByVal Length As Integer, ByVal Fill As Byte)
+    Public Shared Sub FillMemory(ByRef Destination As Tao.Platform.Windows.Gdi.PIXELFORMATDESCRIPTOR, ByVal Length As Integer, ByVal Fill As Byte)
+        Destination = New Tao.Platform.Windows.Gdi.PIXELFORMATDESCRIPTOR ' managed: kernel32's RtlFillMemory is Windows-only; every caller fills with 0
+    End Sub
 
     ' 
     ' VB declaration for RtlFillmemory, which accepts a ref

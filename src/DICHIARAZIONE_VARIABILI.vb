@@ -135,6 +135,9 @@ Module DICHIARAZIONE_VARIABILI
 	Public SezioneList As New System.ComponentModel.BindingList(Of Sezione)
 	Public _topPrimitive As Primitive
 	Public _topDominio As DominioPoligonale
+	Public _topVano As PoliVANO
+	Public _topArredo As PoliARREDO
+	Public _topInfisso As Infisso
 	Public CARATTERISTICHE(,) As Single
 	''' <summary>
 	''' A bound of 50 gives 51 slots per dimension, indices 0 to 50.

@@ -126,6 +126,40 @@ Module DXF
         Print(n_file, "0" + vbCrLf)
         Print(n_file, "EOF" + vbCrLf)
     End Sub
+    ''' <summary>
+    ''' As dxf_open_poly, on the given layer: group 62 is the colour number, 40 and 41 the starting
+    ''' and ending width.
+    ''' </summary>
+    Sub dxf_open_poly_vano(ByVal n_file As Int32, ByVal a As Integer, ByVal layer As String, ByVal spessore As Single, ByVal colore As Integer)
+        Print(n_file, "0" + vbCrLf)
+        Print(n_file, "POLYLINE" + vbCrLf)
+
+        Print(n_file, "5" + vbCrLf)
+        Print(n_file, Hex(a) + vbCrLf)
+
+        Print(n_file, "8" + vbCrLf)
+        Print(n_file, layer + vbCrLf)
+
+        Print(n_file, "62" + vbCrLf)
+        Print(n_file, CStr(colore) + vbCrLf)
+
+        Print(n_file, "66" + vbCrLf)
+        Print(n_file, "1" + vbCrLf)
+
+        Print(n_file, "40" + vbCrLf)
+        Print(n_file, punto(spessore) + vbCrLf)
+        Print(n_file, "41" + vbCrLf)
+        Print(n_file, punto(spessore) + vbCrLf)
+    End Sub
+    Sub dxf_vertex_vano(ByVal n_file As Int32, ByVal a As Integer, ByVal x As Double, ByVal y As Double, ByVal z As Double, ByVal k As Double)
+        dxf_vertex(n_file, a, x, y, z, k)
+    End Sub
+    Sub dxf_close_poly_vano(ByVal n_file As Int32, ByVal a As Integer)
+        dxf_close_poly(n_file, a)
+    End Sub
+    Sub dxf_close_file_schema(ByVal n_file As Int32)
+        dxf_close_file(n_file)
+    End Sub
     Sub dxf_line(ByVal n_file As Int32, ByVal a As Integer, ByVal x1 As Double, ByVal y1 As Double, ByVal z1 As Double, ByVal x2 As Double, ByVal y2 As Double, ByVal z2 As Double)
         Print(n_file, "0" + vbCrLf)
         Print(n_file, "LINE" + vbCrLf)

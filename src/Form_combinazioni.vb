@@ -33,10 +33,9 @@ Public Class Form_combinazioni
 
         numerodirighe = (CONDIZIONI.Count)
 
-        Me.Close()
-
         ' The count comes from the grid, so added or deleted columns change NumCOMB.
         NumCOMB = Griglia.Columns.Count
+        ReDim COMBINAZIONE(NumCOMB, numerodirighe)
 
         ' Old names and factors are zeroed before the grid values are copied in.
         For i = 1 To NumCOMB
@@ -71,6 +70,7 @@ Public Class Form_combinazioni
             Form3D.comboCOMBINAZIONE.SelectedIndex = 0
         End If
 
+        Me.Close()
     End Sub
 
     Public Sub InitGrid(numeroCombinazioni As Integer)

@@ -752,7 +752,7 @@ Partial Class Form_sezioni
         'CproprietàBindingSource
         '
         Me.CproprietàBindingSource.AllowNew = False
-        Me.CproprietàBindingSource.DataSource = GetType(CALNEVEX.c_proprietà)
+        Me.CproprietàBindingSource.DataSource = GetType(CALNEVEX.Sezione)
         '
         'Form_sezioni
         '

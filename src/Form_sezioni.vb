@@ -176,26 +176,26 @@ Public Class Form_sezioni
             'visualizzo proprietà
             TXTPAD.Clear()
             With TXTPAD
-                .SelectedText = vbCr
+                .SelectedText = vbLf
                 ' The font and colour apply to the selection point, so all the text appended after
                 ' this is bold and blue.
                 .SelectionFont = New Font(.SelectionFont, .SelectionFont.Style Or FontStyle.Bold)
                 .SelectionColor = Color.Blue
-                .SelectedText &= " PROPRIETA' DELLA SEZIONE N°" & SezioneList(numero).NUMERO & vbCr + vbCr
-                .SelectedText &= " Area della sezione trasversale:                Ac  = " + Format(Proprietà(1), "0.00") + " cm2" + vbCr
-                .SelectedText &= " Momento statico rispetto all'asse x:           Ax  = " + Format(Proprietà(2), "0.00") + " cm3" + vbCr
-                .SelectedText &= " Momento statico rispetto all'asse y:           Ay  = " + Format(Proprietà(3), "0.00") + " cm3" + vbCr + vbCr
-                .SelectedText &= " Ascissa del baricentro:                        xG  = " + Format(Proprietà(7), "0.00") + " cm" + vbCr
-                .SelectedText &= " Ordinata del baricentro:                       yG  = " + Format(Proprietà(8), "0.00") + " cm" + vbCr + vbCr
-                .SelectedText &= " Momento d'inerzia rispetto all'asse x:         Ix  = " + Format(Proprietà(4), "0.00") + " cm4" + vbCr
-                .SelectedText &= " Momento d'inerzia rispetto all'asse y:         Iy  = " + Format(Proprietà(5), "0.00") + " cm4" + vbCr
-                .SelectedText &= " Momento d'inerzia centrifugo:                  Ixy = " + Format(Proprietà(6), "0.00") + " cm4" + vbCr + vbCr
-                .SelectedText &= " Momento d'inerzia baricentrico parallelo a x:  IxG = " + Format(Proprietà(9), "0.00") + " cm4" + vbCr
-                .SelectedText &= " Momento d'inerzia baricentrico parallelo a y:  IyG = " + Format(Proprietà(10), "0.00") + " cm4" + vbCr
-                .SelectedText &= " Momento d'inerzia baricentrico centrifugo:     xyG = " + Format(Proprietà(11), "0.00") + " cm4" + vbCr
-                .SelectedText &= " Momento d'inerzia ripetto all'asse princ. ξ:   Iξ  = " + Format(Proprietà(12), "0.00") + " cm4" + vbCr
-                .SelectedText &= " Momento d'inerzia ripetto all'asse princ. η:   Iη  = " + Format(Proprietà(13), "0.00") + " cm4" + vbCr
-                .SelectedText &= " Rotazione del sistema principale ξ-η:           θ  = " + Format(Proprietà(14), "0.00") + " deg" + vbCr
+                .SelectedText &= " PROPRIETA' DELLA SEZIONE N°" & SezioneList(numero).NUMERO & vbLf + vbLf
+                .SelectedText &= " Area della sezione trasversale:                Ac  = " + Format(Proprietà(1), "0.00") + " cm2" + vbLf
+                .SelectedText &= " Momento statico rispetto all'asse x:           Ax  = " + Format(Proprietà(2), "0.00") + " cm3" + vbLf
+                .SelectedText &= " Momento statico rispetto all'asse y:           Ay  = " + Format(Proprietà(3), "0.00") + " cm3" + vbLf + vbLf
+                .SelectedText &= " Ascissa del baricentro:                        xG  = " + Format(Proprietà(7), "0.00") + " cm" + vbLf
+                .SelectedText &= " Ordinata del baricentro:                       yG  = " + Format(Proprietà(8), "0.00") + " cm" + vbLf + vbLf
+                .SelectedText &= " Momento d'inerzia rispetto all'asse x:         Ix  = " + Format(Proprietà(4), "0.00") + " cm4" + vbLf
+                .SelectedText &= " Momento d'inerzia rispetto all'asse y:         Iy  = " + Format(Proprietà(5), "0.00") + " cm4" + vbLf
+                .SelectedText &= " Momento d'inerzia centrifugo:                  Ixy = " + Format(Proprietà(6), "0.00") + " cm4" + vbLf + vbLf
+                .SelectedText &= " Momento d'inerzia baricentrico parallelo a x:  IxG = " + Format(Proprietà(9), "0.00") + " cm4" + vbLf
+                .SelectedText &= " Momento d'inerzia baricentrico parallelo a y:  IyG = " + Format(Proprietà(10), "0.00") + " cm4" + vbLf
+                .SelectedText &= " Momento d'inerzia baricentrico centrifugo:     xyG = " + Format(Proprietà(11), "0.00") + " cm4" + vbLf
+                .SelectedText &= " Momento d'inerzia ripetto all'asse princ. ξ:   Iξ  = " + Format(Proprietà(12), "0.00") + " cm4" + vbLf
+                .SelectedText &= " Momento d'inerzia ripetto all'asse princ. η:   Iη  = " + Format(Proprietà(13), "0.00") + " cm4" + vbLf
+                .SelectedText &= " Rotazione del sistema principale ξ-η:           θ  = " + Format(Proprietà(14), "0.00") + " deg" + vbLf
 
             End With
         Catch ex As Exception
@@ -212,6 +212,7 @@ Public Class Form_sezioni
         ' The grid row index is used as the SezioneList index, so both must have the same order.
         ' This throws when the archive has no sections, because CurrentRow is then Nothing.
         Call calcola_proprietà(GrigliaSezioni.CurrentRow.Index)
+        Call ToolStripButton4_Click(Nothing, Nothing)
 
         ' Tab 1 is the properties page.
         TabControl1.SelectTab(1)
@@ -241,10 +242,36 @@ Public Class Form_sezioni
     End Sub
 
 
+    ''' <summary>
+    ''' Recomputes and redraws the current section when the current row changes and when a vertex
+    ''' is edited or deleted.
+    ''' </summary>
+    Private Sub Aggiorna_sezione(ByVal sender As Object, ByVal e As System.EventArgs) Handles GrigliaSezioni.SelectionChanged, GrigliaCoordinate.CellEndEdit, GrigliaCoordinate.RowsRemoved
+        Dim Sez As Sezione = SezioniBindingSource.Current
+        SEZIONIManager.Sezione_corrente = Sez
+        ' The vertex grid must already show this section, because calcola_proprietà uses its RowCount.
+        If Sez Is Nothing OrElse Sez.Vertici.Count = 0 OrElse GrigliaCoordinate.RowCount <> Sez.Vertici.Count Then Exit Sub
+        Call calcola_proprietà(SezioniBindingSource.Position)
+        Call ToolStripButton4_Click(Nothing, Nothing)
+    End Sub
+
+    Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
+        If GrigliaCoordinate.RowCount = 0 Then Exit Sub
+        Call Ingombro_vertici()
+        ' Paint draws Y negated, so the drawn box runs from -MaxYs to -MinYs.
+        _Rectangle = New Rectangle(MinXs, -MaxYs, Math.Max(MaxXs - MinXs, 1), Math.Max(MaxYs - MinYs, 1))
+        _ZoomActions.ZoomAll(_Rectangle)
+    End Sub
+
     Private Sub SezioniBindingSource_AddingNew(ByVal sender As Object, ByVal e As System.ComponentModel.AddingNewEventArgs) Handles SezioniBindingSource.AddingNew
         e.NewObject = SEZIONIManager.GetNewSezione()
     End Sub
 
+
+    Private Sub SezioniBindingSource_ListChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ListChangedEventArgs) Handles SezioniBindingSource.ListChanged
+        ' As AddNew does in .NET (Mono's does not), the section just added becomes the current one.
+        If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded Then SezioniBindingSource.Position = e.NewIndex
+    End Sub
 
     Private Sub VerticiBindingSource1_AddingNew(ByVal sender As Object, ByVal e As System.ComponentModel.AddingNewEventArgs) Handles VerticiBindingSource1.AddingNew
         e.NewObject = SEZIONIManager.GetNewVertice()
@@ -370,6 +397,49 @@ Public Class Form_sezioni
     End Sub
 
 
+    ''' <summary>
+    ''' Opens the default sections archive, SEZIONI.xml in Cartella_dati.
+    ''' </summary>
+    Public Sub Apri_archivio()
+        Call Leggi_archivio(Path.Combine(Cartella_dati, "SEZIONI.xml"))
+    End Sub
+
+    ''' <summary>
+    ''' Reads the DataSet written by btnSave (tables Tipologia and Vertici) into SezioneList. A
+    ''' column missing from the file reads as 0; vertices go to the section with their number.
+    ''' </summary>
+    Sub Leggi_archivio(ByVal Path_PRG As String)
+        Dim ds As New DataSet()
+        ds.ReadXml(Path_PRG)
+        SezioneList.Clear()
+        If ds.Tables.Contains("Tipologia") Then
+            Dim T As DataTable = ds.Tables("Tipologia")
+            Dim V As Func(Of DataRow, String, Single) = Function(r, c) If(T.Columns.Contains(c) AndAlso Not IsDBNull(r(c)), CSng(r(c)), 0)
+            For Each r As DataRow In T.Rows
+                SezioneList.Add(New Sezione(CInt(r("Numero")), r("Forma").ToString, If(T.Columns.Contains("Descrizione"), r("Descrizione").ToString, ""), _
+                    V(r, "B1"), V(r, "B2"), V(r, "B3"), V(r, "B4"), V(r, "H"), V(r, "C1"), V(r, "C2"), V(r, "C3"), _
+                    V(r, "S1"), V(r, "S2"), V(r, "S3"), V(r, "S4"), V(r, "S5"), V(r, "S6"), V(r, "S7"), V(r, "S8"), V(r, "S9"), V(r, "S10"), V(r, "S11")))
+            Next
+        End If
+        If ds.Tables.Contains("Vertici") Then
+            For Each r As DataRow In ds.Tables("Vertici").Rows
+                For Each Sez In SezioneList
+                    If Sez.NUMERO = CInt(r("SEZIONE1")) Then
+                        Sez.Vertici.Add(New Vertice(Sez.Vertici.Count + 1, CSng(r("X1")), CSng(r("Y1"))))
+                        Exit For
+                    End If
+                Next
+            Next
+        End If
+        SezioniBindingSource.DataSource = SezioneList
+        SezioniBindingSource.Position = 0
+        ' Mono binds the vertex list to the section list itself when that was empty, so it is
+        ' bound again now that the sections are there.
+        VerticiBindingSource1.DataSource = Nothing
+        VerticiBindingSource1.DataSource = SezioniBindingSource
+        VerticiBindingSource1.DataMember = "Vertici"
+    End Sub
+
     Private Sub GrigliaSezioni_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GrigliaSezioni.CellClick
         btnElimina.Enabled = True
     End Sub
@@ -379,6 +449,64 @@ Public Class Form_sezioni
         ModalitàMODIFICA = False
         Wizard.Text = "NUOVA SEZIONE STANDARD"
         Wizard.ShowDialog(Me)
+    End Sub
+
+    ''' <summary>
+    ''' Edits the current section in Wizard: FORMA picks the tab, the dimensions go to the globals
+    ''' that Wizard's Load writes into the boxes. Generic sections are edited in the vertex grid.
+    ''' </summary>
+    Private Sub btnModifica_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnModifica.Click
+        Dim Sez As Sezione = SezioniBindingSource.Current
+        If Sez Is Nothing Then Exit Sub
+        Dim forma As Integer = Array.IndexOf(New String() {"RETTANGOLARE", "DOPPIO T", "CASSONE", "CASSONE AD ALI INF. LARGHE", "A T", "A T ROVESCIO"}, Sez.FORMA) + 1
+        If forma = 0 Then Exit Sub
+        SEZ_sel = forma
+        With Sez
+            Select Case SEZ_sel
+                Case 1 : R_B = .B1 : R_H = .H
+                Case 2 : TT_B1 = .B1 : TT_B2 = .B2 : TT_B3 = .B3 : TT_B4 = .B4 : TT_H = .H : TT_c1 = .c1 : TT_c2 = .c2
+                    TT_s1 = .s1 : TT_s2 = .s2 : TT_s3 = .s3 : TT_s4 = .s4 : TT_s5 = .s5 : TT_s6 = .s6
+                Case 3 : C1_B1 = .B1 : C1_B2 = .B2 : C1_B3 = .B3 : C1_B4 = .B4 : C1_H = .H : C1_c1 = .c1 : C1_c2 = .c2
+                    C1_s1 = .s1 : C1_s2 = .s2 : C1_s3 = .s3 : C1_s4 = .s4 : C1_s5 = .s5 : C1_s6 = .s6 : C1_s7 = .s7
+                Case 4 : C2_B1 = .B1 : C2_B2 = .B2 : C2_B3 = .B3 : C2_B4 = .B4 : C2_H = .H : C2_c1 = .c1 : C2_c2 = .c2 : C2_c3 = .c3
+                    C2_s1 = .s1 : C2_s2 = .s2 : C2_s3 = .s3 : C2_s4 = .s4 : C2_s5 = .s5 : C2_s6 = .s6
+                    C2_s7 = .s7 : C2_s8 = .s8 : C2_s9 = .s9 : C2_s10 = .s10 : C2_s11 = .s11
+                Case 5 : T1_B1 = .B1 : T1_B2 = .B2 : T1_B3 = .B3 : T1_H = .H : T1_c1 = .c1 : T1_s1 = .s1 : T1_s2 = .s2 : T1_s3 = .s3
+                Case 6 : T2_B1 = .B1 : T2_B2 = .B2 : T2_B3 = .B3 : T2_H = .H : T2_c1 = .c1 : T2_s1 = .s1 : T2_s2 = .s2 : T2_s3 = .s3
+            End Select
+        End With
+        ModalitàMODIFICA = True
+        Wizard.Text = "MODIFICA SEZIONE STANDARD"
+        Wizard.txtSEZ.Text = Sez.DESCRIZIONE
+        Wizard.ShowDialog(Me)
+    End Sub
+
+    ''' <summary>
+    ''' Opens a sections archive chosen in a dialog. Cancelling changes nothing.
+    ''' </summary>
+    Private Sub btnLoad_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoad.Click
+        Dim FileSezioni As New OpenFileDialog
+        With FileSezioni
+            .Title = "Apri archivio sezioni trasversali"
+            .Filter = "DataSet (*.xml)|*.xml|Tutti i file (*.*)|*.*"
+            .InitialDirectory = Cartella_dati
+        End With
+        If FileSezioni.ShowDialog(Me) = DialogResult.OK Then
+            Try
+                Call Leggi_archivio(FileSezioni.FileName)
+            Catch ex As Exception
+                MessageBox.Show("Archivio sezioni non valido: " & ex.Message, "Apri archivio", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End Try
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Imports the outline of a DXF file as a new section, then shows it.
+    ''' </summary>
+    Private Sub btnDXFin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDXFin.Click
+        Call DXF.Leggi_dxf()
+        SezioniBindingSource.EndEdit()
+        Call Aggiorna_sezione(Nothing, Nothing)
     End Sub
 
     Private Sub BtnAnnulla_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -443,7 +443,7 @@ Friend Module SOLUTORE
             ' The DOF index is 3 * node - 3 + direction, with 1 = X, 2 = Z, 3 = rotation.
             J = 3 * NLOD(I, 1) - 3 + NLOD(I, 2)
             J = FREE(J)
-            LOD(J) = NLOD(I, 3)
+            LOD(J) = LOD(J) + NLOD(I, 3)
         Next I
 
         'Storage sul vettore LOD dei contributi di tutti i carichi PERIFERICI MLOD(i,j) che interessano le incognite principali

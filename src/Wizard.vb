@@ -23,6 +23,40 @@ Partial Public Class Wizard
     End Sub
 
 
+    ''' <summary>
+    ''' Fills the boxes from the globals and starts on the tab of the shape SEZ_sel names.
+    ''' </summary>
+    Private Sub Wizard_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        'Scrivo le dimensioni delle sezioni standard
+        RB.Text = R_B : RH.Text = R_H
+        TTB1.Text = TT_B1 : TTB2.Text = TT_B2 : TTB3.Text = TT_B3 : TTB4.Text = TT_B4 : TTC1.Text = TT_c1 : TTC2.Text = TT_c2 : TTH.Text = TT_H
+        TTS1.Text = TT_s1 : TTS2.Text = TT_s2 : TTS3.Text = TT_s3 : TTS4.Text = TT_s4 : TTS5.Text = TT_s5 : TTS6.Text = TT_s6
+        C1B1.Text = C1_B1 : C1B2.Text = C1_B2 : C1B3.Text = C1_B3 : C1B4.Text = C1_B4 : C1c1.Text = C1_c1 : C1c2.Text = C1_c2 : C1H.Text = C1_H
+        C1s1.Text = C1_s1 : C1s2.Text = C1_s2 : C1s3.Text = C1_s3 : C1s4.Text = C1_s4 : C1s5.Text = C1_s5 : C1s6.Text = C1_s6 : C1s7.Text = C1_s7
+        C2B1.Text = C2_B1 : C2B2.Text = C2_B2 : C2B3.Text = C2_B3 : C2B4.Text = C2_B4 : C2c1.Text = C2_c1 : C2c2.Text = C2_c2 : C2c3.Text = C2_c3 : C2H.Text = C2_H
+        C2s1.Text = C2_s1 : C2s2.Text = C2_s2 : C2s3.Text = C2_s3 : C2s4.Text = C2_s4 : C2s5.Text = C2_s5 : C2s6.Text = C2_s6
+        C2s7.Text = C2_s7 : C2s8.Text = C2_s8 : C2s9.Text = C2_s9 : C2s10.Text = C2_s10 : C2S11.Text = C2_s11
+        T1B1.Text = T1_B1 : T1B2.Text = T1_B2 : T1B3.Text = T1_B3 : T1c1.Text = T1_c1 : T1s1.Text = T1_s1 : T1s2.Text = T1_s2 : T1s3.Text = T1_s3 : T1H.Text = T1_H
+        T2B1.Text = T2_B1 : T2B2.Text = T2_B2 : T2B3.Text = T2_B3 : T2c1.Text = T2_c1 : T2s1.Text = T2_s1 : T2s2.Text = T2_s2 : T2s3.Text = T2_s3 : T2H.Text = T2_H
+
+        ' SEZ_sel is the tab index plus one; other values (the structure wizard's) mean the first tab.
+        If SEZ_sel < 1 Or SEZ_sel > 6 Then SEZ_sel = 1
+        TabControl1.SelectTab(SEZ_sel - 1)
+        Call btnAggiorna_Click(Nothing, Nothing)
+    End Sub
+
+    ''' <summary>
+    ''' Preview: builds the outline from the boxes and fits it to Box1.
+    ''' </summary>
+    Private Sub btnAggiorna_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAggiorna.Click
+        Call CreaCoordinate()
+        Call Ingombro_vertici()
+        ' Ingombro_vertici gives Y upward while Paint draws Y as stored, so the box runs from -MaxYs to -MinYs.
+        _Rectangle = New Rectangle(MinXs, -MaxYs, Math.Max(MaxXs - MinXs, 1), Math.Max(MaxYs - MinYs, 1))
+        _ZoomActions.ZoomAll(_Rectangle)
+        Box1.Refresh()
+    End Sub
+
 #End Region
 
 
@@ -34,6 +68,8 @@ Partial Public Class Wizard
     ''' </summary>
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Try
+            ' The dimensions and the outline are read from the boxes as they are now.
+            Call CreaCoordinate()
             With Form_sezioni
 
                 ' SEZ_sel values outside 1 to 6 match no case, so nothing is stored, but the

@@ -128,7 +128,7 @@ Public Class frmTesto
             indice = box.Find(parola, indice + 1, RichTextBoxFinds.WholeWord)
         End If
     End Sub
-    Private Sub IndietroToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub IndietroToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnnullaToolStripMenuItem.Click
         box.Undo()
     End Sub
     Private Sub IncollaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -319,7 +319,11 @@ Public Class frmTesto
     End Sub
 
     Private Sub ToolStripButton1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
-        System.Diagnostics.Process.Start(Cartella_dati & "\DaltarexKeyboard.exe")
+        If IO.File.Exists(Cartella_dati & "\DaltarexKeyboard.exe") Then
+            System.Diagnostics.Process.Start(Cartella_dati & "\DaltarexKeyboard.exe")
+        Else
+            MsgBox("Tastiera virtuale non trovata: " & Cartella_dati & "\DaltarexKeyboard.exe", MsgBoxStyle.Exclamation, Text)
+        End If
         ' Gives focus back to the text box after the keyboard program starts.
         box.Focus()
     End Sub

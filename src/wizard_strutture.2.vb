@@ -37,9 +37,9 @@ Partial Public Class wizard_strutture
         For Each sez_temp As Sezione In SezioneList
             ComboSezione.Items.Add(sez_temp.NUMERO & "-" & sez_temp.DESCRIZIONE)
         Next
-        ' Selects the second entry, so SezioneList must hold at least two sections or setting the
-        ' index throws.
-        ComboSezione.SelectedIndex = 1
+        ' Restores the 1-based Sezione_selezionata of the last generation or exit, kept within the
+        ' list (no selection when the list is empty).
+        ComboSezione.SelectedIndex = Math.Min(Math.Max(Sezione_selezionata, 1), ComboSezione.Items.Count) - 1
 
         'Lettura elenco dei materiali 
 
@@ -83,6 +83,7 @@ Partial Public Class wizard_strutture
         CLSBook = SerializableData.Load(Form_calcestruzzi.DataFilename, GetType(CLSBook)) 'Apertura del book calcestruzzi
         STEEL2Book = SerializableData.Load(Form_profili.DataFilename, GetType(STEEL2Book)) 'Apertura del book degli acciai
 
+        Dim Materiale As Integer = Materiale_selezionato
         ComboMateriale.Items.Clear()
 
         'Cls Serie 
@@ -101,9 +102,12 @@ Partial Public Class wizard_strutture
         If RdbLEGNO.Checked = True Then
         End If
 
-        ' Materiale_selezionato is 1-based, so 0 clears the selection. A value above the number of
-        ' listed materials makes the assignment throw.
-        ComboMateriale.SelectedIndex = Materiale_selezionato - 1
+        ' Materiale_selezionato is 1-based and counts within the family listed last, so a switch of
+        ' family starts again from the first material of the new one. 0 clears the selection.
+        Dim Famiglia As RadioButton = If(RdbCLS.Checked, RdbCLS, If(RdbACCIAIO.Checked, RdbACCIAIO, RdbLEGNO))
+        If Famiglia_listata IsNot Nothing AndAlso Famiglia IsNot Famiglia_listata Then Materiale = 1
+        Famiglia_listata = Famiglia
+        ComboMateriale.SelectedIndex = Math.Min(Materiale, ComboMateriale.Items.Count) - 1
 
 
     End Sub

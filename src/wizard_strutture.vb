@@ -168,4 +168,8 @@ Partial Public Class wizard_strutture
     ''' Starts as an empty string rather than Nothing.
     ''' </summary>
     Dim Tipo_materiale As String = ""
+    ''' <summary>
+    ''' The material family (RdbCLS, RdbACCIAIO or RdbLEGNO) whose archive ComboMateriale lists.
+    ''' </summary>
+    Dim Famiglia_listata As RadioButton
 End Class
