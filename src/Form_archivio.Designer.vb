@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class Form_profili
+Partial Class Form_archivio
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -33,14 +33,13 @@ Partial Class Form_profili
         Me.DataGridView1.Size = New System.Drawing.Size(700, 300)
         Me.DataGridView1.TabIndex = 0
         '
-        'Form_profili
+        'Form_archivio
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(700, 300)
         Me.Controls.Add(Me.DataGridView1)
-        Me.Name = "Form_profili"
-        Me.Text = "Archivio acciai da carpenteria"
+        Me.Name = "Form_archivio"
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 
