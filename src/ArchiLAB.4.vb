@@ -289,7 +289,7 @@ Partial Public Class ArchiLAB
     Private Sub ToolStripButton14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton14.Click
         Dim bmp As Bitmap = Module3.Hardcopy.CreateBitmap(Me.Box1)
         Clipboard.SetImage(bmp)
-        bmp.Dispose()
+        ' Not disposed: under Mono the clipboard keeps this bitmap and reads it at each request.
     End Sub
 
     Private Sub btnSchede_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSchede.Click

@@ -197,4 +197,12 @@ Partial Public Class ArchiLAB
     Dim theSourceFile As FileInfo
     Dim posTrac As Integer
 
+    Sub New()
+
+        InitializeComponent()
+        ' As in the other drawing windows, zoom and pan change _Tranform through _ZoomActions.
+        _ZoomActions = New ZoomActions(Box1, _Tranform)
+        _ZoomActions.Fattore_di_zoom = 1.1
+
+    End Sub
 End Class

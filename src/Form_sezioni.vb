@@ -540,9 +540,7 @@ Public Class Form_sezioni
         MY_BITMAP = Hardcopy.CreateBitmap(Box1)
 
         Clipboard.SetImage(MY_BITMAP)
-
-
-        MY_BITMAP.Dispose()
+        ' Not disposed: under Mono the clipboard keeps this bitmap and reads it at each request.
     End Sub
 
 
