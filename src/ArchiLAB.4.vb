@@ -396,7 +396,7 @@ Partial Public Class ArchiLAB
         Next
     End Sub
     Private Sub ToolStripButton16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton16.Click
-        System.Diagnostics.Process.Start(Cartella_dati & "\PiliKeyboard.exe")
+        Avvia_tastiera("\PiliKeyboard.exe")
     End Sub
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
         If ToolStripButton2.Checked Then

@@ -661,16 +661,5 @@ Partial Public Class BARICENTRI
     Private Sub ToolStripButton16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton16.Click
         Avvia_tastiera("\PiliKeyboard.exe")
     End Sub
-    ''' <summary>
-    ''' The on-screen keyboards are Windows programs in the data folder; where one is missing the
-    ''' user is told so.
-    ''' </summary>
-    Private Sub Avvia_tastiera(ByVal programma As String)
-        If File.Exists(Cartella_dati & programma) Then
-            System.Diagnostics.Process.Start(Cartella_dati & programma)
-        Else
-            MsgBox("Tastiera virtuale non trovata: " & Cartella_dati & programma, MsgBoxStyle.Information)
-        End If
-    End Sub
 
 End Class

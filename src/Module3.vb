@@ -26,4 +26,16 @@ Module Module3
             Return bitmap
         End Function
     End Class
+
+    ''' <summary>
+    ''' Starts an on-screen keyboard of the data folder (programma is "\name.exe"); these are
+    ''' Windows programs, and where one is missing the user is told so.
+    ''' </summary>
+    Public Sub Avvia_tastiera(ByVal programma As String)
+        If IO.File.Exists(Cartella_dati & programma) Then
+            System.Diagnostics.Process.Start(Cartella_dati & programma)
+        Else
+            MsgBox("Tastiera virtuale non trovata: " & Cartella_dati & programma, MsgBoxStyle.Information)
+        End If
+    End Sub
 End Module

@@ -319,11 +319,7 @@ Public Class frmTesto
     End Sub
 
     Private Sub ToolStripButton1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
-        If IO.File.Exists(Cartella_dati & "\DaltarexKeyboard.exe") Then
-            System.Diagnostics.Process.Start(Cartella_dati & "\DaltarexKeyboard.exe")
-        Else
-            MsgBox("Tastiera virtuale non trovata: " & Cartella_dati & "\DaltarexKeyboard.exe", MsgBoxStyle.Exclamation, Text)
-        End If
+        Avvia_tastiera("\DaltarexKeyboard.exe")
         ' Gives focus back to the text box after the keyboard program starts.
         box.Focus()
     End Sub
