@@ -378,6 +378,13 @@ Partial Public Class BARICENTRI
         cmbOMO.SelectedIndexChanged, GrigliaCoordinate.CellValueChanged, PoligoniGrid.CellValueChanged
         Box1.Invalidate()
     End Sub
+    Private Sub PoligoniGrid_CellContentClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles PoligoniGrid.CellContentClick
+        ' A ticked hole box counts at once, not only when the cell is left.
+        If TypeOf PoligoniGrid.CurrentCell Is DataGridViewCheckBoxCell Then
+            PoligoniGrid.EndEdit()
+            Box1.Invalidate()
+        End If
+    End Sub
     Private Sub txtPasso_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPasso.TextChanged
         ' Non-numeric or non-positive text leaves the grid step unchanged.
         Try
