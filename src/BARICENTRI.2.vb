@@ -247,8 +247,7 @@ Partial Public Class BARICENTRI
     Public Sub btnZoomTutto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnZoomTutto.Click
         If POLIGONI.Count = 0 OrElse POLIGONI(0).Vertici.Count = 0 Then Exit Sub
         Ingombro()
-        ' Paint draws Y negated, so the drawn box runs from -MaxYs to -MinYs.
-        _Rectangle = New Rectangle(MinXs, -MaxYs, Math.Max(MaxXs - MinXs, 1), Math.Max(MaxYs - MinYs, 1))
+        _Rectangle = ZoomActions.Rettangolo_disegno(MinXs, MinYs, MaxXs, MaxYs)
         _ZoomActions.ZoomAll(_Rectangle)
     End Sub
 

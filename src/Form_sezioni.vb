@@ -258,8 +258,7 @@ Public Class Form_sezioni
     Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
         If GrigliaCoordinate.RowCount = 0 Then Exit Sub
         Call Ingombro_vertici()
-        ' Paint draws Y negated, so the drawn box runs from -MaxYs to -MinYs.
-        _Rectangle = New Rectangle(MinXs, -MaxYs, Math.Max(MaxXs - MinXs, 1), Math.Max(MaxYs - MinYs, 1))
+        _Rectangle = ZoomActions.Rettangolo_disegno(MinXs, MinYs, MaxXs, MaxYs)
         _ZoomActions.ZoomAll(_Rectangle)
     End Sub
 

@@ -38,8 +38,7 @@ Public Class PROFILARIO
     Private Sub ToolStripButton11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton11.Click
         If prf Is Nothing OrElse prf.Vertici.Count = 0 Then Exit Sub
         Ingombro()
-        ' Paint draws Y negated, so the drawn box runs from -MaxYs to -MinYs.
-        _Rectangle = New Rectangle(MinXs, -MaxYs, Math.Max(MaxXs - MinXs, 1), Math.Max(MaxYs - MinYs, 1))
+        _Rectangle = ZoomActions.Rettangolo_disegno(MinXs, MinYs, MaxXs, MaxYs)
         _ZoomActions.ZoomAll(_Rectangle)
     End Sub
     Private Sub Box1_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Box1.MouseMove

@@ -51,8 +51,7 @@ Partial Public Class Wizard
     Private Sub btnAggiorna_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAggiorna.Click
         Call CreaCoordinate()
         Call Ingombro_vertici()
-        ' Ingombro_vertici gives Y upward while Paint draws Y as stored, so the box runs from -MaxYs to -MinYs.
-        _Rectangle = New Rectangle(MinXs, -MaxYs, Math.Max(MaxXs - MinXs, 1), Math.Max(MaxYs - MinYs, 1))
+        _Rectangle = ZoomActions.Rettangolo_disegno(MinXs, MinYs, MaxXs, MaxYs)
         _ZoomActions.ZoomAll(_Rectangle)
         Box1.Refresh()
     End Sub

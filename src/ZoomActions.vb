@@ -190,6 +190,13 @@ Public Class ZoomActions
         End If
         _Action = enm_ZoomAction.StandBy
     End Sub
+    ''' <summary>
+    ''' The box that ZoomAll takes for extents in section coordinates (Y up): the drawings negate
+    ''' Y, so it runs from -MaxY to -MinY, and it is at least 1 unit wide and high.
+    ''' </summary>
+    Public Shared Function Rettangolo_disegno(ByVal MinX As Single, ByVal MinY As Single, ByVal MaxX As Single, ByVal MaxY As Single) As Rectangle
+        Return New Rectangle(MinX, -MaxY, Math.Max(MaxX - MinX, 1), Math.Max(MaxY - MinY, 1))
+    End Function
     Public Sub ZoomAll(ByVal Rectangle As RectangleF)
         Dim WidthRatio As Single
         Dim HeightRatio As Single
