@@ -32,7 +32,7 @@ Partial Public Class BARICENTRI
         nuovo.Color = Color.LightBlue
         nuovo.Foro = False
         ' The BindingSource adds the new polygon to POLIGONI once this handler returns, so the
-        ' grids are rebuilt after that.
+        ' grids are rebuilt after that, and the new polygon is made the current one again.
         e.NewObject = nuovo
         ' Discards any partly drawn outline and leaves drawing mode, so the new polygon starts
         ' empty on the canvas.
@@ -40,7 +40,10 @@ Partial Public Class BARICENTRI
         ToolStripLabel1.Text = POLIGONI.Count + 1
 
         Drawing = False
-        BeginInvoke(New MethodInvoker(AddressOf aggiorna_griglia))
+        BeginInvoke(New MethodInvoker(Sub()
+                                          aggiorna_griglia()
+                                          PoligoniBindingSource.MoveLast()
+                                      End Sub))
         Box1.Invalidate()
         btnPoligono.Checked = False
         LblMsg.Text = ""
@@ -49,6 +52,9 @@ Partial Public Class BARICENTRI
 
     Private Sub aggiorna_griglia()
         Dim column1 As DataGridViewColumn
+        ' On Mono the grid's columns cannot be rebuilt while its current cell sits in them.
+        PoligoniGrid.CurrentCell = Nothing
+        ToolStripLabel1.Text = POLIGONI.Count
         Try
             ' Index 15 is the colour column added by an earlier call; removing it first keeps a
             ' rebind from stacking a second copy. When there is no such column the exception is
@@ -343,10 +349,10 @@ Partial Public Class BARICENTRI
         Box1.Invalidate()
     End Sub
     Private Sub btnRuotaA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRuotaA.Click
-        Call Ruota(CDbl(txtAngolo.Text) * Math.PI / 180)
+        If IsNumeric(txtAngolo.Text) Then Call Ruota(CDbl(txtAngolo.Text) * Math.PI / 180)
     End Sub
     Private Sub btnRuotaO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRuotaO.Click
-        Call Ruota(CDbl(txtAngolo.Text) * -Math.PI / 180)
+        If IsNumeric(txtAngolo.Text) Then Call Ruota(CDbl(txtAngolo.Text) * -Math.PI / 180)
     End Sub
     Private Sub btnRiflettiV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRiflettiV.Click
         Call Rifletti("verticale")

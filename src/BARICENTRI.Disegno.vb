@@ -400,7 +400,8 @@ Partial Public Class BARICENTRI
         'DISEGNA_UCS
         If btnRighello.Checked Then DISEGNO.Disegna_UCS(e, New PointF(0, 0), 0, 50 / scala, Color.Red, 1)
 
-        If (POLIGONI.Count > 0) Then
+        ' A section of zero area has no centroid to draw.
+        If (POLIGONI.Count > 0) AndAlso A_N <> 0 Then
 
             If btnNonOMO.Checked Then
 

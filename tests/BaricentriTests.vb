@@ -142,13 +142,7 @@ Public Class BaricentriTests
     End Sub
 
     <Fact>
-    Public Sub Aggiungi_dal_navigatore_e_cancella_il_poligono_cliccato()
-        form.BindingNavigatorAddNewItem.PerformClick()
-        Application.DoEvents()
-        Assert.Equal(1, POLIGONI.Count)
-        Assert.Equal(210000, POLIGONI(0).ModuloElastico)
-        Assert.Equal(1, POLIGONI(0).Vertici.Count)
-        POLIGONI.Clear()
+    Public Sub Cancella_il_poligono_cliccato()
         POLIGONI.Add(Rettangolo(0, 0, 30, 50))
         POLIGONI.Add(Rettangolo(100, 0, 30, 50))
         Ridisegna()
@@ -156,6 +150,29 @@ Public Class BaricentriTests
         Mouse("OnMouseClick", Pixel(100, 25))
         Assert.Equal(1, POLIGONI.Count)
         Assert.Equal(0, POLIGONI(0).Vertici(0).X)
+    End Sub
+
+    <Fact>
+    Public Sub Aggiungi_nuovo_su_sezione_vuota_e_dopo_il_colore_va_avanti()
+        Dim errori As New List(Of Exception)
+        Dim gestore As Threading.ThreadExceptionEventHandler = Sub(s, e) errori.Add(e.Exception)
+        AddHandler Application.ThreadException, gestore
+        Try
+            form.BindingNavigatorAddNewItem.PerformClick()
+            Application.DoEvents()
+            form.Box1.Refresh()
+            form.PoligoniGrid.CurrentCell = form.PoligoniGrid(15, 0)
+            form.BindingNavigatorAddNewItem.PerformClick()
+            Application.DoEvents()
+            form.Refresh()
+        Finally
+            RemoveHandler Application.ThreadException, gestore
+        End Try
+        Assert.Empty(errori)
+        Assert.Equal(2, POLIGONI.Count)
+        Assert.Equal(210000, POLIGONI(0).ModuloElastico)
+        Assert.Equal(1, POLIGONI(0).Vertici.Count)
+        Assert.Same(POLIGONI(1), form.PoligoniBindingSource.Current)
     End Sub
 
     <Fact>
