@@ -412,7 +412,7 @@ Public Class FormTesto : Inherits Primitive
         MyBase.New()
     End Sub
     Public Overrides Sub Draw(ByVal g As Graphics)
-        Dim new_Font As New Font(NomeFont, SizeFont, StileFont)
+        Dim new_Font As New Font(NomeFont, SizeFont, StileFont, GraphicsUnit.Pixel)
         Dim b As New SolidBrush(Me.Color)
         g.DrawString(testo, new_Font, b, Me.Location.X, Me.Location.Y)
         b.Dispose()
