@@ -111,6 +111,7 @@ Public Class frmTesto
                 ' The box shows the text in the regular style; the stored style is not shown here.
                 box.Font = New Font(fo, FontStyle.Regular)
                 box.Text = _topPrimitive.testo
+                cbgrandezza.Text = _topPrimitive.SizeFont
             Catch ex As Exception
 
             End Try
