@@ -15,4 +15,22 @@ Public Class FormLIM
             prim.Draw(e.Graphics)
         Next
     End Sub
+
+    ' Box1 draws with no view transform, so the clicked pixel is the drawing point.
+    Private Sub Box1_MouseClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Box1.MouseClick
+        If btnTesto.Checked Then
+            Puntotesto = e.Location
+            frmTesto.ShowDialog(Me)
+            Return
+        End If
+        For Each prim As Primitive In _primitives
+            If prim.HitTest(e.Location) Then
+                _topPrimitive = prim
+                ' frmTesto's OK moves the edited text to Puntotesto, so it stays where it is.
+                Puntotesto = prim.Location
+                frmTesto.ShowDialog(Me)
+                Return
+            End If
+        Next
+    End Sub
 End Class

@@ -1,39 +1,67 @@
+Imports System.Reflection
 Imports CALNEVEX
 
 Public Class TestoTests
 
+    ''' <summary>
+    ''' Clicks Box1 at the point; a timer inside frmTesto's modal loop notes the text and size it
+    ''' shows, writes the given text (and size, if any) and presses OK.
+    ''' </summary>
+    Private Shared Sub Clic(lim As FormLIM, punto As Point, visti As List(Of String), testo As String, Optional grandezza As String = Nothing)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim dlg As frmTesto = CALNEVEX.My.MyProject.Forms.frmTesto
+                               If Not dlg.Visible Then Return
+                               t.Stop()
+                               visti.Add(dlg.box.Text & "|" & dlg.cbgrandezza.Text)
+                               dlg.box.Text = testo
+                               If grandezza IsNot Nothing Then dlg.cbgrandezza.Text = grandezza
+                               dlg.btnOk.PerformClick()
+                           End Sub
+        t.Start()
+        GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance) _
+            .Invoke(lim.Box1, {New MouseEventArgs(MouseButtons.Left, 1, punto.X, punto.Y, 0)})
+        t.Dispose()
+    End Sub
+
     <Fact>
-    Public Sub Testo_confermato_va_nel_disegno_di_FormLIM()
+    Public Sub Testo_piazzato_e_modificato_coi_clic_su_FormLIM()
         Dim lim As FormLIM = CALNEVEX.My.MyProject.Forms.FormLIM
-        Dim testo As New frmTesto
+        Dim visti As New List(Of String)
         Try
             lim.Show()
-            Assert.Equal(1, DICHIARAZIONE_VARIABILI.LAYERS.Count)
             lim.btnTesto.PerformClick()
-            Assert.True(lim.btnTesto.Checked)
+            Clic(lim, New Point(20, 20), visti, "Prima scritta", "14")
+            lim.btnTesto.PerformClick()
+            Clic(lim, New Point(20, 100), visti, "Seconda", "28")
+            Assert.Equal(2, lim._primitives.Count)
+            Assert.Equal({New Point(20, 20), New Point(20, 100)}, {lim._primitives(0).Location, lim._primitives(1).Location})
 
-            testo.Show()
-            testo.box.Text = "Prova di testo"
-            testo.btnOk.PerformClick()
-
-            Assert.Equal(1, lim._primitives.Count)
-            Dim prim = Assert.IsType(Of FormTesto)(lim._primitives(0))
-            Assert.Equal("Prova di testo", prim.testo)
-            Assert.Equal("TESTO", prim.Tipo)
-            Assert.False(lim.btnTesto.Checked)
-
-            Dim scuri As Integer = 0
             Using bmp As New Bitmap(lim.Box1.Width, lim.Box1.Height)
                 lim.Box1.DrawToBitmap(bmp, New Rectangle(0, 0, bmp.Width, bmp.Height))
-                For x = 0 To 200
-                    For y = 0 To 40
-                        If bmp.GetPixel(x, y).GetBrightness() < 0.5 Then scuri += 1
+                For Each prim As Primitive In lim._primitives
+                    Dim destra As Integer = 0
+                    For x = prim.Location.X To bmp.Width - 1
+                        For y = prim.Location.Y To prim.Location.Y + 40
+                            If bmp.GetPixel(x, y).GetBrightness() < 0.5 Then destra = x
+                        Next
                     Next
+                    Dim larga As Single = TextRenderer.MeasureText(prim.testo, New Font(prim.NomeFont, prim.SizeFont, GraphicsUnit.Pixel)).Width
+                    Assert.InRange(destra - prim.Location.X, larga * 0.7, larga)
                 Next
             End Using
-            Assert.True(scuri > 20, "Box1 non disegna il testo: " & scuri & " pixel scuri")
+
+            For Each prim As Primitive In {lim._primitives(1), lim._primitives(0)}
+                Dim dove As Point = prim.Location
+                Dim grandezza As Single = prim.SizeFont
+                Clic(lim, dove + New Size(5, 5), visti, prim.testo & " bis")
+                Assert.Equal(grandezza, prim.SizeFont)
+                Assert.Equal(dove, prim.Location)
+            Next
+            Clic(lim, New Point(400, 300), visti, "niente")
+            Assert.Equal({"|14", "Prima scritta|14", "Seconda|28", "Prima scritta|14"}, visti)
+            Assert.Equal("Seconda bis", lim._primitives(1).testo)
         Finally
-            testo.Dispose()
             lim.Close()
             DICHIARAZIONE_VARIABILI.LAYERS.Clear()
         End Try
