@@ -4,6 +4,20 @@ Imports System.IO
 Partial Public Class ArchiLAB
     Inherits Form
 
+    Private Sub Box1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Box1.Paint
+        e.Graphics.Transform = _Tranform
+        If AntialiasToolStripMenuItem.Checked Then e.Graphics.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
+        ' Drawing a room computes its Area and Posizione.
+        For Each vano As PoliVANO In SCHEMA
+            vano.Draw(e.Graphics, btnIngombro.Checked)
+        Next
+        For Each arredo As PoliARREDO In ARREDAMENTO
+            arredo.Draw(e.Graphics, btnIngombro.Checked)
+        Next
+        lblAmbienti.Text = SCHEMA.Count
+        If curvePoints.Count > 1 Then e.Graphics.DrawPolygon(Pens.Gray, curvePoints.Select(Function(p) New PointF(p.X, -p.Y)).ToArray)
+    End Sub
+
     Private Sub Box1_Click(sender As Object, e As MouseEventArgs) Handles Box1.MouseClick
         ' Focus lets Escape reach Box1_KeyDown.
         Box1.Focus()
