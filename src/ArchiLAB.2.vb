@@ -18,6 +18,29 @@ Partial Public Class ArchiLAB
         If curvePoints.Count > 1 Then e.Graphics.DrawPolygon(Pens.Gray, curvePoints.Select(Function(p) New PointF(p.X, -p.Y)).ToArray)
     End Sub
 
+    Private Sub Box1_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Box1.MouseDown
+        _curPos = e.Location
+        Drawing = btnPoligono.Checked
+    End Sub
+
+    ''' <summary>
+    ''' A double-click in polygon mode makes a room of the outline drawn so far.
+    ''' </summary>
+    Private Sub Box1_MouseDoubleClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Box1.MouseDoubleClick
+        If btnPoligono.Checked Then
+            Dim vano As New PoliVANO With {.Nome = "Ambiente " & SCHEMA.Count + 1, .Colore = Color.Black, .Spessore = 10, .Tipolinea = "Solid"}
+            For Each P As PointF In curvePoints
+                vano.Vertici.Add(New Vertice(vano.Vertici.Count + 1, P.X, P.Y))
+            Next
+            SCHEMA.Add(vano)
+            curvePoints.Clear()
+            Drawing = False
+            btnPoligono.Checked = False
+            LblMsg.Text = ""
+            Box1.Invalidate()
+        End If
+    End Sub
+
     Private Sub Box1_Click(sender As Object, e As MouseEventArgs) Handles Box1.MouseClick
         ' Focus lets Escape reach Box1_KeyDown.
         Box1.Focus()
