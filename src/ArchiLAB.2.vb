@@ -16,6 +16,11 @@ Partial Public Class ArchiLAB
         Next
         lblAmbienti.Text = SCHEMA.Count
         If curvePoints.Count > 1 Then e.Graphics.DrawPolygon(Pens.Gray, curvePoints.Select(Function(p) New PointF(p.X, -p.Y)).ToArray)
+        ' The wall under the pointer gives mascheraPorte and mascheraFinistre their side, angle and distance.
+        If (btnPorte.Checked Or btnFinestre.Checked) And _topVano IsNot Nothing Then
+            Dim piede As PointF
+            _topVano.Draw_point(_Tranform.Elements(0), _Tranform.Elements(3), _Tranform.Elements(4), _Tranform.Elements(5), mouseCurrentPoisiton, e.Graphics, piede, angolo_lato, spessore_lato, vertice_collegato1, vertice_collegato2, distanza_infisso)
+        End If
     End Sub
 
     Private Sub Box1_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Box1.MouseDown
@@ -271,6 +276,7 @@ Partial Public Class ArchiLAB
     End Sub
 
     Private Sub Slezione_automatica(sender As Object, e As MouseEventArgs) Handles Box1.MouseMove
+        mouseCurrentPoisiton = e.Location
 
         ' Hover highlighting runs only outside outline drawing and panning, and not while
         ' _dragging is set.
