@@ -15,6 +15,9 @@ Partial Public Class ArchiLAB
             arredo.Draw(e.Graphics, btnIngombro.Checked)
         Next
         lblAmbienti.Text = SCHEMA.Count
+        ' Zoom all fits the rooms' extents.
+        Dim vertici = SCHEMA.SelectMany(Function(vano) vano.Vertici)
+        If vertici.Any Then _Rectangle = ZoomActions.Rettangolo_disegno(vertici.Min(Function(v) v.X), vertici.Min(Function(v) v.Y), vertici.Max(Function(v) v.X), vertici.Max(Function(v) v.Y))
         If curvePoints.Count > 1 Then e.Graphics.DrawPolygon(Pens.Gray, curvePoints.Select(Function(p) New PointF(p.X, -p.Y)).ToArray)
         ' The wall under the pointer gives mascheraPorte and mascheraFinistre their side, angle and distance.
         If (btnPorte.Checked Or btnFinestre.Checked) And _topVano IsNot Nothing Then

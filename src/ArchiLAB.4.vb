@@ -362,6 +362,18 @@ Partial Public Class ArchiLAB
     Private Sub AntialiasToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AntialiasToolStripMenuItem.Click
         Me.Box1.Invalidate()
     End Sub
+    Private Sub btnZoomTutto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnZoomTutto.Click
+        _ZoomActions.ZoomAll(_Rectangle)
+    End Sub
+    Private Sub ToolStripButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton9.Click
+        _ZoomActions.ZoomPlus()
+    End Sub
+    Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton6.Click
+        _ZoomActions.ZoomLess()
+    End Sub
+    Private Sub ToolStripButton10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton10.Click
+        _ZoomActions.ZoomWindow()
+    End Sub
     Private Sub btnPan_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPan.Click
         If btnPan.Checked Then
             _ZoomActions.Pan()

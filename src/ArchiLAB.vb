@@ -203,6 +203,8 @@ Partial Public Class ArchiLAB
         ' As in the other drawing windows, zoom and pan change _Tranform through _ZoomActions.
         _ZoomActions = New ZoomActions(Box1, _Tranform)
         _ZoomActions.Fattore_di_zoom = 1.1
+        ' Until rooms are drawn, zoom all shows a 10 m square.
+        _Rectangle = ZoomActions.Rettangolo_disegno(0, 0, 1000, 1000)
 
     End Sub
 End Class
