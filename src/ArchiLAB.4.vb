@@ -447,4 +447,16 @@ Partial Public Class ArchiLAB
             SALVATAGGIO_SCHEMI(NomeFile)
         End If
     End Sub
+    Private Sub btnApri_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApri.Click
+        Dim dialogOpen As New OpenFileDialog
+        dialogOpen.InitialDirectory = Cartella_dati
+        dialogOpen.Filter = "DataSet (*.xml)|*.xml|Tutti i file (*.*)|*.*"
+        ' The layout read replaces the one on screen.
+        If dialogOpen.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+            SCHEMA.Clear()
+            ARREDAMENTO.Clear()
+            LETTURA_SCHEMI(dialogOpen.FileName)
+            Box1.Invalidate()
+        End If
+    End Sub
 End Class
