@@ -322,6 +322,12 @@ Partial Public Class ArchiLAB
         Next
     End Sub
 
+    Private Sub ArchiLAB_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ProprietàVani.Show(Me)
+        ' The angle the rotate buttons read, as BARICENTRI sets it.
+        txtAngolo.Text = 90
+        Crea_sommario_AMBIENTI()
+    End Sub
     Private Sub ArchiLAB_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         SCHEMA.Clear()
         ARREDAMENTO.Clear()
