@@ -2,43 +2,87 @@ Imports System.IO
 Imports System.Reflection
 Imports CALNEVEX
 
+''' <summary>
+''' ArchiLAB opened as the program opens it (its default instance), with Cartella_dati in a temporary
+''' folder holding ARCHILAB\AMBIENTI; rooms are drawn with the mouse handlers of Box1.
+''' </summary>
 Public Class ArchiLABTests
+    Implements IDisposable
 
-    ''' <summary>Cartella_dati in una cartella temporanea con ARCHILAB\AMBIENTI.</summary>
-    Private Shared Function Cartella_temporanea() As String
-        Dim cartella As String = Path.Combine(Path.GetTempPath(), "archilab_" & Guid.NewGuid().ToString("N"))
+    Private ReadOnly vecchia As String = DICHIARAZIONE_VARIABILI.Cartella_dati
+    Private ReadOnly vecchia_cartella_di_lavoro As String = Environment.CurrentDirectory
+    Private ReadOnly cartella As String = Path.Combine(Path.GetTempPath(), "archilab_" & Guid.NewGuid().ToString("N"))
+    ' Files chosen in a file dialog stay in the temporary folder itself, which Mono's dialog remembers.
+    Private ReadOnly schema As String = cartella & ".xml"
+    Private ReadOnly dxf As String = cartella & ".dxf"
+    Private frm As ArchiLAB
+
+    Public Sub New()
         Directory.CreateDirectory(Path.Combine(cartella, "ARCHILAB", "AMBIENTI"))
         DICHIARAZIONE_VARIABILI.Cartella_dati = cartella
-        Return cartella
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If frm IsNot Nothing AndAlso Not frm.IsDisposed Then frm.Close()
+        DICHIARAZIONE_VARIABILI.Cartella_dati = vecchia
+        Environment.CurrentDirectory = vecchia_cartella_di_lavoro
+        Directory.Delete(cartella, True)
+        File.Delete(schema)
+        File.Delete(dxf)
+    End Sub
+
+    ''' <summary>Shows the window, then sets the view to one pixel per cm, world Y = 500 - pixel Y.</summary>
+    Private Sub Apri()
+        frm = CALNEVEX.My.MyProject.Forms.ArchiLAB
+        frm.Show()
+        Application.DoEvents()
+        Vista().Reset()
+        Vista().Translate(0, 500)
+    End Sub
+
+    Private Function Vista() As Drawing2D.Matrix
+        Return CType(GetType(ArchiLAB).GetField("_Tranform", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), Drawing2D.Matrix)
     End Function
 
-    Private Shared Function Stanza(ByVal nome As String, ByVal lato As Single) As PoliVANO
-        Dim vano As New PoliVANO
-        vano.Nome = nome
-        vano.Colore = Color.Blue
-        vano.Spessore = 1
-        vano.Tipolinea = "Solid"
-        vano.Vertici.Add(New Vertice(1, 0, 0))
-        vano.Vertici.Add(New Vertice(2, lato, 0))
-        vano.Vertici.Add(New Vertice(3, lato, lato))
-        vano.Vertici.Add(New Vertice(4, 0, lato))
-        Return vano
-    End Function
+    Private Sub Mouse(evento As String, x As Single, y As Single, Optional clicks As Integer = 1)
+        Dim p = {New PointF(x, -y)}
+        Vista().TransformPoints(p)
+        GetType(Control).GetMethod(evento, BindingFlags.NonPublic Or BindingFlags.Instance) _
+            .Invoke(frm.Box1, {New MouseEventArgs(MouseButtons.Left, clicks, CInt(p(0).X), CInt(p(0).Y), 0)})
+    End Sub
+
+    ''' <summary>A b x h room (cm) with its corner at x, y: one click per corner, a double-click to close.</summary>
+    Private Sub Ambiente(x As Single, y As Single, b As Single, h As Single)
+        frm.btnPoligono.PerformClick()
+        For Each v In {New PointF(x, y), New PointF(x + b, y), New PointF(x + b, y + h), New PointF(x, y + h)}
+            Mouse("OnMouseDown", v.X, v.Y)
+            Mouse("OnMouseClick", v.X, v.Y)
+        Next
+        Mouse("OnMouseDoubleClick", x, y + h, 2)
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Clicks the wall point x, y after moving the pointer there.</summary>
+    Private Sub Clic(x As Single, y As Single)
+        Mouse("OnMouseMove", x, y)
+        Mouse("OnMouseDown", x, y)
+        Mouse("OnMouseClick", x, y)
+    End Sub
 
     ''' <summary>
-    ''' Answers the SaveFileDialog opened by the form with the given file name, from a timer tick
-    ''' inside the dialog's modal loop.
+    ''' Answers the file dialog opened by the form with the given file name, from a timer tick
+    ''' inside the dialog's modal loop; the file's folder is set too, as the folder Mono remembers may be gone.
     ''' </summary>
     Private Shared Function Rispondi_al_dialogo(ByVal nomeFile As String) As Timer
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms
                                    Dim campo = f.GetType().GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic)
-                                   If campo Is Nothing OrElse Not TypeOf campo.GetValue(f) Is SaveFileDialog Then Continue For
+                                   If campo Is Nothing OrElse Not TypeOf campo.GetValue(f) Is FileDialog Then Continue For
                                    Dim dlg As Object = campo.GetValue(f)
                                    t.Stop()
                                    Dim tipo As Type = GetType(FileDialog)
-                                   CType(tipo.GetField("fileNameComboBox", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dlg), ComboBox).Text = nomeFile
+                                   tipo.GetMethod("SetFileAndDirectory", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(dlg, {nomeFile})
                                    CType(tipo.GetField("openSaveButton", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dlg), Button).PerformClick()
                                    Exit For
                                Next
@@ -49,42 +93,35 @@ Public Class ArchiLABTests
 
     <Fact>
     Public Sub Salva_ambiente_lo_elenca_nel_sommario_e_DXF_scrive_lo_schema()
-        Dim vecchia As String = DICHIARAZIONE_VARIABILI.Cartella_dati
-        Dim cartella As String = Cartella_temporanea()
-        Dim frm As ArchiLAB = CALNEVEX.My.MyProject.Forms.ArchiLAB
-        Try
-            frm.Show()
-            Application.DoEvents()
-            Assert.True(frm.Visible)
+        Apri()
+        Ambiente(0, 100, 300, 300)
+        frm.btnSalvaAmbiente.PerformClick()
+        Assert.True(File.Exists(Path.Combine(cartella, "ARCHILAB", "AMBIENTI", "Ambiente 1.xml")))
+        Assert.Contains("Ambiente 1", frm.Sommario_AMBIENTI.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
 
-            frm.SCHEMA.Add(Stanza("Cucina", 300))
-            frm.btnSalvaAmbiente.PerformClick()
-            Assert.True(File.Exists(Path.Combine(cartella, "ARCHILAB", "AMBIENTI", "Cucina.xml")))
-            Assert.Contains("Cucina", frm.Sommario_AMBIENTI.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
+        Dim t As Timer = Rispondi_al_dialogo(dxf)
+        frm.BTNdxfOUT.PerformClick()
+        t.Dispose()
+        Dim righe As String() = File.ReadAllLines(dxf).Select(Function(r) r.Trim()).ToArray()
+        Assert.Equal(1, righe.Count(Function(r) r = "POLYLINE"))
+        Assert.Equal(5, righe.Count(Function(r) r = "VERTEX"))
+        Assert.Equal(1, righe.Count(Function(r) r = "SEQEND"))
+        Assert.Equal("EOF", righe.Last(Function(r) r <> ""))
+    End Sub
 
-            Dim dxf As String = Path.Combine(cartella, "schema.dxf")
-            Dim t As Timer = Rispondi_al_dialogo(dxf)
-            frm.BTNdxfOUT.PerformClick()
-            t.Dispose()
-            Dim righe As String() = File.ReadAllLines(dxf).Select(Function(r) r.Trim()).ToArray()
-            Assert.Equal(1, righe.Count(Function(r) r = "POLYLINE"))
-            Assert.Equal(5, righe.Count(Function(r) r = "VERTEX"))
-            Assert.Equal(1, righe.Count(Function(r) r = "SEQEND"))
-            Assert.Equal("EOF", righe.Last(Function(r) r <> ""))
-        Finally
-            frm.Close()
-            DICHIARAZIONE_VARIABILI.Cartella_dati = vecchia
-            Directory.Delete(cartella, True)
-        End Try
+    <Fact>
+    Public Sub All_apertura_mostra_le_proprietà_e_gli_ambienti_in_archivio()
+        File.WriteAllText(Path.Combine(cartella, "ARCHILAB", "AMBIENTI", "Salotto.xml"), "<INPUT />")
+        Apri()
+        Assert.True(CALNEVEX.My.MyProject.Forms.ProprietàVani.Visible)
+        Assert.Contains("Salotto", frm.Sommario_AMBIENTI.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
     End Sub
 
     <Fact>
     Public Sub Esci_chiude_la_finestra_senza_anteprima_di_arredo()
         ' btnEsci carries ToolStripButton3_Click; FormClosed once threw with no furniture preview.
-        Dim frm As ArchiLAB = CALNEVEX.My.MyProject.Forms.ArchiLAB
-        frm.Show()
-        Application.DoEvents()
-        frm.SCHEMA.Add(Stanza("Bagno", 200))
+        Apri()
+        Ambiente(0, 100, 200, 200)
         frm.btnEsci.PerformClick()
         Assert.True(frm.IsDisposed)
         Assert.Empty(frm.SCHEMA)
@@ -92,49 +129,108 @@ Public Class ArchiLABTests
 
     <Fact>
     Public Sub Nuovo_ambiente_e_porte_finestre_si_escludono()
-        Dim frm As ArchiLAB = CALNEVEX.My.MyProject.Forms.ArchiLAB
-        Try
-            frm.Show()
-            frm.btnPoligono.PerformClick()
-            Assert.Equal("Doppio click per creare l'ambiente.", frm.LblMsg.Text)
-            frm.btnPorte.PerformClick()
-            frm.btnFinestre.PerformClick()
-            Assert.True(frm.btnFinestre.Checked)
-            Assert.False(frm.btnPorte.Checked)
-        Finally
-            frm.Close()
-        End Try
+        Apri()
+        frm.btnPoligono.PerformClick()
+        Assert.Equal("Doppio click per creare l'ambiente.", frm.LblMsg.Text)
+        frm.btnPorte.PerformClick()
+        frm.btnFinestre.PerformClick()
+        Assert.True(frm.btnFinestre.Checked)
+        Assert.False(frm.btnPorte.Checked)
     End Sub
 
     <Fact>
     Public Sub Mouse_ed_Esc_sul_disegno_vuoto_non_danno_errori()
-        Dim frm As ArchiLAB = CALNEVEX.My.MyProject.Forms.ArchiLAB
-        Try
-            frm.Show()
-            Dim tipo As Type = GetType(Control)
-            tipo.GetMethod("OnMouseMove", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm.Box1, {New MouseEventArgs(MouseButtons.None, 0, 50, 50, 0)})
-            tipo.GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm.Box1, {New KeyEventArgs(Keys.Escape)})
-            Assert.Null(DICHIARAZIONE_VARIABILI._topVano)
-        Finally
-            frm.Close()
-        End Try
+        Apri()
+        Dim tipo As Type = GetType(Control)
+        tipo.GetMethod("OnMouseMove", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm.Box1, {New MouseEventArgs(MouseButtons.None, 0, 50, 50, 0)})
+        tipo.GetMethod("OnKeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm.Box1, {New KeyEventArgs(Keys.Escape)})
+        Assert.Null(DICHIARAZIONE_VARIABILI._topVano)
     End Sub
 
     <Fact>
-    Public Sub Sommario_schede_elenca_infissi_e_arredi_del_vano()
-        Dim frm As ArchiLAB = CALNEVEX.My.MyProject.Forms.ArchiLAB
-        Try
-            frm.Show()
-            Dim vano As PoliVANO = Stanza("Studio", 400)
-            vano.Infissi.Add(New Infisso With {.Nome = "Finestra 1.2x1.4"})
-            vano.Arredi.Add(New PoliARREDO With {.Nome = "Scrivania"})
-            frm.SCHEMA.Add(vano)
-            GetType(ArchiLAB).GetMethod("Crea_sommario_SCHEDE", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, Nothing)
-            Dim nodo As TreeNode = frm.Sommario_schede.Nodes(0)
-            Assert.StartsWith("Studio", nodo.Text)
-            Assert.Equal({"Finestra 1.2x1.4", "Scrivania"}, nodo.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray())
-        Finally
-            frm.Close()
-        End Try
+    Public Sub Due_ambienti_disegnati_col_mouse_nel_sommario_schede()
+        Apri()
+        Ambiente(0, 100, 300, 300)
+        Ambiente(300, 100, 200, 300)
+        frm.SCHEMA(0).Arredi.Add(New PoliARREDO With {.Nome = "Scrivania"})
+        Assert.Equal("2", frm.lblAmbienti.Text)
+        frm.btnSchede.PerformClick()
+        Assert.Equal({"Ambiente 1 - 9 mq", "Ambiente 2 - 6 mq"}, frm.Sommario_schede.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray())
+        Assert.Equal("Scrivania", frm.Sommario_schede.Nodes(0).Nodes(0).Text)
+    End Sub
+
+    <Fact>
+    Public Sub Porta_messa_su_un_muro_disegnata_ed_elencata()
+        Apri()
+        Ambiente(0, 100, 300, 300)
+        frm.btnPorte.PerformClick()
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               t.Stop()
+                               CALNEVEX.My.MyProject.Forms.mascheraPorte.OK_Button.PerformClick()
+                           End Sub
+        t.Start()
+        Clic(150, 100)
+        t.Dispose()
+        Dim porta As Infisso = Assert.Single(frm.SCHEMA(0).Infissi)
+        Assert.Equal(1.5, porta.Posizione, 2)
+        Assert.NotEmpty(porta.Ingombro.Vertici)
+        Assert.False(frm.btnPorte.Checked)
+        frm.btnSchede.PerformClick()
+        Assert.StartsWith("Porta", frm.Sommario_schede.Nodes(0).Nodes(0).Text)
+    End Sub
+
+    <Fact>
+    Public Sub Ruota_di_90_gradi_attorno_al_centro_dell_ambiente()
+        Apri()
+        Ambiente(0, 100, 200, 300)
+        Clic(200, 250)
+        frm.btnRuotaA.PerformClick()
+        Dim v = frm.SCHEMA(0).Vertici
+        Assert.Equal({-50.0, 250.0, 150.0, 350.0}, {v.Min(Function(p) p.X), v.Max(Function(p) p.X), v.Min(Function(p) p.Y), v.Max(Function(p) p.Y)}.Select(Function(d) Math.Round(CDbl(d), 2)))
+    End Sub
+
+    <Fact>
+    Public Sub Apri_riporta_gli_ambienti_salvati()
+        Apri()
+        Ambiente(0, 100, 300, 300)
+        Ambiente(300, 100, 200, 300)
+        Using t As Timer = Rispondi_al_dialogo(schema)
+            frm.btnSalva.PerformClick()
+        End Using
+        Ambiente(0, 500, 100, 100)
+        Using t As Timer = Rispondi_al_dialogo(schema)
+            frm.btnApri.PerformClick()
+        End Using
+        Application.DoEvents()
+        Assert.Equal({"Ambiente 1", "Ambiente 2"}, frm.SCHEMA.Select(Function(v) v.Nome).ToArray())
+        Assert.Equal({9.0F, 6.0F}, frm.SCHEMA.Select(Function(v) v.Area).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub Zoom_tutto_inquadra_gli_ambienti()
+        Apri()
+        ' On an empty drawing zoom all shows a 10 m square, where a room can be drawn.
+        frm.btnZoomTutto.PerformClick()
+        Ambiente(0, 100, 300, 300)
+        frm.btnZoomTutto.PerformClick()
+        Dim p = frm.SCHEMA(0).Vertici.Select(Function(v) New PointF(v.X, -v.Y)).ToArray()
+        Vista().TransformPoints(p)
+        Assert.All(p, Sub(q) Assert.True(frm.Box1.ClientRectangle.Contains(Point.Round(q))))
+        Assert.InRange(p.Max(Function(q) q.X) - p.Min(Function(q) q.X), 0.8 * Math.Min(frm.Box1.Width, frm.Box1.Height), frm.Box1.Width)
+    End Sub
+
+    <Fact>
+    Public Sub Cancella_toglie_l_ambiente_cliccato()
+        Dim d As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        Do Until File.Exists(Path.Combine(d.FullName, "data", "quadrato1.cur"))
+            d = d.Parent
+        Loop
+        DICHIARAZIONE_VARIABILI.Cursore_quadrato = Path.Combine(d.FullName, "data", "quadrato1.cur")
+        Apri()
+        Ambiente(0, 100, 300, 300)
+        frm.btnCancella.PerformClick()
+        Clic(150, 100)
+        Assert.Empty(frm.SCHEMA)
     End Sub
 End Class
