@@ -37,7 +37,7 @@ Partial Public Class BARICENTRI
         ' Discards any partly drawn outline and leaves drawing mode, so the new polygon starts
         ' empty on the canvas.
         curvePoints.Clear()
-        ToolStripLabel1.Text = POLIGONI.Count + 1
+        ToolStripLabel1.Text = POLIGONI.Count
 
         Drawing = False
         BeginInvoke(New MethodInvoker(Sub()

@@ -614,7 +614,6 @@ Partial Public Class BARICENTRI
         POLIGONI.Clear()
         POLIGONI.AddRange(letti)
         curvePoints.Clear()
-        ToolStripLabel1.Text = POLIGONI.Count
         aggiorna_griglia()
         btnZoomTutto_Click(Me, EventArgs.Empty)
         Box1.Invalidate()
