@@ -211,7 +211,7 @@ Partial Public Class BARICENTRI
         aggiorna_griglia()
 
         ' Until there are polygons to fit, the view shows about a metre around the origin.
-        _Rectangle = New Rectangle(-10, -110, 120, 120)
+        _Rectangle = ZoomActions.Rettangolo_disegno(-10, -10, 110, 110)
         _ZoomActions.ZoomAll(_Rectangle)
         LblMsg.Text = ""
 

@@ -80,7 +80,7 @@ Partial Public Class BARICENTRI
             For i As Integer = 0 To poligono.Vertici.Count - 1
                 Dim x As Single = poligono.Vertici(i).X * _Tranform.Elements(0) + _Tranform.Elements(4)
                 Dim y As Single = -poligono.Vertici(i).Y * _Tranform.Elements(3) + _Tranform.Elements(5)
-                If Math.Abs(x - e.X) <= 5 And Math.Abs(y - e.Y) <= 5 Then
+                If PointNearPoint(x, y, e.X, e.Y, 5) Then
                     _topDominio = poligono
                     n_vertice = i
                     _dragging = True
@@ -126,7 +126,6 @@ Partial Public Class BARICENTRI
     End Function
 
     Private Sub Stampa_risultati()
-
         Dim fontPrint As New Font("Century Gothic", 8, FontStyle.Regular)
         ' The report is always written to the same file in Cartella_dati, and each run overwrites
         ' it.

@@ -196,7 +196,6 @@ Partial Public Class BARICENTRI
 
         InitializeComponent()
         _Tranform = New Matrix
-        _Tranform2 = New Matrix
         ' Paint reads _Tranform, so zoom state reaches the drawing only through this matrix
         ' instance.
         _ZoomActions = New ZoomActions(Box1, _Tranform)
@@ -205,4 +204,3 @@ Partial Public Class BARICENTRI
 
     End Sub
 End Class
-

@@ -615,7 +615,7 @@ Imports System.Drawing.Imaging
         winX = CSng(x)
         winY = CSng(y)
         Dim zBuffer(0) As Single
-        Gl.glReadPixels(CInt(winX), CInt(winY), 1, 1, Gl.GL_DEPTH_COMPONENT, Gl.GL_FLOAT, zBuffer)
+        Gl.glReadPixels(x, y, 1, 1, Gl.GL_DEPTH_COMPONENT, Gl.GL_FLOAT, zBuffer)
         winZ = zBuffer(0)
 
         Esito = Glu.gluUnProject(winX, winY, winZ, mvmatrix, projmatrix, Viewport, objX, objY, objZ)
@@ -2387,7 +2387,8 @@ Imports System.Drawing.Imaging
 
     <CLSCompliant(False)> _
     Public Shared Sub FillMemory(ByRef Destination As Tao.Platform.Windows.Gdi.PIXELFORMATDESCRIPTOR, ByVal Length As Integer, ByVal Fill As Byte)
-        Destination = New Tao.Platform.Windows.Gdi.PIXELFORMATDESCRIPTOR ' managed: kernel32's RtlFillMemory is Windows-only; every caller fills with 0
+        ' Managed, as kernel32's RtlFillMemory is Windows-only; every caller fills with 0.
+        Destination = New Tao.Platform.Windows.Gdi.PIXELFORMATDESCRIPTOR
     End Sub
 
     ' 

@@ -268,7 +268,8 @@ Public Class Form_sezioni
 
 
     Private Sub SezioniBindingSource_ListChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ListChangedEventArgs) Handles SezioniBindingSource.ListChanged
-        ' As AddNew does in .NET (Mono's does not), the section just added becomes the current one.
+        ' Any section added (AddNew, the Wizard, DXF IN) becomes the current one; Mono's AddNew does
+        ' not do this itself.
         If e.ListChangedType = System.ComponentModel.ListChangedType.ItemAdded Then SezioniBindingSource.Position = e.NewIndex
     End Sub
 
@@ -400,7 +401,7 @@ Public Class Form_sezioni
     ''' Opens the default sections archive, SEZIONI.xml in Cartella_dati.
     ''' </summary>
     Public Sub Apri_archivio()
-        Call Leggi_archivio(Path.Combine(Cartella_dati, "SEZIONI.xml"))
+        Call Leggi_archivio(Cartella_dati & "\SEZIONI.xml")
     End Sub
 
     ''' <summary>

@@ -5,16 +5,6 @@ Imports System.Drawing.Imaging
 
 
 Module Module3
-    Public Class Win32
-
-        Public Declare Function BitBlt Lib "gdi32" (ByVal hDestDC As Integer, ByVal x As Integer, ByVal y As Integer, ByVal nWidth As Integer, ByVal nHeight As Integer, ByVal hSrcDC As Integer, ByVal xSrc As Integer, ByVal ySrc As Integer, ByVal dwRop As Integer) As Integer
-        Public Declare Function GetWindowDC Lib "user32" (ByVal hwnd As Integer) As Integer
-        Public Declare Function ReleaseDC Lib "user32" (ByVal hwnd As Integer, ByVal hdc As Integer) As Integer
-        Public Const SRCCOPY As Integer = &HCC0020
-
-
-    End Class
-
     ''' <summary>
     ''' Has the control draw itself into a bitmap of its size, so windows covering it are not
     ''' copied. The caller owns the returned Bitmap.

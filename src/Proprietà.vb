@@ -60,10 +60,9 @@ Module Proprietà
         Dim Iyg As Double = Iy - A * xg * xg
         Dim Ixyg As Double = Ixy - A * xg * yg
 
-        ' Same θ as the callers' 0.5·Atan(2Ixyg/(Iyg-Ixg)), in -45°..45°, but through Atan2 so
-        ' Ixg = Iyg gives ±45° when Ixyg <> 0 (0° when Ixyg = 0) instead of a division by zero.
-        Dim s As Double = If(Iyg - Ixg < 0, -1.0, 1.0)
-        Dim teta As Double = 0.5 * Math.Atan2(2 * Ixyg * s, (Iyg - Ixg) * s)
+        ' The callers' 0.5·Atan(2Ixyg/(Iyg-Ixg)), in -45°..45° (±45° when only Ixg = Iyg); when
+        ' every axis is principal (Ixg = Iyg, Ixyg = 0) θ is 0° here, where the callers set 90°.
+        Dim teta As Double = If(Iyg = Ixg AndAlso Ixyg = 0, 0, 0.5 * Math.Atan(2 * Ixyg / (Iyg - Ixg)))
         Dim cs As Double = Math.Cos(teta), sn As Double = Math.Sin(teta)
 
         p(1) = A

@@ -118,32 +118,10 @@ Public Class RtfAnsiTextWriter
         End Set
     End Property
 
-    ''' <summary>
-    ''' Writes text in the current format. \ { } are escaped, a tab becomes \tab, a line feed
-    ''' \line; other control characters are dropped.
-    ''' </summary>
+    ''' <summary>Writes text in the current format, escaped by Testo.</summary>
     Public Sub WriteString(ByVal text As String)
         If String.IsNullOrEmpty(text) Then Return
-        Dim sb As New StringBuilder(text.Length + 8)
-        For Each ch As Char In text
-            Dim code As Integer = AscW(ch) And &HFFFF
-            Select Case True
-                Case ch = "\"c, ch = "{"c, ch = "}"c
-                    sb.Append("\"c).Append(ch)
-                Case code = 9
-                    sb.Append("\tab ")
-                Case code = 10
-                    sb.Append("\line ")
-                Case code < 32
-                    ' vbCr and the other control characters are not written.
-                Case code > 127
-                    ' \uN takes a signed 16-bit N; "?" is the fallback for readers without Unicode.
-                    sb.Append("\u").Append(If(code > 32767, code - 65536, code)).Append("?"c)
-                Case Else
-                    sb.Append(ch)
-            End Select
-        Next
-        Scrivi(sb.ToString())
+        Scrivi(Testo(text))
         _state = RtfWriterState.Character
     End Sub
 
@@ -260,7 +238,8 @@ Public Class RtfAnsiTextWriter
         _state = RtfWriterState.StartGroup
         Dim doc As New StringBuilder
         doc.Append("{\rtf1\ansi\ansicpg1252\deff0\uc1")
-        doc.Append("{\fonttbl{\f0\fnil\fcharset0 ").Append(Testo(_nomeFont)).Append(";}}")
+        ' ";" ends the font's entry, so it is dropped from the name.
+        doc.Append("{\fonttbl{\f0\fnil\fcharset0 ").Append(Testo(_nomeFont.Replace(";", ""))).Append(";}}")
         doc.Append("{\colortbl ;")
         For Each rgb As Integer In _colori
             doc.Append("\red").Append((rgb >> 16) And &HFF)
@@ -328,20 +307,29 @@ Public Class RtfAnsiTextWriter
         Return i + 1
     End Function
 
-    ''' <summary>Escapes a name for the font table; ";" ends the entry, so it is dropped.</summary>
-    Private Shared Function Testo(ByVal s As String) As String
-        Dim sb As New StringBuilder
-        For Each ch As Char In s
+    ''' <summary>
+    ''' \ { } are escaped, a tab becomes \tab, a line feed \line; other control characters are
+    ''' dropped.
+    ''' </summary>
+    Private Shared Function Testo(ByVal text As String) As String
+        Dim sb As New StringBuilder(text.Length + 8)
+        For Each ch As Char In text
             Dim code As Integer = AscW(ch) And &HFFFF
-            If ch = "\"c OrElse ch = "{"c OrElse ch = "}"c Then
-                sb.Append("\"c).Append(ch)
-            ElseIf ch = ";"c Then
-                ' dropped
-            ElseIf code > 127 Then
-                sb.Append("\u").Append(If(code > 32767, code - 65536, code)).Append("?"c)
-            ElseIf code >= 32 Then
-                sb.Append(ch)
-            End If
+            Select Case True
+                Case ch = "\"c, ch = "{"c, ch = "}"c
+                    sb.Append("\"c).Append(ch)
+                Case code = 9
+                    sb.Append("\tab ")
+                Case code = 10
+                    sb.Append("\line ")
+                Case code < 32
+                    ' vbCr and the other control characters are not written.
+                Case code > 127
+                    ' \uN takes a signed 16-bit N; "?" is the fallback for readers without Unicode.
+                    sb.Append("\u").Append(If(code > 32767, code - 65536, code)).Append("?"c)
+                Case Else
+                    sb.Append(ch)
+            End Select
         Next
         Return sb.ToString()
     End Function

@@ -3,46 +3,22 @@
 ''' by column order (N_ro, X, Y), so they stay declared in this order.
 ''' </summary>
 Public Class Vertice
-    Private _N_ro As Integer
-    Private _X As Single
-    Private _Y As Single
-
-    Public Property N_ro() As Integer
-        Get
-            Return _N_ro
-        End Get
-        Set(ByVal value As Integer)
-            _N_ro = value
-        End Set
-    End Property
-    Public Property X() As Single
-        Get
-            Return _X
-        End Get
-        Set(ByVal value As Single)
-            _X = value
-        End Set
-    End Property
-    Public Property Y() As Single
-        Get
-            Return _Y
-        End Get
-        Set(ByVal value As Single)
-            _Y = value
-        End Set
-    End Property
+    Public Property N_ro As Integer
+    Public Property X As Single
+    Public Property Y As Single
 
     Public Sub New()
     End Sub
     Public Sub New(ByVal N_ro As Integer, ByVal X As Single, ByVal Y As Single)
-        _N_ro = N_ro
-        _X = X
-        _Y = Y
+        Me.N_ro = N_ro
+        Me.X = X
+        Me.Y = Y
     End Sub
 End Class
 
 ''' <summary>
-''' The vertices of a polygon or section; the owners handle AddingNew to number a new vertex.
+''' The vertices of a polygon or section. A polygon's owner handles AddingNew to number a new vertex;
+''' a section's are numbered by SEZIONIManager.GetNewVertice.
 ''' </summary>
 Public Class Vertici
     Inherits System.ComponentModel.BindingList(Of Vertice)

@@ -39,7 +39,7 @@ Partial Public Class Wizard
         T1B1.Text = T1_B1 : T1B2.Text = T1_B2 : T1B3.Text = T1_B3 : T1c1.Text = T1_c1 : T1s1.Text = T1_s1 : T1s2.Text = T1_s2 : T1s3.Text = T1_s3 : T1H.Text = T1_H
         T2B1.Text = T2_B1 : T2B2.Text = T2_B2 : T2B3.Text = T2_B3 : T2c1.Text = T2_c1 : T2s1.Text = T2_s1 : T2s2.Text = T2_s2 : T2s3.Text = T2_s3 : T2H.Text = T2_H
 
-        ' SEZ_sel is the tab index plus one; other values (the structure wizard's) mean the first tab.
+        ' SEZ_sel is the tab index plus one; 0 (no shape chosen yet) means the first tab.
         If SEZ_sel < 1 Or SEZ_sel > 6 Then SEZ_sel = 1
         TabControl1.SelectTab(SEZ_sel - 1)
         Call btnAggiorna_Click(Nothing, Nothing)

@@ -47,8 +47,7 @@ Public Class ArchiLABTests
     Private Sub Mouse(evento As String, x As Single, y As Single, Optional clicks As Integer = 1)
         Dim p = {New PointF(x, -y)}
         Vista().TransformPoints(p)
-        GetType(Control).GetMethod(evento, BindingFlags.NonPublic Or BindingFlags.Instance) _
-            .Invoke(frm.Box1, {New MouseEventArgs(MouseButtons.Left, clicks, CInt(p(0).X), CInt(p(0).Y), 0)})
+        Mouse_su(frm.Box1, evento, New Point(CInt(p(0).X), CInt(p(0).Y)), clicks)
     End Sub
 
     ''' <summary>A b x h room (cm) with its corner at x, y: one click per corner, a double-click to close.</summary>
@@ -222,11 +221,7 @@ Public Class ArchiLABTests
 
     <Fact>
     Public Sub Cancella_toglie_l_ambiente_cliccato()
-        Dim d As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-        Do Until File.Exists(Path.Combine(d.FullName, "data", "quadrato1.cur"))
-            d = d.Parent
-        Loop
-        DICHIARAZIONE_VARIABILI.Cursore_quadrato = Path.Combine(d.FullName, "data", "quadrato1.cur")
+        DICHIARAZIONE_VARIABILI.Cursore_quadrato = Path.Combine(Cartella_dati_progetto(), "quadrato1.cur")
         Apri()
         Ambiente(0, 100, 300, 300)
         frm.btnCancella.PerformClick()

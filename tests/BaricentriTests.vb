@@ -47,8 +47,7 @@ Public Class BaricentriTests
     End Sub
 
     Private Sub Mouse(evento As String, pixel As Point, Optional clicks As Integer = 1)
-        GetType(Control).GetMethod(evento, BindingFlags.NonPublic Or BindingFlags.Instance) _
-            .Invoke(form.Box1, {New MouseEventArgs(MouseButtons.Left, clicks, pixel.X, pixel.Y, 0)})
+        Mouse_su(form.Box1, evento, pixel, clicks)
     End Sub
 
     Private Function Pixel(x As Single, y As Single) As Point

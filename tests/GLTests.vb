@@ -1,6 +1,6 @@
 Imports CALNEVEX
 
-''' <summary>CtlGL on this host: its context comes from the GLX stand-in of Tao.Platform.Windows (glx/).</summary>
+''' <summary>CtlGL on this host: its context comes from the GLX stand-in stubs/Tao.Platform.Windows (Glx.vb).</summary>
 Public Class GLTests
 
     <Fact>

@@ -3,17 +3,6 @@ Imports CALNEVEX
 
 Public Class ProfilarioTests
 
-    ''' <summary>
-    ''' The data folder of the repository, which holds the shipped PROFILI catalogue.
-    ''' </summary>
-    Private Shared Function Cartella_dati_progetto() As String
-        Dim d As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-        Do Until Directory.Exists(Path.Combine(d.FullName, "data", "PROFILI"))
-            d = d.Parent
-        Loop
-        Return Path.Combine(d.FullName, "data")
-    End Function
-
     Private Shared Function Nodo(ByVal f As PROFILARIO, ByVal famiglia As String, ByVal nome As String) As TreeNode
         For Each n As TreeNode In f.Sommario.Nodes
             If n.Text = famiglia Then
@@ -78,7 +67,7 @@ Public Class ProfilarioTests
             Application.DoEvents()
             Assert.Equal(1, POLIGONI.Count)
             Assert.Equal(contorno, POLIGONI(0).Vertici.Select(Function(v) New PointF(v.X, v.Y)).ToArray)
-            ' Copies: editing the exported polygon must not move the profile, nor a second export of it.
+            ' Copies: editing the exported polygon must not move the profile.
             Assert.DoesNotContain(POLIGONI(0).Vertici(0), f.prf.Vertici)
             Assert.True(f.IsDisposed)
         Finally

@@ -3,17 +3,9 @@ Imports CALNEVEX
 
 Public Class SezioniTests
 
-    Private Shared Function Cartella() As String
-        Dim d As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-        Do Until File.Exists(Path.Combine(d.FullName, "data", "SEZIONI.xml"))
-            d = d.Parent
-        Loop
-        Return Path.Combine(d.FullName, "data")
-    End Function
-
     ''' <summary>Form_sezioni (default instance, as Wizard and DXF use it) on the shipped archive.</summary>
     Private Shared Function Apri() As Form_sezioni
-        DICHIARAZIONE_VARIABILI.Cartella_dati = Cartella()
+        DICHIARAZIONE_VARIABILI.Cartella_dati = Cartella_dati_progetto()
         Dim f As Form_sezioni = CALNEVEX.My.MyProject.Forms.Form_sezioni
         f.Apri_archivio()
         f.Show()
@@ -215,11 +207,11 @@ Public Class SezioniTests
         Dim f = Apri()
         Dim dir = Environment.CurrentDirectory
         Try
-            Dim prima = Directory.GetFiles(Cartella()).Length
+            Dim prima = Directory.GetFiles(Cartella_dati_progetto()).Length
             Nel_dialogo(Sub() f.btnSave.PerformClick(), AddressOf Annulla)
             Nel_dialogo(Sub() f.btnLoad.PerformClick(), AddressOf Annulla)
             Nel_dialogo(Sub() f.btnDXFin.PerformClick(), AddressOf Annulla)
-            Assert.Equal(prima, Directory.GetFiles(Cartella()).Length)
+            Assert.Equal(prima, Directory.GetFiles(Cartella_dati_progetto()).Length)
             Assert.Equal(2, DICHIARAZIONE_VARIABILI.SezioneList.Count)
             Assert.Equal(2, f.GrigliaSezioni.Rows.Count)
         Finally

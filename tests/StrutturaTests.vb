@@ -7,11 +7,7 @@ Public Class StrutturaTests
     ''' The project's data/ folder (material archives and SEZIONI.xml), set as Cartella_dati.
     ''' </summary>
     Private Shared Sub Usa_cartella_dati()
-        Dim d As String = AppDomain.CurrentDomain.BaseDirectory
-        Do Until File.Exists(Path.Combine(d, "data", "CLS.xml"))
-            d = Path.GetDirectoryName(d.TrimEnd(Path.DirectorySeparatorChar))
-        Loop
-        Cartella_dati = Path.Combine(d, "data")
+        Cartella_dati = Cartella_dati_progetto()
     End Sub
 
     ''' <summary>

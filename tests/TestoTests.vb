@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports CALNEVEX
 
 Public Class TestoTests
@@ -19,8 +18,7 @@ Public Class TestoTests
                                dlg.btnOk.PerformClick()
                            End Sub
         t.Start()
-        GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance) _
-            .Invoke(lim.Box1, {New MouseEventArgs(MouseButtons.Left, 1, punto.X, punto.Y, 0)})
+        Mouse_su(lim.Box1, "OnMouseClick", punto)
         t.Dispose()
     End Sub
 

@@ -12,11 +12,3 @@ Namespace DevComponents.WinUI
         Public Property TooltipText As String
     End Class
 End Namespace
-
-Namespace DevComponents.BubbleBar
-    ''' <summary>
-    ''' Module3 imports this namespace; the stand-in gives it no members beyond this marker.
-    ''' </summary>
-    Public Module BubbleBarNamespace
-    End Module
-End Namespace

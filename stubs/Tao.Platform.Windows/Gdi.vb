@@ -10,8 +10,6 @@ Namespace Tao.Platform.Windows
         Private Sub New()
         End Sub
 
-        Public Const PFD_TYPE_RGBA As Integer = 0
-        Public Const PFD_MAIN_PLANE As Integer = 0
         Public Const PFD_DOUBLEBUFFER As Integer = 1
         Public Const PFD_DRAW_TO_WINDOW As Integer = 4
         Public Const PFD_SUPPORT_OPENGL As Integer = &H20
@@ -25,14 +23,9 @@ Namespace Tao.Platform.Windows
             Public dwLayerMask, dwVisibleMask, dwDamageMask As Integer
         End Structure
 
-        <StructLayout(LayoutKind.Sequential)> Public Structure POINTFLOAT
-            Public X, Y As Single
-        End Structure
-
-        <StructLayout(LayoutKind.Sequential)> Public Structure GLYPHMETRICSFLOAT
-            Public gmfBlackBoxX, gmfBlackBoxY As Single
-            Public gmfptGlyphOrigin As POINTFLOAT
-            Public gmfCellIncX, gmfCellIncY As Single
+        ''' <summary>CtlGL only hands an array of these to wglUseFontOutlinesA and reads none of them.</summary>
+        Public Structure GLYPHMETRICSFLOAT
+            Public gmfCellIncX As Single
         End Structure
 
         ''' <summary>The window's own visual as format number, if it is an RGBA double-buffered GL visual with depth; else 0.</summary>

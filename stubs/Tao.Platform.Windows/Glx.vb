@@ -23,7 +23,7 @@ Namespace Tao.Platform.Windows
         Private Shared xlock As Object
         Private Shared dummy As IntPtr
 
-        ''' <summary>Mono's display connection, or an own one when Mono's cannot be reached.</summary>
+        ''' <summary>Mono's own display connection (Zero when Mono's X11 layer is not running).</summary>
         Friend Shared ReadOnly Property Display As IntPtr
             Get
                 If dpy = IntPtr.Zero Then
@@ -32,7 +32,6 @@ Namespace Tao.Platform.Windows
                     If f IsNot Nothing Then dpy = CType(f.GetValue(Nothing), IntPtr)
                     Dim l = If(t Is Nothing, Nothing, t.GetField("XlibLock", BindingFlags.Static Or BindingFlags.NonPublic))
                     If l IsNot Nothing Then xlock = l.GetValue(Nothing)
-                    If dpy = IntPtr.Zero Then dpy = XOpenDisplay(Nothing)
                     If xlock Is Nothing Then xlock = New Object
                 End If
                 Return dpy
@@ -73,8 +72,6 @@ Namespace Tao.Platform.Windows
         Friend Const LibGL As String = "libGL.so.1"
         Friend Const LibGLU As String = "libGLU.so.1"
 
-        <DllImport(LibX)> Friend Shared Function XOpenDisplay(ByVal name As String) As IntPtr
-        End Function
         <DllImport(LibX)> Friend Shared Function XSync(ByVal d As IntPtr, ByVal discard As Integer) As Integer
         End Function
         <DllImport(LibX)> Friend Shared Function XDefaultRootWindow(ByVal d As IntPtr) As IntPtr

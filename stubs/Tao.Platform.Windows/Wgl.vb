@@ -98,7 +98,7 @@ Namespace Tao.Platform.Windows
         ''' <summary>
         ''' Lists listBase .. listBase+count-1 draw the glyphs of codes first .. first+count-1 in em units (em = 1,
         ''' baseline at y = 0): the face at z = 0 and at z = -extrusion, joined by the sides; each list ends by moving
-        ''' along x by the advance. glyphMetrics, when long enough, gets each glyph's metrics. format is ignored
+        ''' along x by the advance. glyphMetrics, which CtlGL never reads, is left as it is, and format is ignored
         ''' (polygons always).
         ''' </summary>
         Public Shared Function wglUseFontOutlinesA(ByVal deviceContext As IntPtr, ByVal first As Integer, ByVal count As Integer, ByVal listBase As Integer, ByVal deviation As Single, ByVal extrusion As Single, ByVal format As Integer, ByVal glyphMetrics As Gdi.GLYPHMETRICSFLOAT()) As Boolean
@@ -117,7 +117,6 @@ Namespace Tao.Platform.Windows
                 For i = 0 To count - 1
                     Dim ch = ChrW(first + i).ToString(), contours As New List(Of PointF())
                     Dim adv = If(Char.IsControl(ch, 0), 0, g.MeasureString(ch, fe, PointF.Empty, sf).Width / EM)
-                    Dim box As RectangleF
                     If Not Char.IsControl(ch, 0) Then
                         Using gp As New GraphicsPath
                             gp.AddString(ch, f.FontFamily, CInt(st), EM, PointF.Empty, sf)
@@ -132,14 +131,8 @@ Namespace Tao.Platform.Windows
                                         k0 = k
                                     End If
                                 Next
-                                box = gp.GetBounds()
                             End If
                         End Using
-                    End If
-                    If glyphMetrics IsNot Nothing AndAlso i < glyphMetrics.Length Then
-                        glyphMetrics(i).gmfBlackBoxX = box.Width / EM : glyphMetrics(i).gmfBlackBoxY = box.Height / EM
-                        glyphMetrics(i).gmfptGlyphOrigin.X = box.Left / EM : glyphMetrics(i).gmfptGlyphOrigin.Y = (asc - box.Top) / EM
-                        glyphMetrics(i).gmfCellIncX = adv : glyphMetrics(i).gmfCellIncY = 0
                     End If
                     Glx.glNewList(listBase + i, &H1300)   ' GL_COMPILE
                     Dim n = contours.Sum(Function(c) c.Length), buf = Marshal.AllocHGlobal(Math.Max(1, n) * 24)

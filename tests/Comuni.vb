@@ -1,0 +1,22 @@
+Imports System.IO
+Imports System.Reflection
+
+''' <summary>What several test classes share.</summary>
+Module Comuni
+
+    ''' <summary>The repository's data/ folder, found upwards from the test binaries.</summary>
+    Function Cartella_dati_progetto() As String
+        Dim d As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        Do Until Directory.Exists(Path.Combine(d.FullName, "data", "PROFILI"))
+            d = d.Parent
+        Loop
+        Return Path.Combine(d.FullName, "data")
+    End Function
+
+    ''' <summary>Raises a left-button mouse event (OnMouseDown, OnMouseClick, ...) on box at pixel.</summary>
+    Sub Mouse_su(box As Control, evento As String, pixel As Point, Optional clicks As Integer = 1)
+        GetType(Control).GetMethod(evento, BindingFlags.NonPublic Or BindingFlags.Instance) _
+            .Invoke(box, {New MouseEventArgs(MouseButtons.Left, clicks, pixel.X, pixel.Y, 0)})
+    End Sub
+
+End Module
