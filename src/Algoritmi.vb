@@ -73,22 +73,24 @@ Module Algoritmi
         Dim a As Single = Math.Abs(x2 - x1) / 2 + close_distance
         Dim b As Single = Math.Abs(y2 - y1) / 2 + close_distance
         ' Translate to center the ellipse at the origin.
-        px -= (x2 + x1) \ 2
-        py -= (y2 + y1) \ 2
+        px -= (x2 + x1) / 2
+        py -= (y2 + y1) / 2
         ' See if the point is inside the ellipse.
         Return (px * px / (a * a) + py * py / (b * b) <= 1)
     End Function
 
     Function PointNearPolygon(ByVal x As Single, ByVal y As Single, ByVal pgon_pts() As PointF) As Boolean
         ' Make a path.
-        Dim path As New Drawing2D.GraphicsPath(Drawing2D.FillMode.Alternate)
+        Using path As New Drawing2D.GraphicsPath(Drawing2D.FillMode.Alternate)
         path.AddPolygon(pgon_pts)
 
         ' Make a region.
-        Dim region As New Region(path)
+        Using region As New Region(path)
 
         ' See if the point is in the region.
         Return region.IsVisible(x, y)
+        End Using
+        End Using
     End Function
 
     ''' <summary>
