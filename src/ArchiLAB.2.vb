@@ -307,7 +307,7 @@ Partial Public Class ArchiLAB
                                 Box1.Cursor = Cursors.Hand
                             End If
                             If btnCancella.Checked = True Then
-                                Box1.Cursor = New Cursor(Cursore_quadrato)
+                                Box1.Cursor = Cursore_cancella
                             End If
                             Arredo_selezionato = True
                             Vano_selezionato = False
@@ -338,7 +338,7 @@ Partial Public Class ArchiLAB
                                 Box1.Cursor = Cursors.Hand
                             End If
                             If btnCancella.Checked = True Then
-                                Box1.Cursor = New Cursor(Cursore_quadrato)
+                                Box1.Cursor = Cursore_cancella
                             End If
                             DICHIARAZIONE_VARIABILI._topVano = vano
                             Baricentro_selezionato = True
@@ -353,7 +353,7 @@ Partial Public Class ArchiLAB
                                 Box1.Cursor = Cursors.Hand
                             End If
                             If btnCancella.Checked = True Then
-                                Box1.Cursor = New Cursor(Cursore_quadrato)
+                                Box1.Cursor = Cursore_cancella
                             End If
                             Arredo_selezionato = False
                             Vano_selezionato = True
@@ -377,7 +377,7 @@ Partial Public Class ArchiLAB
                                     Box1.Cursor = Cursors.Hand
                                 End If
                                 If btnCancella.Checked = True Then
-                                    Box1.Cursor = New Cursor(Cursore_quadrato)
+                                    Box1.Cursor = Cursore_cancella
                                 End If
                                 Arredo_selezionato = False
                                 Vano_selezionato = False

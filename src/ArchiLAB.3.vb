@@ -215,9 +215,11 @@ Partial Public Class ArchiLAB
     Private Sub btnRuotaA_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRuotaA.Click
         Dim angolo As Single
 
-        ' Degrees to radians, e.g. 90 becomes about 1.5708. CDbl throws if the box is empty or
+        ' Degrees to radians, e.g. 90 becomes about 1.5708. Nothing is rotated if the box is empty or
         ' does not hold a number in the current culture.
-        angolo = CDbl(txtAngolo.Text) * PI / 180
+        Dim gradi As Double
+        If Not Double.TryParse(txtAngolo.Text, gradi) Then Exit Sub
+        angolo = gradi * PI / 180
 
         Call Ruota(angolo)
 
@@ -228,7 +230,9 @@ Partial Public Class ArchiLAB
 
         ' Same as btnRuotaA_Click with the sign reversed, so the same typed angle turns the other
         ' way.
-        angolo = CDbl(txtAngolo.Text) * -PI / 180
+        Dim gradi As Double
+        If Not Double.TryParse(txtAngolo.Text, gradi) Then Exit Sub
+        angolo = gradi * -PI / 180
 
         Call Ruota(angolo)
 
@@ -236,12 +240,22 @@ Partial Public Class ArchiLAB
 
 #End Region
 
+    Private _cursoreCancella As Cursor
+
+    ''' <summary>The erase-mode cursor, read from its file once and then reused.</summary>
+    Private ReadOnly Property Cursore_cancella As Cursor
+        Get
+            If _cursoreCancella Is Nothing Then _cursoreCancella = New Cursor(Cursore_quadrato)
+            Return _cursoreCancella
+        End Get
+    End Property
+
     Public Sub aggiorna_cursore()
 
         ' Each later If overrides the earlier ones, so the priority is pan, then dragging, then
         ' erase, then the default cross.
         Box1.Cursor = Cursors.Cross
-        If btnCancella.Checked Then Box1.Cursor = New Cursor(Cursore_quadrato)         '<*************** cursori
+        If btnCancella.Checked Then Box1.Cursor = Cursore_cancella         '<*************** cursori
         If _dragging Then Box1.Cursor = Cursors.Hand
         If btnPan.Checked Then Box1.Cursor = Cursors.NoMove2D
 
