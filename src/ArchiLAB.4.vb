@@ -223,13 +223,16 @@ Partial Public Class ArchiLAB
             '----------------------------------------------------------
             Dim due_nomi_uguali As Boolean = False
 
-            ' Only neighbouring entries are compared, so a duplicate is reported only when the two
-            ' rooms sit next to each other. With a single room the loop does not run.
+            ' Every pair of entries is compared, so a duplicate is reported wherever the two
+            ' rooms sit in the list. With a single room the loop does not run.
             For i As Integer = 1 To SCHEMA.Count - 1
-                If SCHEMA(i - 1).Nome = SCHEMA(i).Nome Then
-                    due_nomi_uguali = True
-                    Exit For
-                End If
+                For h As Integer = 0 To i - 1
+                    If SCHEMA(h).Nome = SCHEMA(i).Nome Then
+                        due_nomi_uguali = True
+                        Exit For
+                    End If
+                Next
+                If due_nomi_uguali Then Exit For
             Next
 
             If due_nomi_uguali Then
