@@ -125,7 +125,7 @@ Partial Public Class ArchiLAB
                     DATA.Tables(i & "Infisso" & m).Columns.Add("Angolo")
                     DATA.Tables(i & "Infisso" & m).Columns.Add("Tipo")
                     Dim RigaINFISSO(18) As String
-                    RigaINFISSO(1) = j
+                    RigaINFISSO(1) = m
                     RigaINFISSO(2) = infissoCorrente.Nome
                     RigaINFISSO(3) = infissoCorrente.Polilinee.Count
                     RigaINFISSO(4) = infissoCorrente.Posizione
