@@ -237,6 +237,9 @@ Partial Public Class ArchiLAB
             ' current piece or room is deleted.
             If btnCancella.Checked = True Then
                 ARREDAMENTO.Remove(DICHIARAZIONE_VARIABILI._topArredo)
+                For Each vano As PoliVANO In SCHEMA
+                    vano.Arredi.Remove(DICHIARAZIONE_VARIABILI._topArredo)
+                Next
                 SCHEMA.Remove(DICHIARAZIONE_VARIABILI._topVano)
                 ProprietàVani.PropertyGrid1.SelectedObject = 0
                 Box1.Invalidate()

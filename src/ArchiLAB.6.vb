@@ -76,9 +76,10 @@ Partial Public Class ArchiLAB
                         NewArredo.Ingombro.Add(NewIngombro)
                     End If
 
-                    ' Furniture goes into the form-wide ARREDAMENTO list, not into the room being
+                    ' Furniture goes into the form-wide ARREDAMENTO list and into the room being
                     ' built.
                     ARREDAMENTO.Add(NewArredo)
+                    NewSpazio.Arredi.Add(NewArredo)
                 Next
 
                 'IMPOSTAZIONE CARATTERISTICHE INFISSI
@@ -182,6 +183,7 @@ Partial Public Class ArchiLAB
                 MessageBox.Show("Errore di esportazione o file DXF in uso!")
                 Exit Sub
             End Try
+            Try
             dxf_open_file_schema(n_file)
             ' n_layer goes up by one after every call, so each record written gets its own
             ' increasing number. The starting value is kept as it stands.
@@ -220,6 +222,7 @@ Partial Public Class ArchiLAB
                 '
                 For Each Arredo_exp In PoliVANO_exp.Arredi
                     For Each Polilinea_arredo_exp In Arredo_exp.Polilinee
+                        If Polilinea_arredo_exp.Vertici.Count = 0 Then Continue For
                         ' Furniture, opening and footprint outlines all use the room's name and
                         ' differ only in the last argument: 252, 3 and 2.
                         dxf_open_poly_vano(n_file, n_layer, PoliVANO_exp.Nome, 0, 252)
@@ -248,6 +251,7 @@ Partial Public Class ArchiLAB
                 '
                 For Each infisso_exp In PoliVANO_exp.Infissi
                     For Each polilinea_infisso_exp In infisso_exp.Polilinee
+                        If polilinea_infisso_exp.Vertici.Count = 0 Then Continue For
                         dxf_open_poly_vano(n_file, n_layer, PoliVANO_exp.Nome, 0, 3)
                         n_layer += 1
                         For Each Vertice_polilinea_infisso_exp In polilinea_infisso_exp.Vertici
@@ -267,10 +271,11 @@ Partial Public Class ArchiLAB
                         dxf_close_poly_vano(n_file, n_layer)
                         n_layer += 1
                     Next
+                    If infisso_exp.Ingombro IsNot Nothing AndAlso infisso_exp.Ingombro.Vertici.Count > 0 Then
                     dxf_open_poly_vano(n_file, n_layer, PoliVANO_exp.Nome, 0, 2)
                     n_layer += 1
-                    ' Every opening is expected to have a footprint with at least one vertex. The
-                    ' read only sets Ingombro when an "Ingombro_INF" table exists.
+                    ' A footprint is written only when the opening has one with at least one vertex.
+                    ' The read only sets Ingombro when an "Ingombro_INF" table exists.
                     For Each Vertice_infisso_ingombro_exp In infisso_exp.Ingombro.Vertici
                         x_x = Vertice_infisso_ingombro_exp.X
                         y_y = Vertice_infisso_ingombro_exp.Y
@@ -287,6 +292,7 @@ Partial Public Class ArchiLAB
                     n_layer += 1
                     dxf_close_poly_vano(n_file, n_layer)
                     n_layer += 1
+                    End If
                 Next
             Next
             '
@@ -299,7 +305,9 @@ Partial Public Class ArchiLAB
             Next
             dxf_close_file_schema(n_file)
             ' The DXF section is closed first, then the file number is released.
-            FileClose(n_file)
+            Finally
+                FileClose(n_file)
+            End Try
         End If
     End Sub
 
