@@ -47,7 +47,9 @@ Module NumericBox
             ' Val only reads a period as the decimal separator and stops at the first other
             ' character, so "-1,5" gives -1 and "abc" gives 0. This check runs after the default
             ' is filled in, so a negative default is rejected when Negative is False.
-            If Val(sender.Text) < 0 Then
+            ' IsNumeric and CDbl both follow the current culture, so a value such as "-0,5" is
+            ' also read as negative.
+            If Val(sender.Text) < 0 OrElse (IsNumeric(sender.Text) AndAlso CDbl(sender.Text) < 0) Then
                 If st.ShowError = True Then MsgBox("Valore non valido")
                 e.Cancel = True
             End If
@@ -57,6 +59,7 @@ Module NumericBox
         Dim st As New stTxtNum
         Try
             RemoveHandler sender.KeyDown, AddressOf KeyDown
+            RemoveHandler sender.Validating, AddressOf Validating
             dic.Remove(sender.Name)
         Catch ex As Exception
         End Try
@@ -364,6 +367,7 @@ Public Class Line : Inherits Primitive
 
         g.DrawLine(p, Me.Pi.X, Me.Pi.Y, Me.Pj.X, Me.Pj.Y)
         b.Dispose()
+        p.Dispose()
 
         Dim i As Integer
         Dim vertice As Point
@@ -423,6 +427,7 @@ Public Class FormTesto : Inherits Primitive
             g.DrawString(testo, new_Font, dash, Me.Location.X, Me.Location.Y)
             dash.Dispose()
         End If
+        new_Font.Dispose()
     End Sub
 End Class
 Public Class Immagine : Inherits Primitive
@@ -488,7 +493,7 @@ Public Class SpLine : Inherits Primitive
         Dim G_Path As New Drawing2D.GraphicsPath
         ' With no points nothing is drawn. AddCurve rejects a single point, and the Catch then
         ' leaves the path empty. Tension 0.01 draws nearly straight segments between points.
-        If Me.Punti.Count = 0 Then Exit Sub
+        If Me.Punti.Count = 0 Then G_Path.Dispose() : Exit Sub
         Try
             G_Path.AddCurve(Me.Punti.ToArray, 0.01)
         Catch ex As Exception
@@ -515,6 +520,8 @@ Public Class SpLine : Inherits Primitive
             hp.Dispose()
 
         End If
+        p.Dispose()
+        G_Path.Dispose()
     End Sub
 End Class
 Public Class Square : Inherits Primitive
