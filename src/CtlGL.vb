@@ -40,6 +40,7 @@ Imports System.Drawing.Imaging
     Private MaxY As Double
     Private Bound_condition As Boolean
     Private TessErr As String
+    Private TessPins As New Generic.List(Of GCHandle)
 
     Private Class Texture_Type
         Public Enabled As Boolean
@@ -133,11 +134,13 @@ Imports System.Drawing.Imaging
 
         If (Pixelformat = 0) Then
             MessageBox.Show("Can't Find A Suitable PixelFormat.", "ERROR", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            User.ReleaseDC(Me.Handle, m_hDC)
             Return False
         End If
 
         If (Gdi.SetPixelFormat(m_hDC, Pixelformat, pfd) = False) Then
             MessageBox.Show("Can't Set The PixelFormat.", "ERROR", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            User.ReleaseDC(Me.Handle, m_hDC)
             Return False
         End If
 
@@ -147,11 +150,13 @@ Imports System.Drawing.Imaging
 
         If (m_hGLRC).Equals(IntPtr.Zero) Then
             MessageBox.Show("Can't Create A GL Rendering Context.", "ERROR", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            User.ReleaseDC(Me.Handle, m_hDC)
             Return False
         End If
 
         If (Wgl.wglMakeCurrent(m_hDC, m_hGLRC)) = False Then
             MessageBox.Show("Can't Activate The GL Rendering Context.", "ERROR", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            User.ReleaseDC(Me.Handle, m_hDC)
             Return False
         End If
 
@@ -246,9 +251,9 @@ Imports System.Drawing.Imaging
             bpp = pfd.cColorBits
             depth = pfd.cDepthBits
             pal = (pfd.iPixelType = 1)
-            mcd = (pfd.dwFlags And 64 And (pfd.dwFlags And 4096)) <> 0
-            soft = (pfd.dwFlags And 64 And Not (pfd.dwFlags And 4096)) <> 0
-            icd = (Not (pfd.dwFlags And 64) And Not (pfd.dwFlags And 4096)) <> 0
+            mcd = (pfd.dwFlags And 64) <> 0 And (pfd.dwFlags And 4096) <> 0
+            soft = (pfd.dwFlags And 64) <> 0 And (pfd.dwFlags And 4096) = 0
+            icd = (pfd.dwFlags And 64) = 0 And (pfd.dwFlags And 4096) = 0
             isOpenGL = (pfd.dwFlags And 32) <> 0
             isWindow = (pfd.dwFlags And 4) <> 0
             isBitmap = (pfd.dwFlags And 8) <> 0
@@ -453,6 +458,9 @@ Imports System.Drawing.Imaging
             End If
             m_hGLRC = IntPtr.Zero
         End If
+
+        User.ReleaseDC(Me.Handle, m_hDC)
+        m_hDC = IntPtr.Zero
 
     End Sub
 
@@ -1094,6 +1102,7 @@ Imports System.Drawing.Imaging
         If Colore <> -1 Then
             modulo = Math.Sqrt(((Pend(1) - Pstart(1)) ^ 2) + _
                        ((Pend(2) - Pstart(2)) ^ 2) + (Pend(3) - Pstart(3)) ^ 2)
+            Distanze_MinMax(P, Nvertici, minVal, maxVal)
         End If
 
         For Z2 = 1 To Nvertici
@@ -1149,6 +1158,21 @@ Imports System.Drawing.Imaging
         Return 0
     End Function
 
+    ''' <summary>The least and greatest distance from the origin of the corners of tiles 1 to Nvertici.</summary>
+    Private Sub Distanze_MinMax(ByVal P() As Tile, ByVal Nvertici As Double, ByRef minVal As Double, ByRef maxVal As Double)
+        minVal = 9999999
+        maxVal = -9999999
+        For k As Integer = 1 To Nvertici
+            With P(k)
+                For Each modulo As Double In {Math.Sqrt(.x1 ^ 2 + .y1 ^ 2 + .Z1 ^ 2), Math.Sqrt(.x2 ^ 2 + .y2 ^ 2 + .Z2 ^ 2), _
+                                              Math.Sqrt(.X3 ^ 2 + .Y3 ^ 2 + .Z3 ^ 2), Math.Sqrt(.X4 ^ 2 + .Y4 ^ 2 + .Z4 ^ 2)}
+                    minVal = Math.Min(minVal, modulo)
+                    maxVal = Math.Max(maxVal, modulo)
+                Next
+            End With
+        Next k
+    End Sub
+
     ''' <summary>
     ''' Draws the prismoid immediately; Colore = -1 keeps the current colour. xg and yg are passed
     ''' on by reference.
@@ -1173,6 +1197,7 @@ Imports System.Drawing.Imaging
         If Colore <> -1 Then
             modulo = Math.Sqrt(((Pend(1) - Pstart(1)) ^ 2) + _
                        ((Pend(2) - Pstart(2)) ^ 2) + (Pend(3) - Pstart(3)) ^ 2)
+            Distanze_MinMax(P, Nvertici, minVal, maxVal)
         End If
 
         ' P(0) is empty, so faces run from 1.
@@ -1521,6 +1546,8 @@ Imports System.Drawing.Imaging
 
         Gl.glPopMatrix()
 
+        Glu.gluDeleteQuadric(M)
+
         Return Gl.glGetError()
 
     End Function
@@ -1545,7 +1572,7 @@ Imports System.Drawing.Imaging
         If ID = 0 Then Return False
 
         hFont = Gdi.CreateFont(Height, 0, 0, 0, weight, Italic, False, False, 0, 4, 0, 4, 0, Typeface)
-        Gdi.SelectObject(m_hDC, hFont)
+        Dim hOldFont As IntPtr = Gdi.SelectObject(m_hDC, hFont)
 
         test = Wgl.wglUseFontOutlinesA(m_hDC, 0, 255, ID, 0.0F, 0.1F, 1, glFont)
         If test = False Then
@@ -1555,6 +1582,7 @@ Imports System.Drawing.Imaging
             Flag = True
         End If
 
+        Gdi.SelectObject(m_hDC, hOldFont)
         Gdi.DeleteObject(hFont)
 
         Create3dFont = Flag
@@ -1632,7 +1660,7 @@ Imports System.Drawing.Imaging
         If ID = 0 Then Return False
 
         hFont = Gdi.CreateFont(Height, 0, 0, 0, weight, Italic, False, False, 0, 4, 0, 4, 0, Typeface)
-        Gdi.SelectObject(m_hDC, hFont)
+        Dim hOldFont As IntPtr = Gdi.SelectObject(m_hDC, hFont)
 
         test = Wgl.wglUseFontBitmapsA(m_hDC, 0, 255, ID)
         If test = False Then
@@ -1642,6 +1670,7 @@ Imports System.Drawing.Imaging
             Flag = True
         End If
 
+        Gdi.SelectObject(m_hDC, hOldFont)
         Gdi.DeleteObject(hFont)
 
         Create2dFont = Flag
@@ -1896,6 +1925,10 @@ Imports System.Drawing.Imaging
 
     Public Sub gluTessEndPolygon(ByVal tess As myTessellator)
         Glu.gluTessEndPolygon(tess.t)
+        For Each h As GCHandle In TessPins
+            h.Free()
+        Next h
+        TessPins.Clear()
     End Sub
 
     Public Sub gluTessProperty(ByVal tess As myTessellator, ByVal which As Integer, ByVal data As Double)
@@ -1923,6 +1956,7 @@ Imports System.Drawing.Imaging
             c(Index + J) = Riscala(c(Index + J), -m_Scala, m_Scala, -Range, Range)
         Next J
 
+        TessPins.Add(GCHandle.Alloc(c, GCHandleType.Pinned))
         gluTessVertex(tess.t, c(Index), c(Index))
 
         Return Gl.glGetError
@@ -2552,7 +2586,7 @@ Errore:
 
     ''' <summary>
     ''' Raises each side to a power of two not below it (a 300-pixel side becomes 512), then halves
-    ''' it until it fits GL_MAX_TEXTURE_SIZE. Data is filled only when a size changes. Returns False
+    ''' it until it fits GL_MAX_TEXTURE_SIZE. Data is always filled, scaled when a size changes. Returns False
     ''' when the maximum cannot be read or gluScaleImage fails.
     ''' </summary>
     Private Function ScaleImg(ByRef ImageIn As IntPtr, ByRef ImgWidth As Integer, ByRef ImgHeight As Integer, ByVal ImgFormat As Integer, ByVal Components As Integer, ByRef Data() As Byte) As Boolean
@@ -2620,6 +2654,11 @@ Errore:
             ImgWidth = vldValW
             ImgHeight = vldValH
 
+        Else
+
+            ReDim Data(ImgWidth * ImgHeight * Components - 1)
+            Marshal.Copy(ImageIn, Data, 0, Data.Length)
+
         End If
 
         ScaleImg = True
@@ -2645,7 +2684,7 @@ Errore:
         Dim Esito As String = String.Empty
 
         Try
-            If nrlist < 0 And nrlist > MAX_LIST Then
+            If nrlist < 0 Or nrlist > MAX_LIST Then
                 Exit Function
             End If
             With Lista(nrlist)
@@ -2663,8 +2702,8 @@ Errore:
                     Gl.glBindTexture(Gl.GL_TEXTURE_2D, w.gaTextures)
                     Gl.glPixelStorei(Gl.GL_UNPACK_ALIGNMENT, 1)
 
-                    Gl.glTexParameteri(Gl.GL_TEXTURE_2D, Gl.GL_TEXTURE_WRAP_S, Gl.GL_LINEAR)
-                    Gl.glTexParameteri(Gl.GL_TEXTURE_2D, Gl.GL_TEXTURE_WRAP_T, Gl.GL_LINEAR)
+                    Gl.glTexParameteri(Gl.GL_TEXTURE_2D, Gl.GL_TEXTURE_WRAP_S, Gl.GL_REPEAT)
+                    Gl.glTexParameteri(Gl.GL_TEXTURE_2D, Gl.GL_TEXTURE_WRAP_T, Gl.GL_REPEAT)
                     Gl.glTexParameteri(Gl.GL_TEXTURE_2D, Gl.GL_TEXTURE_MAG_FILTER, Gl.GL_LINEAR)
                     Gl.glTexParameteri(Gl.GL_TEXTURE_2D, Gl.GL_TEXTURE_MIN_FILTER, Gl.GL_NEAREST)
 

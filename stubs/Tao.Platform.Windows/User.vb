@@ -1,4 +1,4 @@
-' Stand-in for Tao.Platform.Windows.User (user32): GetDC only, over X11. The "device context" of a window is the
+' Stand-in for Tao.Platform.Windows.User (user32): GetDC and ReleaseDC, over X11. The "device context" of a window is the
 ' window itself: the X client window Mono puts behind Control.Handle.
 Imports System.Runtime.InteropServices
 
@@ -25,6 +25,13 @@ Namespace Tao.Platform.Windows
                 Marshal.FreeHGlobal(attrs)
             End Try
             Return windowHandle
+        End Function
+
+        ''' <summary>Forgets the window's surface, so a later GetDC starts afresh. Returns 1 when it was known.</summary>
+        Public Shared Function ReleaseDC(ByVal windowHandle As IntPtr, ByVal deviceContext As IntPtr) As Integer
+            SyncLock Glx.Lock
+                Return If(Glx.Surfaces.Remove(deviceContext), 1, 0)
+            End SyncLock
         End Function
 
     End Class
