@@ -27,10 +27,10 @@ Module DISEGNO
         ' straight along X then falls in the deltaY > 0 branches and gives about π/2.
         If deltaY = 0 Then deltaY = 0.000001
         alfa = Math.Atan(Abs(deltaX) / Abs(deltaY))
-        ' When deltaX is exactly 0, none of the four branches matches, so the Single default of 0
-        ' is returned.
+        ' When deltaX is exactly 0, a point straight above keeps the Single default of 0 and a
+        ' point straight below gets π.
         If deltaX > 0 And deltaY > 0 Then Azimut = alfa
-        If deltaX > 0 And deltaY < 0 Then Azimut = PI - alfa
+        If deltaX >= 0 And deltaY < 0 Then Azimut = PI - alfa
         If deltaX < 0 And deltaY < 0 Then Azimut = PI + alfa
         If deltaX < 0 And deltaY > 0 Then Azimut = 2 * PI - alfa
     End Function
@@ -38,8 +38,12 @@ Module DISEGNO
     Public Sub Disegna_baricentro(ByVal e As System.Windows.Forms.PaintEventArgs, ByVal numero As Integer, ByVal baricentro As PointF)
         ' Dividing by Elements(0), the X scale of the world transform, keeps the marker 6 pixels
         ' wide at any zoom. At scale 2 the radius is 1.5 world units.
-        e.Graphics.FillEllipse(Brushes.DarkRed, baricentro.X - 3 / (e.Graphics.Transform.Elements(0)), baricentro.Y - 3 / (e.Graphics.Transform.Elements(0)), 6 / (e.Graphics.Transform.Elements(0)), 6 / (e.Graphics.Transform.Elements(0)))
-        e.Graphics.DrawString("G" & numero, New Font("Arial", 9 / (e.Graphics.Transform.Elements(0)), FontStyle.Regular), New SolidBrush(Color.Blue), baricentro.X, baricentro.Y)
+        Using tr As Matrix = e.Graphics.Transform
+            e.Graphics.FillEllipse(Brushes.DarkRed, baricentro.X - 3 / (tr.Elements(0)), baricentro.Y - 3 / (tr.Elements(0)), 6 / (tr.Elements(0)), 6 / (tr.Elements(0)))
+            Using fnt As New Font("Arial", 9 / (tr.Elements(0)), FontStyle.Regular), br As New SolidBrush(Color.Blue)
+                e.Graphics.DrawString("G" & numero, fnt, br, baricentro.X, baricentro.Y)
+            End Using
+        End Using
     End Sub
 
 
@@ -110,6 +114,10 @@ Module DISEGNO
         y4 = PUNTO2.Y - traslazione * Math.Cos(alfa)
         e.FillEllipse(Cubo_s, x1 - d_a / 4, y1 - d_a / 4, d_a / 2, d_a / 2)
         e.FillEllipse(Cubo_s, x4 - d_a / 4, y4 - d_a / 4, d_a / 2, d_a / 2)
+        cubo.Dispose()
+        Cubo_s.Dispose()
+        testo_c.Dispose()
+        fnt.Dispose()
 
     End Sub
 
@@ -248,12 +256,15 @@ Module DISEGNO
         ' Drawn from the tip back to the origin, so StartCap puts the arrow at the tip.
         e.Graphics.DrawLine(asse, punto.X + delta_x, punto.Y - delta_y, punto.X, punto.Y)
 
-        e.Graphics.DrawString("X", New Font(font_name, point_Font_dimensions, FontStyle.Regular), Brushes.Black, punto.X + delta_x + 1 / (e.Graphics.Transform.Elements(0)), punto.Y - delta_y + 2 / (e.Graphics.Transform.Elements(0)))
+        Using fnt As New Font(font_name, point_Font_dimensions, FontStyle.Regular)
+            e.Graphics.DrawString("X", fnt, Brushes.Black, punto.X + delta_x + 1 / (e.Graphics.Transform.Elements(0)), punto.Y - delta_y + 2 / (e.Graphics.Transform.Elements(0)))
 
-        ' The Y axis is drawn straight up, with delta_x as its length.
-        e.Graphics.DrawLine(asse, punto.X, punto.Y - delta_x, punto.X, punto.Y)
+            ' The Y axis is drawn perpendicular to X, turned 90 degrees counter-clockwise, with the same length.
+            e.Graphics.DrawLine(asse, punto.X - delta_y, punto.Y - delta_x, punto.X, punto.Y)
 
-        e.Graphics.DrawString("Y", New Font(font_name, point_Font_dimensions, FontStyle.Regular), Brushes.Black, punto.X - 16 / (e.Graphics.Transform.Elements(0)), punto.Y - delta_x - 2 / (e.Graphics.Transform.Elements(0)))
+            e.Graphics.DrawString("Y", fnt, Brushes.Black, punto.X - delta_y - 16 / (e.Graphics.Transform.Elements(0)), punto.Y - delta_x - 2 / (e.Graphics.Transform.Elements(0)))
+        End Using
+        asse.Dispose()
 
     End Sub
 
@@ -292,8 +303,8 @@ Module DISEGNO
                 segment.Add(New Point((res_size.Width * j / res_size.Height), j))
             Next
         End If
-        ' Rising segments are reversed and mirrored, and the down-left case is reversed, so the
-        ' list starts at p1 in those cases.
+        ' Rising segments are reversed and mirrored, the down-left case is reversed, and the
+        ' top-right to bottom-left case is mirrored, so the list starts at p1 in those cases.
         If p1.X < p2.X And p1.Y > p2.Y Then
             segment.Reverse()
             For ii = 0 To segment.Count - 1
@@ -301,6 +312,10 @@ Module DISEGNO
             Next
         ElseIf p1.X > p2.X And p1.Y > p2.Y Then
             segment.Reverse()
+        ElseIf p1.X > p2.X And p1.Y < p2.Y Then
+            For ii = 0 To segment.Count - 1
+                segment(ii) = New Point(res_size.Width - segment(ii).X, segment(ii).Y)
+            Next
         End If
         ' Moves the points from box coordinates back to their real position.
         For jj = 0 To segment.Count - 1
