@@ -251,6 +251,7 @@ Module DXF
                 theReader = theSourceFile.OpenText()
             Catch ex As FileNotFoundException
                 MessageBox.Show(ex.FileName.ToString + " File DXF non trovato!")
+                Return
 
             Catch ex As Exception
                 MessageBox.Show("Errore di importazione o file DXF in uso!")
@@ -263,6 +264,7 @@ Module DXF
 
             ' Codes and values are read in pairs, so the group code is always in line1 and its
             ' value in line2.
+            Try
             Do
 
                 GetLineCouple(theReader, line1, line2)
@@ -274,10 +276,12 @@ Module DXF
                     PolylineModule(theReader)
 
                 End If
-            Loop Until line2 = "EOF"
+            Loop Until line2 = "EOF" OrElse line1 Is Nothing
+            Finally
             theReader.DiscardBufferedData()
             theSourceFile = Nothing
             theReader.Close()
+            End Try
         End If
 
     End Sub
@@ -335,7 +339,7 @@ Module DXF
                 i += 1
             End If
 
-        Loop Until i >= nPoly
+        Loop Until i >= nPoly OrElse line1 Is Nothing
 
     End Sub
 
@@ -346,13 +350,15 @@ Module DXF
         Dim y As Double = 0
         Dim z As Double = 0
         Dim c As Integer = 1
+        Dim inVertex As Boolean = False
 
         Do
 
             GetLineCouple(reader, line1, line2)
 
+            If line1 = "0" Then inVertex = (line2 = "VERTEX")
             If line1 = "10" Then x = Convert.ToDouble(line2)
-            If line1 = "20" Then
+            If line1 = "20" AndAlso inVertex Then
 
                 y = Convert.ToDouble(line2)
 
@@ -363,7 +369,7 @@ Module DXF
             End If
 
 
-        Loop Until line2 = "ENDSEC"
+        Loop Until (line1 = "0" AndAlso line2 = "SEQEND") OrElse line2 = "ENDSEC" OrElse line1 Is Nothing
 
     End Sub
 

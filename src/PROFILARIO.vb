@@ -187,6 +187,7 @@ Public Class PROFILARIO
         ' A fresh profile is created so that vertices of the previous file do not pile up.
         prf = Nothing
         prf = New Profilato      'Inserisco un nuovo profilo
+        Try
         Do
 
             GetLineCouple(reader, line1, line2)
@@ -200,9 +201,11 @@ Public Class PROFILARIO
         Loop While line2 <> "EOF" AndAlso line2 IsNot Nothing
 
 
+        Finally
         reader.DiscardBufferedData()
         theSourceFile = Nothing
         reader.Close()
+        End Try
     End Sub
     Private Sub GetLineCouple(ByVal theReader As System.IO.StreamReader, ByRef line1 As String, ByRef line2 As String)
 
@@ -265,13 +268,15 @@ Public Class PROFILARIO
         Dim x2 As Double = 0, y2 As Double = 0, x3 As Double = 0, y3 As Double = 0
         ' Vertices here are numbered from 1, while LWPolylineModule numbers them from 0.
         Dim NumVert As Integer = 1
+        Dim inVertex As Boolean = False
         Do
             GetLineCouple(reader, line1, line2)
 
+            If line1 = "0" Then inVertex = (line2 = "VERTEX")
             If line1 = "10" Then
                 x2 = Convert.ToDouble(line2)
             End If
-            If line1 = "20" Then
+            If line1 = "20" AndAlso inVertex Then
                 y2 = Convert.ToDouble(line2)
 
                 prf.Vertici.Add(New Vertice(NumVert, x2, y2))
@@ -279,7 +284,7 @@ Public Class PROFILARIO
                 NumVert = NumVert + 1
             End If
 
-        Loop While line2 <> "ENDSEC" AndAlso line2 IsNot Nothing
+        Loop Until (line1 = "0" AndAlso line2 = "SEQEND") OrElse line2 = "ENDSEC" OrElse line2 Is Nothing
 
     End Sub
 
