@@ -183,7 +183,7 @@ Public Class DominioPoligonale
         _highlight = Highlight
         _selezionata = selezionata
         _ModuloElastico = 210000
-        Tipolinea = "Solid"
+        _tipolinea = Tipolinea
     End Sub
 
     Public Shared Function GetNewPoligono() As DominioPoligonale
@@ -200,7 +200,7 @@ Public Class DominioPoligonale
             Dim Path As New Drawing2D.GraphicsPath
             Dim pts As New List(Of PointF)
             ' An empty polygon draws nothing, not even the centroid dot.
-            If Me.Vertici.Count = 0 Then Exit Sub
+            If Me.Vertici.Count = 0 Then Path.Dispose() : Exit Sub
 
             For Each V As Vertice In Me.Vertici
                 pts.Add(New PointF(V.X, -V.Y))
@@ -210,14 +210,19 @@ Public Class DominioPoligonale
 
             Dim penna As Pen = New Pen(Color.Black, DICHIARAZIONE_VARIABILI.Spessore_linea / (g.Transform.Elements(0)))
             g.DrawPath(penna, Path)
+            penna.Dispose()
             ' The fill is painted after the outline, covering its inner half. A hole (Foro) is
             ' filled white.
-            If Not _Foro Then g.FillPath(New SolidBrush(Me.Color), Path) Else g.FillPath(New SolidBrush(Color.White), Path)
+            Using pennello As New SolidBrush(If(_Foro, Color.White, Me.Color))
+                g.FillPath(pennello, Path)
+            End Using
 
             If NumeraVertici Then
-                For Each V As Vertice In Me.Vertici
-                    g.DrawString(V.N_ro.ToString, New Font("Arial", 11 / (g.Transform.Elements(0))), Brushes.Blue, New Point(V.X, -V.Y))
-                Next
+                Using f As New Font("Arial", 11 / (g.Transform.Elements(0)))
+                    For Each V As Vertice In Me.Vertici
+                        g.DrawString(V.N_ro.ToString, f, Brushes.Blue, New Point(V.X, -V.Y))
+                    Next
+                End Using
             End If
             If Me.Highlight Or Me.selezionata Then
 
@@ -233,7 +238,9 @@ Public Class DominioPoligonale
                 Next
                 Dim x As Single = xg - dd / 2
                 Dim y As Single = yg + dd / 2
-                g.DrawRectangle(New Pen(Color.Blue, 2 / (g.Transform.Elements(0))), CSng(x), CSng(-y), dd, dd)
+                Using pc As New Pen(Color.Blue, 2 / (g.Transform.Elements(0)))
+                    g.DrawRectangle(pc, CSng(x), CSng(-y), dd, dd)
+                End Using
                 'Cerco un punto nel poligono "LARGO rispetto al cursore" e, se positivo, lo coloro di rosso!
                 If My.Forms.BARICENTRI._dragging Then
                     ' VerticeSel is used as given, without flipping Y.
@@ -246,6 +253,7 @@ Public Class DominioPoligonale
             End If
 
             g.FillEllipse(Brushes.DarkRed, xg - 3 / (g.Transform.Elements(0)), -yg - 3 / (g.Transform.Elements(0)), 6 / (g.Transform.Elements(0)), 6 / (g.Transform.Elements(0)))
+            Path.Dispose()
 
         Catch ex As Exception
 
