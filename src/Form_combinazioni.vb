@@ -29,6 +29,15 @@ Public Class Form_combinazioni
     Private Sub btnOk_Click(sender As System.Object, e As System.EventArgs) Handles btnOk.Click
         Dim i, numerodirighe As Integer
 
+        For i = 1 To Griglia.Columns.Count
+            For y As Integer = 1 To CONDIZIONI.Count
+                If Not IsNumeric(Griglia.Rows(y - 1).Cells(i - 1).Value) Then
+                    MsgBox("Valore non valido nella griglia!")
+                    Exit Sub
+                End If
+            Next
+        Next
+
         AZZERAMENTO_RISULTATI()
 
         numerodirighe = (CONDIZIONI.Count)
@@ -154,8 +163,9 @@ Public Class Form_combinazioni
     Private Sub Griglia_CellMouseDown(sender As Object, e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles Griglia.CellMouseDown
 
         Try
-            ' ColumnIndex is -1 on a row header, so the lookup throws and the text box keeps its
+            ' ColumnIndex is -1 on a row header, so the handler returns and the text box keeps its
             ' old text.
+            If e.ColumnIndex < 0 Then Exit Sub
             colonnacorrente = e.ColumnIndex
             txtComb.Text = Griglia.Columns(colonnacorrente).HeaderCell.Value
         Catch ex As Exception
