@@ -39,7 +39,7 @@ Public Class Form_sezioni
             ' dashes at a steady pixel size. At fattore 4 the 3-unit pen becomes 0.75 units, which
             ' is still 3 pixels.
             fattore = e.Graphics.Transform.Elements(0)
-            Dim font As New Font("arial", 8 / fattore, FontStyle.Regular)
+            Using font As New Font("arial", 8 / fattore, FontStyle.Regular)
 
             'disegno il punto della sezione nel nuovo sistema di riferimento
             ReDim punti_sezione(GrigliaCoordinate.RowCount - 1)
@@ -51,14 +51,16 @@ Public Class Form_sezioni
             Next
 
             e.Graphics.FillPolygon(Brushes.Gainsboro, punti_sezione)
-            e.Graphics.DrawPolygon(New Pen(Color.Black, 3 / fattore), punti_sezione)
+            Using penBordo As New Pen(Color.Black, 3 / fattore)
+                e.Graphics.DrawPolygon(penBordo, punti_sezione)
+            End Using
             If btnvertici.Checked = True Then
                 For k As Integer = 0 To GrigliaCoordinate.RowCount - 1 'disegno il numero dei punti poligonali
                     ' Labels are 1-based row positions, not the values in the N° column.
                     e.Graphics.DrawString(k + 1, font, Brushes.Black, punti_sezione(k).X, punti_sezione(k).Y)
                 Next
             End If
-            Dim pen1 As New Pen(Color.Black, 0.001)
+            Using pen1 As New Pen(Color.Black, 0.001)
             Dim dash() As Single = {15 / fattore, 5 / fattore, 3 / fattore, 5 / fattore, 15 / fattore}
             pen1.DashPattern = dash
             Dim rxc As Single
@@ -88,7 +90,9 @@ Public Class Form_sezioni
                 e.Graphics.DrawLine(pen1, 0, -ry, 0, ry)
 
 
-                e.Graphics.DrawEllipse(New Pen(Color.Red, 0.01), -ryc, -rxc, 2 * ryc, 2 * rxc)
+                Using penEllisse As New Pen(Color.Red, 0.01)
+                    e.Graphics.DrawEllipse(penEllisse, -ryc, -rxc, 2 * ryc, 2 * rxc)
+                End Using
 
                 ' The rotation and the translation are undone in reverse order to their
                 ' application.
@@ -97,6 +101,8 @@ Public Class Form_sezioni
             Catch ex As Exception
 
             End Try
+            End Using
+            End Using
 
         Catch ex As Exception
 
@@ -210,8 +216,8 @@ Public Class Form_sezioni
         TXTPAD.Font = font
 
         ' The grid row index is used as the SezioneList index, so both must have the same order.
-        ' This throws when the archive has no sections, because CurrentRow is then Nothing.
-        Call calcola_proprietà(GrigliaSezioni.CurrentRow.Index)
+        ' When the archive has no sections CurrentRow is Nothing, and no properties are computed.
+        If GrigliaSezioni.CurrentRow IsNot Nothing Then Call calcola_proprietà(GrigliaSezioni.CurrentRow.Index)
         Call ToolStripButton4_Click(Nothing, Nothing)
 
         ' Tab 1 is the properties page.
@@ -566,9 +572,8 @@ Public Class Form_sezioni
             Try
                 .SelectedIndex = Sezione_selezionata - 1
             Catch ex As Exception
-                ' The fallback assumes the list has at least one item. On an empty list this
-                ' assignment throws as well.
-                .SelectedIndex = 0
+                ' The fallback selects the first item only when the list has at least one.
+                If .Items.Count > 0 Then .SelectedIndex = 0
             End Try
         End With
         Me.Close() 'il salvataggio viene eseguito dentro l'event di chiusura del form principale
