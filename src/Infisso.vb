@@ -64,6 +64,7 @@ Public Class Infisso
                 If Tipo = "Finestra" And Davanzale = 0 Then
                     g.FillPath(Brushes.PowderBlue, path)
                 End If
+                PenIngombro.Dispose()
             End If
 
 
@@ -87,11 +88,15 @@ Public Class Infisso
                 Dim Pen As New Pen(p.Colore, p.Spessore)
 
                 g.DrawPath(Pen, path2)
+                Pen.Dispose()
+                path2.Dispose()
 
             Next
 
             If Tipo = "Finestra" And Not Davanzale = 0 Then
-                g.DrawPath(New Pen(Color.Black, 0.00001), path)
+                Using penFinestra As New Pen(Color.Black, 0.00001)
+                    g.DrawPath(penFinestra, path)
+                End Using
             End If
 
             If Highlight Or selezionata Then
@@ -113,8 +118,10 @@ Public Class Infisso
                 Highlight.AddPolygon(verticiHighlight.ToArray)
                 g.DrawPath(p, Highlight)
                 p.Dispose()
+                Highlight.Dispose()
 
             End If
+            path.Dispose()
         Catch ex As Exception
         End Try
 
@@ -129,17 +136,18 @@ Public Class Infisso
             For Each v As CALNEVEX.Vertice In Ingombro.Vertici
                 vertici.Add(New PointF(v.X, -v.Y))
             Next
-            Dim polygonRegion As Drawing2D.GraphicsPath = New Drawing2D.GraphicsPath
+            Using polygonRegion As Drawing2D.GraphicsPath = New Drawing2D.GraphicsPath
 
-            polygonRegion.StartFigure()
-            polygonRegion.AddPolygon(vertici.ToArray)
-            polygonRegion.CloseFigure()
+                polygonRegion.StartFigure()
+                polygonRegion.AddPolygon(vertici.ToArray)
+                polygonRegion.CloseFigure()
 
-            If (polygonRegion.IsVisible(puntoDaControllare.X, puntoDaControllare.Y) = True) Then
-                Return True
-            Else
-                Return False
-            End If
+                If (polygonRegion.IsVisible(puntoDaControllare.X, puntoDaControllare.Y) = True) Then
+                    Return True
+                Else
+                    Return False
+                End If
+            End Using
 
         Catch ex As Exception
 
