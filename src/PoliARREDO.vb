@@ -67,6 +67,8 @@ Public Class PoliARREDO
                 End Select
 
                 g.DrawPath(penna, gp)
+                penna.Dispose()
+                gp.Dispose()
             Next
 
             'highlight
@@ -87,6 +89,7 @@ Public Class PoliARREDO
                     gp.AddPolygon(p.ToArray)
                     g.DrawPath(penna, gp)
                     penna.Dispose()
+                    gp.Dispose()
                 Next
 
                 ' Posizione is overwritten with the plain mean of all vertices, not the area
@@ -129,7 +132,11 @@ Public Class PoliARREDO
                         p.Add(New PointF(Vertice.X, -Vertice.Y))
                     Next
                     gp.AddPolygon(p.ToArray)
-                    g.FillPath(New Drawing2D.HatchBrush(Drawing2D.HatchStyle.LightUpwardDiagonal, Drawing.Color.LightSeaGreen, Color.White), gp)
+                    Using pennello As New Drawing2D.HatchBrush(Drawing2D.HatchStyle.LightUpwardDiagonal, Drawing.Color.LightSeaGreen, Color.White)
+                        g.FillPath(pennello, gp)
+                    End Using
+                    penna.Dispose()
+                    gp.Dispose()
                 Next
             End If
         Catch ex As Exception
