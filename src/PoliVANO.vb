@@ -95,6 +95,7 @@ Public Class PoliVANO
                 Exit For
             End If
         Next
+        penna.Dispose()
         spessore = Me.Spessore
     End Sub
 
@@ -128,6 +129,7 @@ Public Class PoliVANO
         End Select
 
         g.DrawPath(penna, gp)
+        penna.Dispose()
         'Calcolo area
 
         Area = Proprietà.Calcola_area(p.ToArray)
@@ -162,17 +164,22 @@ Public Class PoliVANO
             Next
             g.FillEllipse(Brushes.Green, Posizione.X - 4 / g.Transform.Elements(0), -Posizione.Y - 4 / g.Transform.Elements(0), 8 / g.Transform.Elements(0), 8 / g.Transform.Elements(0))
 
-            g.DrawRectangle(New Pen(Color.Red, 2 / g.Transform.Elements(0)), Posizione.X - [dim] / 2, -Posizione.Y - [dim] / 2, [dim], [dim])
+            Using penR As New Pen(Color.Red, 2 / g.Transform.Elements(0))
+                g.DrawRectangle(penR, Posizione.X - [dim] / 2, -Posizione.Y - [dim] / 2, [dim], [dim])
+            End Using
 
         End If
         'vertici
         If ArchiLAB.mnuNumeraVertici.Checked Then
-            For Each Vertice In Vertici
-                ' Labels are offset 20 drawing units, so their distance from the vertex changes
-                ' with zoom while the font stays 11 pixels.
-                g.DrawString(Vertice.N_ro.ToString, New Font("Arial", 11 / g.Transform.Elements(0)), Brushes.Blue, New Point(CInt(Vertice.X + 20), CInt(-Vertice.Y + 20)))
-            Next
+            Using fnt As New Font("Arial", 11 / g.Transform.Elements(0))
+                For Each Vertice In Vertici
+                    ' Labels are offset 20 drawing units, so their distance from the vertex changes
+                    ' with zoom while the font stays 11 pixels.
+                    g.DrawString(Vertice.N_ro.ToString, fnt, Brushes.Blue, New Point(CInt(Vertice.X + 20), CInt(-Vertice.Y + 20)))
+                Next
+            End Using
         End If
+        gp.Dispose()
     End Sub
 
     ''' <summary>
@@ -202,6 +209,7 @@ Public Class PoliVANO
             Next
         Next
 
+        path.Dispose()
         Return esito
     End Function
 
