@@ -60,8 +60,15 @@ Public Class Profilato
     End Sub
 
     Public Sub Draw(g As Graphics)
+        Dim State As Drawing2D.GraphicsState = g.Save()
+        Dim Shape As New Drawing2D.GraphicsPath
+        Dim FrameAxisPen As Pen = Nothing
+        Dim FillBrush As Drawing2D.HatchBrush = Nothing
+        Dim LabelFont As Font = Nothing
+        Dim LabelBrush As SolidBrush = Nothing
+        Dim AxisPen As Pen = Nothing
+        Dim EllipsePen As Pen = Nothing
         Try
-            Dim Shape As New Drawing2D.GraphicsPath
             Dim RelevantPoints As New List(Of PointF)
             ' With no vertices, neither the centroid nor the ellipse is drawn.
             If Vertici.Count = 0 Then Exit Sub
@@ -73,9 +80,10 @@ Public Class Profilato
             Shape.AddPolygon(RelevantPoints.ToArray)
             ' Dividing by the horizontal scale of the current transform keeps the outline about 4
             ' pixels wide at any zoom. For example, a scale of 20 gives a width of 0.2 units.
-            Dim FrameAxisPen As New Pen(Color.Black, 4 / g.Transform.Elements(0))
+            FrameAxisPen = New Pen(Color.Black, 4 / g.Transform.Elements(0))
             g.DrawPath(FrameAxisPen, Shape)
-            g.FillPath(New Drawing2D.HatchBrush(Drawing2D.HatchStyle.BackwardDiagonal, Color.Red, Color.Gainsboro), Shape)
+            FillBrush = New Drawing2D.HatchBrush(Drawing2D.HatchStyle.BackwardDiagonal, Color.Red, Color.Gainsboro)
+            g.FillPath(FillBrush, Shape)
 
 
             Dim xBar As Single = xg
@@ -87,9 +95,11 @@ Public Class Profilato
             Dim bP As Single = CSng(Math.Sqrt(Iξ / Area))
             Dim CoeffRidI As Single = g.Transform.Elements(0)
             g.FillEllipse(Brushes.Blue, xBar - 4 / CoeffRidI, -yBar - 4 / CoeffRidI, 8 / CoeffRidI, 8 / CoeffRidI)
-            g.DrawString("G", New Font("Arial", 9 / CoeffRidI, FontStyle.Regular), New SolidBrush(Color.Blue), xBar + 2 / CoeffRidI, -yBar + 2 / CoeffRidI)
-            Dim AxisPen As New Pen(Color.Black, 0.01F)
-            Dim EllipsePen As New Pen(Color.Red, 0.01F)
+            LabelFont = New Font("Arial", 9 / CoeffRidI, FontStyle.Regular)
+            LabelBrush = New SolidBrush(Color.Blue)
+            g.DrawString("G", LabelFont, LabelBrush, xBar + 2 / CoeffRidI, -yBar + 2 / CoeffRidI)
+            AxisPen = New Pen(Color.Black, 0.01F)
+            EllipsePen = New Pen(Color.Red, 0.01F)
             AxisPen.DashPattern = {25 / CoeffRidI, 8 / CoeffRidI,
                                    8 / CoeffRidI, 8 / CoeffRidI,
                                   25 / CoeffRidI}
@@ -105,6 +115,16 @@ Public Class Profilato
             g.RotateTransform(ΘP)
             g.TranslateTransform(-xBar, yBar)
         Catch ex As Exception
+            System.Diagnostics.Trace.TraceError(ex.ToString())
+        Finally
+            g.Restore(State)
+            Shape.Dispose()
+            If FrameAxisPen IsNot Nothing Then FrameAxisPen.Dispose()
+            If FillBrush IsNot Nothing Then FillBrush.Dispose()
+            If LabelFont IsNot Nothing Then LabelFont.Dispose()
+            If LabelBrush IsNot Nothing Then LabelBrush.Dispose()
+            If AxisPen IsNot Nothing Then AxisPen.Dispose()
+            If EllipsePen IsNot Nothing Then EllipsePen.Dispose()
         End Try
     End Sub
 
