@@ -53,6 +53,7 @@ Public Class ZoomActions
         ' never disposed.
         If Not Me._DisposedValue Then
             If disposing Then
+                Cancel()
                 _Device = Nothing
                 _Transform = Nothing
                 _Transforms = Nothing
@@ -72,6 +73,9 @@ Public Class ZoomActions
                     RemoveHandler _Device.MouseDown, AddressOf OnPanFirstPoint
                     RemoveHandler _Device.MouseMove, AddressOf OnPanMove
                     RemoveHandler _Device.MouseUp, AddressOf OnPanEndPoint
+                    RemoveHandler _Device.MouseDown, AddressOf OnPanFirstPoint2
+                    RemoveHandler _Device.MouseMove, AddressOf OnPanMove2
+                    RemoveHandler _Device.MouseUp, AddressOf OnPanEndPoint2
                 Case enm_ZoomAction.ZoomWindow
                     RemoveHandler _Device.MouseClick, AddressOf OnFirstPointZoomWindow
                     RemoveHandler _Device.MouseMove, AddressOf OnMoveZoomWindow
@@ -273,8 +277,10 @@ Public Class ZoomActions
     Private Sub OnDevicePaint(ByVal sender As Object, ByVal e As PaintEventArgs)
         Dim Rect As RectangleF
         Rect = ZoomWindowRectangle()
-        e.Graphics.DrawRectangle(New Pen(Color.Blue, 1 / _Transform.Elements(0)), _
-                                 Rect.X, Rect.Y, Rect.Width, Rect.Height)
+        Using BluePen As New Pen(Color.Blue, 1 / _Transform.Elements(0))
+            e.Graphics.DrawRectangle(BluePen, _
+                                     Rect.X, Rect.Y, Rect.Width, Rect.Height)
+        End Using
     End Sub
     ''' <summary>
     ''' Orders the two corners so width and height are never negative, whatever the drag direction.
