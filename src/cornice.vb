@@ -27,7 +27,10 @@ Public Class Cornice
             ' Handle side in drawing units is 10 divided by the horizontal scale, so handles stay
             ' about 10 pixels on screen at any zoom. For example, a scale of 2 gives 5. A scale of
             ' 0 makes the quotient infinite, and the Integer conversion throws.
-            Dim d As Integer = 10 / g.Transform.Elements(0)
+            Dim d As Integer
+            Using m As Drawing2D.Matrix = g.Transform
+                d = 10 / m.Elements(0)
+            End Using
             Dim pp As Point = New Point(Pi.X - d / 2, Pi.Y - d / 2)
             Dim pm As Point = New Point(0.5 * (Pi.X + Pj.X) - d / 2, 0.5 * (Pi.Y + Pj.Y) - d / 2)
             Dim pq As Point = New Point(Pj.X - d / 2, Pj.Y - d / 2)
