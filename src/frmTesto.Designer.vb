@@ -148,7 +148,7 @@ Partial Class frmTesto
         '
         'Salvafile1
         '
-        Me.Salvafile1.DefaultExt = "*.tst"
+        Me.Salvafile1.DefaultExt = "tst"
         Me.Salvafile1.Filter = "File testo (*.txt)|*.txt; |File di testo (*.tst)|*.tst;|Tutti i file|*.*;"
         Me.Salvafile1.InitialDirectory = "Desktop"
         Me.Salvafile1.Title = "Salva con nome"
