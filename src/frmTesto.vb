@@ -16,6 +16,7 @@ Public Class frmTesto
         Dim vecchiofont As Font
 
         vecchiofont = box.SelectionFont()     'eseguo il controllo se è già pigiato uno dei tr
+        If vecchiofont Is Nothing Then vecchiofont = box.Font
         If grassetto.Checked = True And corsivo.Checked = True And sottolineato.Checked = True Then
             ' FontStyle values are distinct bit flags, so adding them equals Or; Bold 1 + Italic 2
             ' + Underline 4 = 7.
@@ -65,7 +66,7 @@ Public Class frmTesto
     Private Sub Principale_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Keeps the last font name and size in the fields that Load reads.
         font_iniziale = cbfont.Text
-        grandezza_font = CInt(cbgrandezza.Text)
+        If cbgrandezza.Text.Trim() <> "" Then grandezza_font = CInt(cbgrandezza.Text)
     End Sub
     Private Sub Principale_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         Dim font_instagranti As New System.Drawing.Text.InstalledFontCollection
@@ -102,15 +103,20 @@ Public Class frmTesto
         End If
 
         If FormLIM.btnTesto.Checked = False Then
-            ' If the font cannot be built, the box keeps its default font and the text is not
-            ' loaded.
+            ' If the font cannot be built, the box keeps its default font; the text, font name and
+            ' style are still loaded.
+            box.Text = _topPrimitive.testo
+            cbfont.Text = _topPrimitive.NomeFont
+            newfont = _topPrimitive.StileFont
+            grassetto.Checked = (newfont And FontStyle.Bold) = FontStyle.Bold
+            corsivo.Checked = (newfont And FontStyle.Italic) = FontStyle.Italic
+            sottolineato.Checked = (newfont And FontStyle.Underline) = FontStyle.Underline
             Try
                 Dim fo As Font
                 ' Sizes are in pixels here and at OK, so a saved size reloads unchanged.
                 fo = New Font(_topPrimitive.NomeFont, _topPrimitive.SizeFont, _topPrimitive.StileFont, GraphicsUnit.Pixel)
                 ' The box shows the text in the regular style; the stored style is not shown here.
                 box.Font = New Font(fo, FontStyle.Regular)
-                box.Text = _topPrimitive.testo
                 cbgrandezza.Text = _topPrimitive.SizeFont
             Catch ex As Exception
 
@@ -144,14 +150,14 @@ Public Class frmTesto
     Private Sub cbgrandezza_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbgrandezza.TextChanged
         Try
             ' Text below 1 or not a number fails here; for example "abc" throws, the catch sets
-            ' "1", and the handler runs again and applies a 1-pixel font.
+            ' "1", and the handler runs again and applies a 1-pixel font. An empty box is left empty.
             If CDbl(cbgrandezza.Text) >= 1 AndAlso CBool(Int(cbgrandezza.Text)) = True Then
                 Dim newfont As Font
                 newfont = New Font(cbfont.Text, cbgrandezza.Text, FontStyle.Regular, GraphicsUnit.Pixel)
                 box.SelectionFont = New Font(newfont, FontStyle.Regular)
             End If
         Catch ex As Exception
-            cbgrandezza.Text = 1
+            If cbgrandezza.Text.Trim() <> "" Then cbgrandezza.Text = 1
         End Try
     End Sub
     Private Sub Sttaglia_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Sttaglia.Click
@@ -264,12 +270,14 @@ Public Class frmTesto
     ''' checked, a new item is added.
     ''' </summary>
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOk.Click
+        ' An emptied size box is left empty, so OK waits for a size.
+        If cbgrandezza.Text.Trim() = "" Then Exit Sub
 
         If FormLIM.btnTesto.Checked = False Then
 
             Dim testofont As Font
             ' This Font only yields the name and pixel size; the style saved is the newfont field,
-            ' which stays Regular (0) until a style button is clicked.
+            ' which is loaded from the item and changed by the style buttons.
             testofont = New Font(cbfont.Text, cbgrandezza.Text, FontStyle.Regular, GraphicsUnit.Pixel)
             _topPrimitive.NomeFont = testofont.Name
             _topPrimitive.StileFont = newfont
