@@ -3,6 +3,7 @@ Public Class mascheraFinistre
     Public Modifica As Boolean = False
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         Dim INF As Infisso
+        If Not IsNumeric(txtH1.Text) OrElse Not IsNumeric(txtB1.Text) OrElse Not IsNumeric(txtD1.Text) OrElse Not IsNumeric(txtDist.Text) Then Exit Sub
         ' Close does not stop this handler, so the updates below still run.
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
@@ -129,10 +130,12 @@ Public Class mascheraFinistre
 
             Crea_finestra(INF, ArchiLAB.spessore_lato) 'chiamo la  routine di disegno 
 
-            ' If Add throws, the error is dropped and the button is still unchecked below.
+            ' If Add throws, the error is shown, the result becomes Cancel, and the button is still unchecked below.
             Try
                 _topVano.Infissi.Add(INF)
             Catch EX As Exception
+                Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
+                MsgBox(EX.Message, MsgBoxStyle.Exclamation)
             End Try
             ArchiLAB.btnFinestre.Checked = False
         End If
