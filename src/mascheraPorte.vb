@@ -5,6 +5,7 @@ Public Class mascheraPorte
     Public Modifica As Boolean = False
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
+        If Not IsNumeric(txtH1.Text) OrElse Not IsNumeric(txtB1.Text) OrElse Not IsNumeric(txtDist.Text) Then Exit Sub
         DialogResult = System.Windows.Forms.DialogResult.OK
         ' The statements below still run after Close.
         Me.Close()
