@@ -164,13 +164,24 @@ Public Class ArchiLABTests
         Ambiente(0, 100, 300, 300)
         frm.btnPorte.PerformClick()
         Dim t As New Timer With {.Interval = 200}
+        Dim aperta As Boolean
         AddHandler t.Tick, Sub()
                                t.Stop()
-                               CALNEVEX.My.MyProject.Forms.mascheraPorte.OK_Button.PerformClick()
+                               Dim m As mascheraPorte = CALNEVEX.My.MyProject.Forms.mascheraPorte
+                               Dim distanza As String = m.txtDist.Text
+                               m.txtDist.Text = ""
+                               Try
+                                   m.OK_Button.PerformClick()
+                                   aperta = m.Visible
+                               Catch
+                               End Try
+                               m.txtDist.Text = distanza
+                               m.OK_Button.PerformClick()
                            End Sub
         t.Start()
         Clic(150, 100)
         t.Dispose()
+        Assert.True(aperta, "an empty distance closed the dialog")
         Dim porta As Infisso = Assert.Single(frm.SCHEMA(0).Infissi)
         Assert.Equal(1.5, porta.Posizione, 2)
         Assert.NotEmpty(porta.Ingombro.Vertici)
@@ -187,6 +198,10 @@ Public Class ArchiLABTests
         frm.btnRuotaA.PerformClick()
         Dim v = frm.SCHEMA(0).Vertici
         Assert.Equal({-50.0, 250.0, 150.0, 350.0}, {v.Min(Function(p) p.X), v.Max(Function(p) p.X), v.Min(Function(p) p.Y), v.Max(Function(p) p.Y)}.Select(Function(d) Math.Round(CDbl(d), 2)))
+        ' An emptied angle box turns nothing.
+        frm.txtAngolo.Text = ""
+        frm.btnRuotaA.PerformClick()
+        Assert.Equal(250.0F, v.Max(Function(p) p.X), 2)
     End Sub
 
     <Fact>
@@ -194,6 +209,12 @@ Public Class ArchiLABTests
         Apri()
         Ambiente(0, 100, 300, 300)
         Ambiente(300, 100, 200, 300)
+        Dim tavolo As New Polilinea
+        For Each v In {New Vertice(1, 50, 150), New Vertice(2, 100, 150), New Vertice(3, 100, 200)}
+            tavolo.Vertici.Add(v)
+        Next
+        frm.SCHEMA(0).Arredi.Add(New PoliARREDO With {.Nome = "Tavolo"})
+        frm.SCHEMA(0).Arredi(0).Polilinee.Add(tavolo)
         Using t As Timer = Rispondi_al_dialogo(schema)
             frm.btnSalva.PerformClick()
         End Using
@@ -204,6 +225,8 @@ Public Class ArchiLABTests
         Application.DoEvents()
         Assert.Equal({"Ambiente 1", "Ambiente 2"}, frm.SCHEMA.Select(Function(v) v.Nome).ToArray())
         Assert.Equal({9.0F, 6.0F}, frm.SCHEMA.Select(Function(v) v.Area).ToArray())
+        ' The furniture goes back into its room, so a later save keeps it.
+        Assert.Equal("Tavolo", Assert.Single(frm.SCHEMA(0).Arredi).Nome)
     End Sub
 
     <Fact>

@@ -19,4 +19,21 @@ Module Comuni
             .Invoke(box, {New MouseEventArgs(MouseButtons.Left, clicks, pixel.X, pixel.Y, 0)})
     End Sub
 
+    ''' <summary>
+    ''' Runs azione while a timer closes any message box it opens; gives the number of boxes closed.
+    ''' </summary>
+    Function Messaggi_chiusi(ByVal azione As Action) As Integer
+        Dim chiusi As Integer = 0
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
+                                   If f.GetType.Name.Contains("MessageBox") Then f.Close() : chiusi += 1
+                               Next
+                           End Sub
+        t.Start()
+        azione()
+        t.Dispose()
+        Return chiusi
+    End Function
+
 End Module

@@ -14,23 +14,6 @@ Public Class ProfilarioTests
         Return Nothing
     End Function
 
-    ''' <summary>
-    ''' Runs azione while a timer closes any message box it opens; gives the number of boxes closed.
-    ''' </summary>
-    Private Shared Function Messaggi_chiusi(ByVal azione As Action) As Integer
-        Dim chiusi As Integer = 0
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList
-                                   If f.GetType.Name.Contains("MessageBox") Then f.Close() : chiusi += 1
-                               Next
-                           End Sub
-        t.Start()
-        azione()
-        t.Dispose()
-        Return chiusi
-    End Function
-
     <Fact>
     Public Sub IPE_200_scelto_nel_sommario_mostra_contorno_e_area()
         DICHIARAZIONE_VARIABILI.Cartella_dati = Cartella_dati_progetto()

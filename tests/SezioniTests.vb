@@ -233,9 +233,36 @@ Public Class SezioniTests
             Assert.Equal(4, DICHIARAZIONE_VARIABILI.SezioneList(2).Vertici.Count)
             Assert.Equal(2, f.SezioniBindingSource.Position)
             Assert.Contains("Ac  = 1500,00", Testo(f))
+
+            ' A POLYLINE takes its VERTEX points only: not the header's point, nor the entity after SEQEND.
+            Dim vertici As New List(Of String)
+            For Each p In {"10.0 10.0", "40.0 10.0", "40.0 60.0", "10.0 60.0"}
+                vertici.AddRange({"0", "VERTEX", "8", "0", "10", p.Split(" "c)(0), "20", p.Split(" "c)(1)})
+            Next
+            File.WriteAllLines(nome, {"0", "SECTION", "2", "ENTITIES", "0", "POLYLINE", "8", "0", "66", "1", "10", "0.0", "20", "0.0"}.Concat(vertici) _
+                .Concat({"0", "SEQEND", "8", "0", "0", "CIRCLE", "8", "0", "10", "99.0", "20", "99.0", "40", "1.0", "0", "ENDSEC", "0", "EOF"}))
+            Nel_dialogo(Sub() f.btnDXFin.PerformClick(), Sub(d) Scegli_file(d, nome))
+            Assert.Equal(4, DICHIARAZIONE_VARIABILI.SezioneList(3).Vertici.Count)
+            Assert.Contains("Ac  = 1500,00", Testo(f))
         Finally
             File.Delete(nome)
             Chiudi(f)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Archivio_vuoto_si_apre_e_si_conferma()
+        Dim vuoto = Path.Combine(Path.GetTempPath(), "sezioni_" & Guid.NewGuid.ToString("N") & ".xml")
+        File.WriteAllText(vuoto, "<NewDataSet />")
+        Dim f As Form_sezioni = CALNEVEX.My.MyProject.Forms.Form_sezioni
+        Try
+            f.Leggi_archivio(vuoto)
+            f.Show()
+            f.Button3.PerformClick()
+            Assert.True(f.IsDisposed)
+        Finally
+            File.Delete(vuoto)
+            DICHIARAZIONE_VARIABILI.SezioneList.Clear()
         End Try
     End Sub
 End Class

@@ -153,6 +153,10 @@ Public Class StrutturaTests
             Dim F As New Form_combinazioni
             F.Show()
             F.btnAggiungi.PerformClick()
+            F.Griglia.Rows(2).Cells(2).Value = "abc"
+            Assert.Equal(1, Messaggi_chiusi(Sub() F.btnOk.PerformClick()))
+            Assert.False(F.IsDisposed)
+            Assert.Equal("C1-SLU", COMBOnome(1))
             F.Griglia.Rows(2).Cells(2).Value = 1.5
             F.btnOk.PerformClick()
             Assert.True(F.IsDisposed)

@@ -52,8 +52,10 @@ Public Class TestoTests
             For Each prim As Primitive In {lim._primitives(1), lim._primitives(0)}
                 Dim dove As Point = prim.Location
                 Dim grandezza As Single = prim.SizeFont
+                prim.StileFont = FontStyle.Bold
                 Clic(lim, dove + New Size(5, 5), visti, prim.testo & " bis")
                 Assert.Equal(grandezza, prim.SizeFont)
+                Assert.Equal(FontStyle.Bold, prim.StileFont)
                 Assert.Equal(dove, prim.Location)
             Next
             Clic(lim, New Point(400, 300), visti, "niente")
