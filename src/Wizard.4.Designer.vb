@@ -1,4 +1,0 @@
-Partial Class Wizard
-    Inherits System.Windows.Forms.Form
-
-End Class
