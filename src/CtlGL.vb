@@ -251,9 +251,9 @@ Imports System.Drawing.Imaging
             bpp = pfd.cColorBits
             depth = pfd.cDepthBits
             pal = (pfd.iPixelType = 1)
-            mcd = (pfd.dwFlags And 64) <> 0 And (pfd.dwFlags And 4096) <> 0
-            soft = (pfd.dwFlags And 64) <> 0 And (pfd.dwFlags And 4096) = 0
-            icd = (pfd.dwFlags And 64) = 0 And (pfd.dwFlags And 4096) = 0
+            mcd = (pfd.dwFlags And 64) <> 0 And (pfd.dwFlags And Gdi.PFD_GENERIC_ACCELERATED) <> 0
+            soft = (pfd.dwFlags And 64) <> 0 And (pfd.dwFlags And Gdi.PFD_GENERIC_ACCELERATED) = 0
+            icd = (pfd.dwFlags And 64) = 0 And (pfd.dwFlags And Gdi.PFD_GENERIC_ACCELERATED) = 0
             isOpenGL = (pfd.dwFlags And 32) <> 0
             isWindow = (pfd.dwFlags And 4) <> 0
             isBitmap = (pfd.dwFlags And 8) <> 0
