@@ -457,8 +457,8 @@ Partial Public Class ArchiLAB
     Private Sub Assegna_arredi()
         'Deseleziona colori
         For Each arredo As PoliARREDO In ARREDAMENTO
-            For Each vertici In arredo.Polilinee
-                vertici.Colore = Color.Black
+            For Each poli In arredo.Polilinee
+                poli.Colore = Color.Black
             Next
         Next
 
@@ -467,8 +467,8 @@ Partial Public Class ArchiLAB
             For Each arredo As PoliARREDO In ARREDAMENTO
                 If vano.Contiene(arredo) Then
                     vano.Arredi.Add(arredo)
-                    For Each vertici In arredo.Polilinee
-                        vertici.Colore = vano.Colore
+                    For Each poli In arredo.Polilinee
+                        poli.Colore = vano.Colore
                     Next
                 End If
             Next

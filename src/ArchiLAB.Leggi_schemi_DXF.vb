@@ -85,73 +85,73 @@ Partial Public Class ArchiLAB
                 'IMPOSTAZIONE CARATTERISTICHE INFISSI
                 nr_infissi = dataset.Tables("Ambiente" & indice).Rows(0)(5)
                 For indice_infisso = 1 To nr_infissi
-                    Dim menuinter As New Infisso
-                    menuinter.Nome = dataset.Tables(indice & "Infisso" & indice_infisso).Rows(0)(1)
-                    menuinter.Posizione = dataset.Tables(indice & "Infisso" & indice_infisso).Rows(0)(3)
+                    Dim NewInfisso As New Infisso
+                    NewInfisso.Nome = dataset.Tables(indice & "Infisso" & indice_infisso).Rows(0)(1)
+                    NewInfisso.Posizione = dataset.Tables(indice & "Infisso" & indice_infisso).Rows(0)(3)
 
-                    Dim menuinscal As New Vertice
+                    Dim NewVertice1 As New Vertice
                     ' Columns 4 to 6 hold the first point (number, X, Y), columns 7 to 9 the
                     ' second. The polyline count is read later from column 2.
-                    menuinscal.N_ro = dataset.Tables(indice & "Infisso" & indice_infisso).Rows(0)(4)
-                    menuinscal.X = dataset.Tables(indice & "Infisso" & indice_infisso).Rows(0)(5)
-                    menuinscal.Y = dataset.Tables(indice & "Infisso" & indice_infisso).Rows(0)(6)
+                    NewVertice1.N_ro = dataset.Tables(indice & "Infisso" & indice_infisso).Rows(0)(4)
+                    NewVertice1.X = dataset.Tables(indice & "Infisso" & indice_infisso).Rows(0)(5)
+                    NewVertice1.Y = dataset.Tables(indice & "Infisso" & indice_infisso).Rows(0)(6)
 
-                    menuinter.Vertice1 = menuinscal
+                    NewInfisso.Vertice1 = NewVertice1
 
-                    Dim menucurva As New Vertice
-                    menucurva.N_ro = dataset.Tables(indice & "Infisso" & indice_infisso).Rows(0)(7)
-                    menucurva.X = dataset.Tables(indice & "Infisso" & indice_infisso).Rows(0)(8)
-                    menucurva.Y = dataset.Tables(indice & "Infisso" & indice_infisso).Rows(0)(9)
+                    Dim NewVertice2 As New Vertice
+                    NewVertice2.N_ro = dataset.Tables(indice & "Infisso" & indice_infisso).Rows(0)(7)
+                    NewVertice2.X = dataset.Tables(indice & "Infisso" & indice_infisso).Rows(0)(8)
+                    NewVertice2.Y = dataset.Tables(indice & "Infisso" & indice_infisso).Rows(0)(9)
 
-                    menuinter.Vertice2 = menucurva
-                    menuinter.Larghezza = dataset.Tables(indice & "Infisso" & indice_infisso).Rows(0)(10)
-                    menuinter.Altezza = dataset.Tables(indice & "Infisso" & indice_infisso).Rows(0)(11)
+                    NewInfisso.Vertice2 = NewVertice2
+                    NewInfisso.Larghezza = dataset.Tables(indice & "Infisso" & indice_infisso).Rows(0)(10)
+                    NewInfisso.Altezza = dataset.Tables(indice & "Infisso" & indice_infisso).Rows(0)(11)
 
-                    menuinter.Davanzale = dataset.Tables(indice & "Infisso" & indice_infisso).Rows(0)(12)
+                    NewInfisso.Davanzale = dataset.Tables(indice & "Infisso" & indice_infisso).Rows(0)(12)
 
-                    menuinter.NroAnte = dataset.Tables(indice & "Infisso" & indice_infisso).Rows(0)(13)
-                    menuinter.Apertura = dataset.Tables(indice & "Infisso" & indice_infisso).Rows(0)(14)
-                    menuinter.Verso = dataset.Tables(indice & "Infisso" & indice_infisso).Rows(0)(15)
-                    menuinter.Angolo = dataset.Tables(indice & "Infisso" & indice_infisso).Rows(0)(16)
-                    menuinter.Tipo = dataset.Tables(indice & "Infisso" & indice_infisso).Rows(0)(17)
+                    NewInfisso.NroAnte = dataset.Tables(indice & "Infisso" & indice_infisso).Rows(0)(13)
+                    NewInfisso.Apertura = dataset.Tables(indice & "Infisso" & indice_infisso).Rows(0)(14)
+                    NewInfisso.Verso = dataset.Tables(indice & "Infisso" & indice_infisso).Rows(0)(15)
+                    NewInfisso.Angolo = dataset.Tables(indice & "Infisso" & indice_infisso).Rows(0)(16)
+                    NewInfisso.Tipo = dataset.Tables(indice & "Infisso" & indice_infisso).Rows(0)(17)
                     Dim nr_polilinee As Integer = dataset.Tables(indice & "Infisso" & indice_infisso).Rows(0)(2)
                     For indice_polilinea = 1 To nr_polilinee
 
                         'IMPOSTAZIONE CARATTERISTICHE POLILINEA
-                        Dim menupoly As New Polilinea
-                        menupoly.Tipolinea = "Solid"
+                        Dim NewPolyInfisso As New Polilinea
+                        NewPolyInfisso.Tipolinea = "Solid"
 
                         indice_vertice = 1
                         For indice_ambiente = 1 To dataset.Tables(indice & "Vertici_INF" & indice_infisso).Rows.Count
                             If dataset.Tables(indice & "Vertici_INF" & indice_infisso).Rows(indice_ambiente - 1)(0) = indice_polilinea Then
                                 ' Colour and thickness come from each vertex row, so the last
                                 ' matching row sets them for the whole polyline.
-                                menupoly.Colore = Color.FromArgb(dataset.Tables(indice & "Vertici_INF" & indice_infisso).Rows(indice_ambiente - 1)(3))
-                                menupoly.Spessore = dataset.Tables(indice & "Vertici_INF" & indice_infisso).Rows(indice_ambiente - 1)(4)
-                                menupoly.Vertici.Add(New Vertice(indice_vertice, dataset.Tables(indice & "Vertici_INF" & indice_infisso).Rows(indice_ambiente - 1)(1), dataset.Tables(indice & "Vertici_INF" & indice_infisso).Rows(indice_ambiente - 1)(2)))
+                                NewPolyInfisso.Colore = Color.FromArgb(dataset.Tables(indice & "Vertici_INF" & indice_infisso).Rows(indice_ambiente - 1)(3))
+                                NewPolyInfisso.Spessore = dataset.Tables(indice & "Vertici_INF" & indice_infisso).Rows(indice_ambiente - 1)(4)
+                                NewPolyInfisso.Vertici.Add(New Vertice(indice_vertice, dataset.Tables(indice & "Vertici_INF" & indice_infisso).Rows(indice_ambiente - 1)(1), dataset.Tables(indice & "Vertici_INF" & indice_infisso).Rows(indice_ambiente - 1)(2)))
                                 indice_vertice += 1
                             End If
 
                         Next
 
-                        menuinter.Polilinee.Add(menupoly)
+                        NewInfisso.Polilinee.Add(NewPolyInfisso)
                     Next
 
                     If dataset.Tables.Contains(indice & "Ingombro_INF" & indice_infisso) = True Then
-                        Dim menuingombro As New Polilinea
-                        menuingombro.Colore = Color.Green
-                        menuingombro.Spessore = 0.0001
-                        menuingombro.Tipolinea = "Solid"
+                        Dim NewIngombroInfisso As New Polilinea
+                        NewIngombroInfisso.Colore = Color.Green
+                        NewIngombroInfisso.Spessore = 0.0001
+                        NewIngombroInfisso.Tipolinea = "Solid"
                         indice_vertice = 1
                         For indice_ambiente = 1 To dataset.Tables(indice & "Ingombro_INF" & indice_infisso).Rows.Count
-                            menuingombro.Vertici.Add(New Vertice(indice_vertice, dataset.Tables(indice & "Ingombro_INF" & indice_infisso).Rows(indice_ambiente - 1)(0), dataset.Tables(indice & "Ingombro_INF" & indice_infisso).Rows(indice_ambiente - 1)(1)))
+                            NewIngombroInfisso.Vertici.Add(New Vertice(indice_vertice, dataset.Tables(indice & "Ingombro_INF" & indice_infisso).Rows(indice_ambiente - 1)(0), dataset.Tables(indice & "Ingombro_INF" & indice_infisso).Rows(indice_ambiente - 1)(1)))
                             indice_vertice += 1
                         Next
                         ' An opening holds a single footprint, while furniture keeps a list of
                         ' them.
-                        menuinter.Ingombro = menuingombro
+                        NewInfisso.Ingombro = NewIngombroInfisso
                     End If
-                    NewSpazio.Infissi.Add(menuinter)
+                    NewSpazio.Infissi.Add(NewInfisso)
 
                 Next
 
@@ -185,9 +185,9 @@ Partial Public Class ArchiLAB
             End Try
             Try
             dxf_open_file_schema(n_file)
-            ' n_layer goes up by one after every call, so each record written gets its own
+            ' n_handle goes up by one after every call, so each record written gets its own
             ' increasing number. The starting value is kept as it stands.
-            Dim n_layer As Integer = 173
+            Dim n_handle As Integer = 173
             Dim x_x As Double
             Dim y_y As Double
             Dim z_z As Double
@@ -196,15 +196,15 @@ Partial Public Class ArchiLAB
                 '
                 'disegno dell'ambiente
                 '
-                dxf_open_poly_vano(n_file, n_layer, PoliVANO_exp.Nome, PoliVANO_exp.Spessore, 0)
-                n_layer += 1
+                dxf_open_poly_vano(n_file, n_handle, PoliVANO_exp.Nome, PoliVANO_exp.Spessore, 0)
+                n_handle += 1
                 For Each Vertice_poly_vano_exp In PoliVANO_exp.Vertici
                     x_x = Vertice_poly_vano_exp.X
                     y_y = Vertice_poly_vano_exp.Y
                     z_z = 0.0
                     angolo = 0.0
-                    dxf_vertex_vano(n_file, n_layer, x_x, y_y, z_z, angolo)
-                    n_layer += 1
+                    dxf_vertex_vano(n_file, n_handle, x_x, y_y, z_z, angolo)
+                    n_handle += 1
                 Next
                 ' The first vertex is written again to close the outline, so a square of 4
                 ' vertices gives 5 vertex records. This needs at least one vertex; an empty list
@@ -213,10 +213,10 @@ Partial Public Class ArchiLAB
                 y_y = PoliVANO_exp.Vertici.Item(0).Y
                 z_z = 0.0
                 angolo = 0.0
-                dxf_vertex_vano(n_file, n_layer, x_x, y_y, z_z, angolo)
-                n_layer += 1
-                dxf_close_poly_vano(n_file, n_layer)
-                n_layer += 1
+                dxf_vertex_vano(n_file, n_handle, x_x, y_y, z_z, angolo)
+                n_handle += 1
+                dxf_close_poly_vano(n_file, n_handle)
+                n_handle += 1
                 '
                 'disegno Arredamento 
                 '
@@ -225,24 +225,24 @@ Partial Public Class ArchiLAB
                         If Polilinea_arredo_exp.Vertici.Count = 0 Then Continue For
                         ' Furniture, opening and footprint outlines all use the room's name and
                         ' differ only in the last argument: 252, 3 and 2.
-                        dxf_open_poly_vano(n_file, n_layer, PoliVANO_exp.Nome, 0, 252)
-                        n_layer += 1
+                        dxf_open_poly_vano(n_file, n_handle, PoliVANO_exp.Nome, 0, 252)
+                        n_handle += 1
                         For Each Vertice_polilinea_arredo_exp In Polilinea_arredo_exp.Vertici
                             x_x = Vertice_polilinea_arredo_exp.X
                             y_y = Vertice_polilinea_arredo_exp.Y
                             z_z = 0.0
                             angolo = 0.0
-                            dxf_vertex_vano(n_file, n_layer, x_x, y_y, z_z, angolo)
-                            n_layer += 1
+                            dxf_vertex_vano(n_file, n_handle, x_x, y_y, z_z, angolo)
+                            n_handle += 1
                         Next
                         x_x = Polilinea_arredo_exp.Vertici.Item(0).X
                         y_y = Polilinea_arredo_exp.Vertici.Item(0).Y
                         z_z = 0.0
                         angolo = 0.0
-                        dxf_vertex_vano(n_file, n_layer, x_x, y_y, z_z, angolo)
-                        n_layer += 1
-                        dxf_close_poly_vano(n_file, n_layer)
-                        n_layer += 1
+                        dxf_vertex_vano(n_file, n_handle, x_x, y_y, z_z, angolo)
+                        n_handle += 1
+                        dxf_close_poly_vano(n_file, n_handle)
+                        n_handle += 1
                     Next
                 Next
 
@@ -252,28 +252,28 @@ Partial Public Class ArchiLAB
                 For Each infisso_exp In PoliVANO_exp.Infissi
                     For Each polilinea_infisso_exp In infisso_exp.Polilinee
                         If polilinea_infisso_exp.Vertici.Count = 0 Then Continue For
-                        dxf_open_poly_vano(n_file, n_layer, PoliVANO_exp.Nome, 0, 3)
-                        n_layer += 1
+                        dxf_open_poly_vano(n_file, n_handle, PoliVANO_exp.Nome, 0, 3)
+                        n_handle += 1
                         For Each Vertice_polilinea_infisso_exp In polilinea_infisso_exp.Vertici
                             x_x = Vertice_polilinea_infisso_exp.X
                             y_y = Vertice_polilinea_infisso_exp.Y
                             z_z = 0.0
                             angolo = 0.0
-                            dxf_vertex_vano(n_file, n_layer, x_x, y_y, z_z, angolo)
-                            n_layer += 1
+                            dxf_vertex_vano(n_file, n_handle, x_x, y_y, z_z, angolo)
+                            n_handle += 1
                         Next
                         x_x = polilinea_infisso_exp.Vertici.Item(0).X
                         y_y = polilinea_infisso_exp.Vertici.Item(0).Y
                         z_z = 0.0
                         angolo = 0.0
-                        dxf_vertex_vano(n_file, n_layer, x_x, y_y, z_z, angolo)
-                        n_layer += 1
-                        dxf_close_poly_vano(n_file, n_layer)
-                        n_layer += 1
+                        dxf_vertex_vano(n_file, n_handle, x_x, y_y, z_z, angolo)
+                        n_handle += 1
+                        dxf_close_poly_vano(n_file, n_handle)
+                        n_handle += 1
                     Next
                     If infisso_exp.Ingombro IsNot Nothing AndAlso infisso_exp.Ingombro.Vertici.Count > 0 Then
-                    dxf_open_poly_vano(n_file, n_layer, PoliVANO_exp.Nome, 0, 2)
-                    n_layer += 1
+                    dxf_open_poly_vano(n_file, n_handle, PoliVANO_exp.Nome, 0, 2)
+                    n_handle += 1
                     ' A footprint is written only when the opening has one with at least one vertex.
                     ' The read only sets Ingombro when an "Ingombro_INF" table exists.
                     For Each Vertice_infisso_ingombro_exp In infisso_exp.Ingombro.Vertici
@@ -281,17 +281,17 @@ Partial Public Class ArchiLAB
                         y_y = Vertice_infisso_ingombro_exp.Y
                         z_z = 0.0
                         angolo = 0.0
-                        dxf_vertex_vano(n_file, n_layer, x_x, y_y, z_z, angolo)
-                        n_layer += 1
+                        dxf_vertex_vano(n_file, n_handle, x_x, y_y, z_z, angolo)
+                        n_handle += 1
                     Next
                     x_x = infisso_exp.Ingombro.Vertici.Item(0).X
                     y_y = infisso_exp.Ingombro.Vertici.Item(0).Y
                     z_z = 0.0
                     angolo = 0.0
-                    dxf_vertex_vano(n_file, n_layer, x_x, y_y, z_z, angolo)
-                    n_layer += 1
-                    dxf_close_poly_vano(n_file, n_layer)
-                    n_layer += 1
+                    dxf_vertex_vano(n_file, n_handle, x_x, y_y, z_z, angolo)
+                    n_handle += 1
+                    dxf_close_poly_vano(n_file, n_handle)
+                    n_handle += 1
                     End If
                 Next
             Next

@@ -68,8 +68,8 @@ Public Class mascheraFinistre
             ' white base line. Exit For leaves only the inner loop. If no wall matches,
             ' spessore_lato keeps its previous value.
             For Each PLG As PoliVANO In ArchiLAB.SCHEMA
-                For Each INXF As Infisso In PLG.Infissi
-                    If INXF.Equals(_topInfisso) = True Then
+                For Each infisso As Infisso In PLG.Infissi
+                    If infisso.Equals(_topInfisso) = True Then
                         ArchiLAB.spessore_lato = PLG.Spessore
                         Exit For
                     End If
@@ -150,13 +150,13 @@ Public Class mascheraFinistre
     Sub Crea_finestra(ByVal INF As Infisso, ByVal Spessore_muro As Single)
         Dim SingoloS As Single
 
-        Dim DyNRO_STB As Polilinea = New Polilinea
-        DyNRO_STB.Colore = Color.White
-        DyNRO_STB.Spessore = Spessore_muro
-        DyNRO_STB.Vertici.Add(New Vertice(1, 0, 0))
-        DyNRO_STB.Vertici.Add(New Vertice(2, INF.Larghezza * 100, 0))
-        DyNRO_STB.Vertici.Add(New Vertice(3, 0, 0))
-        INF.Polilinee.Add(DyNRO_STB)
+        Dim linea_base As Polilinea = New Polilinea
+        linea_base.Colore = Color.White
+        linea_base.Spessore = Spessore_muro
+        linea_base.Vertici.Add(New Vertice(1, 0, 0))
+        linea_base.Vertici.Add(New Vertice(2, INF.Larghezza * 100, 0))
+        linea_base.Vertici.Add(New Vertice(3, 0, 0))
+        INF.Polilinee.Add(linea_base)
 
         ' This is the width of one sash in drawing units. Example: 1.2 m with two sashes gives 120
         ' / 2 = 60.
@@ -166,52 +166,52 @@ Public Class mascheraFinistre
         ' and a narrow marker instead.
         If INF.Davanzale = 0 Then
 
-            Dim DxNRO_STB As Polilinea = New Polilinea
-            DxNRO_STB.Colore = Color.DarkGray
-            DxNRO_STB.Spessore = 3
+            Dim anta1 As Polilinea = New Polilinea
+            anta1.Colore = Color.DarkGray
+            anta1.Spessore = 3
             ' Apertura selects the hinge end: 1 is at x = 0 and -1 is at the far end. Verso, which
             ' is -1 or 1, selects which side of the wall the sash swings to. This dialog only ever
             ' sets Apertura to 1.
             If INF.Apertura = 1 Then
-                DxNRO_STB.Vertici.Add(New Vertice(1, 0, 0))
-                DxNRO_STB.Vertici.Add(New Vertice(2, 0, SingoloS * INF.Verso))
-                DxNRO_STB.Vertici.Add(New Vertice(3, 0, 0))
+                anta1.Vertici.Add(New Vertice(1, 0, 0))
+                anta1.Vertici.Add(New Vertice(2, 0, SingoloS * INF.Verso))
+                anta1.Vertici.Add(New Vertice(3, 0, 0))
             End If
             If INF.Apertura = -1 Then
-                DxNRO_STB.Vertici.Add(New Vertice(1, SingoloS * INF.NroAnte, 0))
-                DxNRO_STB.Vertici.Add(New Vertice(2, SingoloS * INF.NroAnte, SingoloS * INF.Verso))
-                DxNRO_STB.Vertici.Add(New Vertice(3, SingoloS * INF.NroAnte, 0))
+                anta1.Vertici.Add(New Vertice(1, SingoloS * INF.NroAnte, 0))
+                anta1.Vertici.Add(New Vertice(2, SingoloS * INF.NroAnte, SingoloS * INF.Verso))
+                anta1.Vertici.Add(New Vertice(3, SingoloS * INF.NroAnte, 0))
             End If
-            INF.Polilinee.Add(DxNRO_STB)
+            INF.Polilinee.Add(anta1)
         End If
 
 
         If INF.Davanzale <> 0 Then
-            Dim DxNRO_STB5 As Polilinea = New Polilinea
-            DxNRO_STB5.Colore = Color.DarkGray
-            DxNRO_STB5.Spessore = 0.001
-            DxNRO_STB5.Vertici.Add(New Vertice(1, 0, 0))
-            DxNRO_STB5.Vertici.Add(New Vertice(2, SingoloS * INF.NroAnte, 0))
-            DxNRO_STB5.Vertici.Add(New Vertice(3, 0, 0))
-            INF.Polilinee.Add(DxNRO_STB5)
+            Dim linea_davanzale As Polilinea = New Polilinea
+            linea_davanzale.Colore = Color.DarkGray
+            linea_davanzale.Spessore = 0.001
+            linea_davanzale.Vertici.Add(New Vertice(1, 0, 0))
+            linea_davanzale.Vertici.Add(New Vertice(2, SingoloS * INF.NroAnte, 0))
+            linea_davanzale.Vertici.Add(New Vertice(3, 0, 0))
+            INF.Polilinee.Add(linea_davanzale)
         End If
 
 
         If INF.NroAnte = 2 AndAlso INF.Davanzale = 0 Then
-            Dim SxNRO_STB As Polilinea = New Polilinea
-            SxNRO_STB.Colore = Color.DarkGray
-            SxNRO_STB.Spessore = 3
+            Dim anta2 As Polilinea = New Polilinea
+            anta2.Colore = Color.DarkGray
+            anta2.Spessore = 3
             If INF.Apertura = 1 Then
-                SxNRO_STB.Vertici.Add(New Vertice(1, SingoloS * INF.NroAnte, 0))
-                SxNRO_STB.Vertici.Add(New Vertice(2, SingoloS * INF.NroAnte, SingoloS * INF.Verso))
-                SxNRO_STB.Vertici.Add(New Vertice(3, SingoloS * INF.NroAnte, 0))
+                anta2.Vertici.Add(New Vertice(1, SingoloS * INF.NroAnte, 0))
+                anta2.Vertici.Add(New Vertice(2, SingoloS * INF.NroAnte, SingoloS * INF.Verso))
+                anta2.Vertici.Add(New Vertice(3, SingoloS * INF.NroAnte, 0))
             End If
             If INF.Apertura = -1 Then
-                SxNRO_STB.Vertici.Add(New Vertice(1, 0, 0))
-                SxNRO_STB.Vertici.Add(New Vertice(2, 0, SingoloS * INF.Verso))
-                SxNRO_STB.Vertici.Add(New Vertice(3, 0, 0))
+                anta2.Vertici.Add(New Vertice(1, 0, 0))
+                anta2.Vertici.Add(New Vertice(2, 0, SingoloS * INF.Verso))
+                anta2.Vertici.Add(New Vertice(3, 0, 0))
             End If
-            INF.Polilinee.Add(SxNRO_STB)
+            INF.Polilinee.Add(anta2)
         End If
 
         If INF.Davanzale = 0 Then
