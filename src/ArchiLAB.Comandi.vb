@@ -447,13 +447,12 @@ Partial Public Class ArchiLAB
         ' path resolved afterwards.
         Environment.CurrentDirectory = Cartella_dati
 
-        Dim dialogOpen As New SaveFileDialog
+        Dim dialogSave As New SaveFileDialog
 
-        dialogOpen.Filter = "DataSet (*.xml)|*.xml|Tutti i file (*.*)|*.*"
+        dialogSave.Filter = "DataSet (*.xml)|*.xml|Tutti i file (*.*)|*.*"
         ' Cancel saves nothing.
-        If dialogOpen.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-            Dim NomeFile As String = dialogOpen.FileName
-            SALVATAGGIO_SCHEMI(NomeFile)
+        If dialogSave.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
+            SALVATAGGIO_SCHEMI(dialogSave.FileName)
         End If
     End Sub
     Private Sub btnApri_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApri.Click

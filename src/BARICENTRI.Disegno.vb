@@ -505,9 +505,9 @@ Partial Public Class BARICENTRI
         Dim lato As Single = 3 * DICHIARAZIONE_VARIABILI.passo_griglia
         ' Int rounds toward negative infinity, so the first candidate is the grid node at or below
         ' coordinate - lato; the outer loop walks Y and the inner loop walks X.
-        Dim por_x1 As Single = Int((punto.Y - lato) / DICHIARAZIONE_VARIABILI.passo_griglia) * DICHIARAZIONE_VARIABILI.passo_griglia
+        Dim por_y0 As Single = Int((punto.Y - lato) / DICHIARAZIONE_VARIABILI.passo_griglia) * DICHIARAZIONE_VARIABILI.passo_griglia
         Dim por_y1 As Single = Int(punto.Y + lato)
-        For j As Single = por_x1 To por_y1 Step DICHIARAZIONE_VARIABILI.passo_griglia
+        For j As Single = por_y0 To por_y1 Step DICHIARAZIONE_VARIABILI.passo_griglia
             Dim por_x0 As Single = Int((punto.X - lato) / DICHIARAZIONE_VARIABILI.passo_griglia) * DICHIARAZIONE_VARIABILI.passo_griglia
             Dim por_x2 As Single = Int(punto.X + lato)
 

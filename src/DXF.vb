@@ -11,11 +11,11 @@ Module DXF
         Dim path As String
         Dim ent As Int32
 
-        Dim OpenFileDialog1 = New SaveFileDialog()
-        OpenFileDialog1.Filter = "DataSet (*.dxf)|*.dxf|Tutti i file (*.*)|*.*"
-        If OpenFileDialog1.ShowDialog(Form3D) = System.Windows.Forms.DialogResult.OK Then
+        Dim dialogSave = New SaveFileDialog()
+        dialogSave.Filter = "DataSet (*.dxf)|*.dxf|Tutti i file (*.*)|*.*"
+        If dialogSave.ShowDialog(Form3D) = System.Windows.Forms.DialogResult.OK Then
 
-            path = OpenFileDialog1.FileName
+            path = dialogSave.FileName
             ' FreeFile returns a file number not already in use by this program.
             n_file = FreeFile()
             Dim z_ver, x_ver, y_ver, k_ver As Double

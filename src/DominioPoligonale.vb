@@ -239,7 +239,7 @@ Public Class DominioPoligonale
                 Dim x As Single = xg - dd / 2
                 Dim y As Single = yg + dd / 2
                 Using pc As New Pen(Color.Blue, 2 / (g.Transform.Elements(0)))
-                    g.DrawRectangle(pc, CSng(x), CSng(-y), dd, dd)
+                    g.DrawRectangle(pc, x, -y, dd, dd)
                 End Using
                 'Cerco un punto nel poligono "LARGO rispetto al cursore" e, se positivo, lo coloro di rosso!
                 If My.Forms.BARICENTRI._dragging Then

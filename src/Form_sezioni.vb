@@ -212,8 +212,7 @@ Public Class Form_sezioni
 
     Private Sub Form_sezioni_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.SetStyle(ControlStyles.ResizeRedraw Or ControlStyles.DoubleBuffer Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.UserPaint, True)
-        Dim font As New Font("Century Gothic", 9, FontStyle.Regular)
-        TXTPAD.Font = font
+        TXTPAD.Font = New Font("Century Gothic", 9, FontStyle.Regular)
 
         ' The grid row index is used as the SezioneList index, so both must have the same order.
         ' When the archive has no sections CurrentRow is Nothing, and no properties are computed.

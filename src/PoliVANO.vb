@@ -63,7 +63,7 @@ Public Class PoliVANO
             ' This undoes g.Transform to return to drawing coordinates, so sc_0, sc_3, sc_4 and
             ' sc_5 must describe the same mapping as g.Transform for the circle to land on the
             ' edge.
-            Dim conv As New PointF(CSng((piede.X - g.Transform.Elements(4)) / g.Transform.Elements(0)), CSng((piede.Y - g.Transform.Elements(5)) / g.Transform.Elements(3)))
+            Dim conv As New PointF((piede.X - g.Transform.Elements(4)) / g.Transform.Elements(0), (piede.Y - g.Transform.Elements(5)) / g.Transform.Elements(3))
             g.DrawEllipse(penna, (conv.X) - 10 / g.Transform.Elements(0), (conv.Y) - 10 / g.Transform.Elements(0), 20 / g.Transform.Elements(0), 20 / g.Transform.Elements(0))
             DISEGNO.QuotaX(g, conv, New PointF(Me.Vertici(0).X, -Me.Vertici(0).Y), dim_freccia, dim_testo, "Arial", 8 / scala, "", Color.Red, Color.Red, "0")
             Dim DeltaX As Single = (p2.X - p1.X)
@@ -82,7 +82,7 @@ Public Class PoliVANO
             p2 = New PointF(Me.Vertici(index + 1).X * sc_0 + sc_4, -Me.Vertici(index + 1).Y * sc_3 + sc_5)
             If Algoritmi.DistToSegment(p.X, p.Y, p1.X, p1.Y, p2.X, p2.Y) < dist Then
                 piede = Algoritmi.PiedePerpendicolare(p.X, p.Y, p1.X, p1.Y, p2.X, p2.Y)
-                Dim conv As New PointF(CSng((piede.X - g.Transform.Elements(4)) / g.Transform.Elements(0)), CSng((piede.Y - g.Transform.Elements(5)) / g.Transform.Elements(3)))
+                Dim conv As New PointF((piede.X - g.Transform.Elements(4)) / g.Transform.Elements(0), (piede.Y - g.Transform.Elements(5)) / g.Transform.Elements(3))
                 g.DrawEllipse(penna, conv.X - 10 / g.Transform.Elements(0), conv.Y - 10 / g.Transform.Elements(0), 20 / g.Transform.Elements(0), 20 / g.Transform.Elements(0))
                 DISEGNO.QuotaX(g, New PointF(Me.Vertici(index).X, -Me.Vertici(index).Y), conv, dim_freccia, dim_testo, "Arial", 8 / scala, "", Color.Red, Color.Red, "0")
                 Dim DeltaX As Single = (p2.X - p1.X)

@@ -50,9 +50,7 @@ Public Class Polilinea
 
         ' The result is black, solid, width 0.001, flagged highlighted and selected, and has no
         ' vertex list.
-        Dim ret As New Polilinea(Color.Black, True, True, 0.001, "Solid")
-
-        Return ret
+        Return New Polilinea(Color.Black, True, True, 0.001, "Solid")
     End Function
 
     ''' <summary>

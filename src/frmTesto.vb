@@ -10,7 +10,7 @@ Public Class frmTesto
     Private parola As String
     Private indice As Integer
     Private font_iniziale As String = "Century Gothic"
-    Private grandezza_font As Integer = CInt("14")
+    Private grandezza_font As Integer = 14
     Private newfont As FontStyle
     Private Sub sistema_font()
         Dim vecchiofont As Font
@@ -71,12 +71,9 @@ Public Class frmTesto
     Private Sub Principale_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         Dim font_instagranti As New System.Drawing.Text.InstalledFontCollection
         Dim cont As Short
-        Dim merge As String
-        merge = ""
 
         For Each t As FontFamily In font_instagranti.Families ' la prima variabile è simile ad un array quindi ogni volta assumerà un cella, la seconda no, aventi lo stesso nome, quindi si è utilizzata un'altro for each.
-            merge = t.Name
-            cbfont.Items.Add(merge)
+            cbfont.Items.Add(t.Name)
         Next
 
         cbfont.Text = font_iniziale
@@ -152,9 +149,9 @@ Public Class frmTesto
             ' Text below 1 or not a number fails here; for example "abc" throws, the catch sets
             ' "1", and the handler runs again and applies a 1-pixel font. An empty box is left empty.
             If CDbl(cbgrandezza.Text) >= 1 AndAlso CBool(Int(cbgrandezza.Text)) = True Then
-                Dim newfont As Font
-                newfont = New Font(cbfont.Text, cbgrandezza.Text, FontStyle.Regular, GraphicsUnit.Pixel)
-                box.SelectionFont = New Font(newfont, FontStyle.Regular)
+                Dim fo As Font
+                fo = New Font(cbfont.Text, cbgrandezza.Text, FontStyle.Regular, GraphicsUnit.Pixel)
+                box.SelectionFont = New Font(fo, FontStyle.Regular)
             End If
         Catch ex As Exception
             If cbgrandezza.Text.Trim() <> "" Then cbgrandezza.Text = 1
@@ -182,9 +179,9 @@ Public Class frmTesto
             ' impostato is set only when Load runs in create mode, so in edit mode a font change
             ' does not reach the selection.
             If impostato = True Then
-                Dim newfont As Font
-                newfont = New Font(cbfont.Text, cbgrandezza.Text, FontStyle.Regular, GraphicsUnit.Pixel)
-                box.SelectionFont = New Font(newfont, FontStyle.Regular)
+                Dim fo As Font
+                fo = New Font(cbfont.Text, cbgrandezza.Text, FontStyle.Regular, GraphicsUnit.Pixel)
+                box.SelectionFont = New Font(fo, FontStyle.Regular)
             End If
         Catch ex As Exception
 

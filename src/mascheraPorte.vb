@@ -194,7 +194,7 @@ Public Class mascheraPorte
             For i = 0 To 5
                 ' The step is PI/10, so i = 0..5 runs from 0 to 90 degrees in 18-degree steps. At
                 ' i = 5 the point is (0, width*100*Verso), which is the tip of the leaf.
-                angolo = 0.3141592653589793 * i
+                angolo = Math.PI / 10 * i
                 Arco.Vertici.Add(New Vertice(i + 2, INF.Larghezza * 100 * Cos(angolo), INF.Larghezza * 100 * Sin(angolo) * INF.Verso))
             Next
         End If
@@ -202,7 +202,7 @@ Public Class mascheraPorte
         If INF.Apertura = -1 Then
             Arco.Vertici.Add(New Vertice(1, INF.Larghezza * 100, 0))
             For i = 0 To 5
-                angolo = 0.3141592653589793 * i
+                angolo = Math.PI / 10 * i
                 ' The 1 - Cos term mirrors the arc so that it is centred on the hinge at x =
                 ' width*100.
                 Arco.Vertici.Add(New Vertice(i + 2, INF.Larghezza * 100 * (1 - Cos(angolo)), INF.Larghezza * 100 * Sin(angolo) * INF.Verso))
