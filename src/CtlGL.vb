@@ -254,10 +254,10 @@ Imports System.Drawing.Imaging
             mcd = (pfd.dwFlags And 64) <> 0 And (pfd.dwFlags And Gdi.PFD_GENERIC_ACCELERATED) <> 0
             soft = (pfd.dwFlags And 64) <> 0 And (pfd.dwFlags And Gdi.PFD_GENERIC_ACCELERATED) = 0
             icd = (pfd.dwFlags And 64) = 0 And (pfd.dwFlags And Gdi.PFD_GENERIC_ACCELERATED) = 0
-            isOpenGL = (pfd.dwFlags And 32) <> 0
-            isWindow = (pfd.dwFlags And 4) <> 0
+            isOpenGL = (pfd.dwFlags And Gdi.PFD_SUPPORT_OPENGL) <> 0
+            isWindow = (pfd.dwFlags And Gdi.PFD_DRAW_TO_WINDOW) <> 0
             isBitmap = (pfd.dwFlags And 8) <> 0
-            dbuff = (pfd.dwFlags And 1) <> 0
+            dbuff = (pfd.dwFlags And Gdi.PFD_DOUBLEBUFFER) <> 0
 
             qual = 0
             ' Weights form a strict priority: each one is larger than the sum of all weights below
@@ -469,10 +469,6 @@ Imports System.Drawing.Imaging
         Static Active As Boolean
         '---------------
         Dim Z As Integer
-        ' Moves each channel of Colore towards Perc percent of itself as Valore goes from 1 to 0;
-        ' Valore is clamped to 0..1 and Perc to 0..100. With Perc = 70, a channel of 200 gives 140
-        ' at Valore 0, 170 at 0.5 and 200 at 1. The r and b names swap twice, so every byte ends
-        ' where it started.
         Dim xp As Texture_Type
         '---------------
 
@@ -632,7 +628,7 @@ Imports System.Drawing.Imaging
         OGLCoord(1) = Riscala(objY, -Range, Range, -m_Scala, m_Scala)
         OGLCoord(2) = Riscala(objZ, -Range, Range, -m_Scala, m_Scala)
 
-        Return (Esito = 1)
+        Return (Esito = Gl.GL_TRUE)
 
     End Function
 
@@ -658,7 +654,7 @@ Imports System.Drawing.Imaging
         objZ = Riscala(objZ, -m_Scala, m_Scala, -Range, Range)
 
         Esito = Glu.gluProject(objX, objY, objZ, mvmatrix, projmatrix, Viewport, winX, winY, winZ)
-        Return (Esito = 1)
+        Return (Esito = Gl.GL_TRUE)
 
     End Function
 
@@ -1918,9 +1914,7 @@ Imports System.Drawing.Imaging
     End Function
 
     Public Sub gluTessBeginPolygon(ByVal tess As myTessellator)
-        Dim myUserPointer As IntPtr
-
-        Glu.gluTessBeginPolygon(tess.t, myUserPointer)
+        Glu.gluTessBeginPolygon(tess.t, IntPtr.Zero)
     End Sub
 
     Public Sub gluTessEndPolygon(ByVal tess As myTessellator)
@@ -2735,6 +2729,10 @@ Errore:
 
 #Region "Rescaling & color"
 
+    ' Moves each channel of Colore towards Perc percent of itself as Valore goes from 1 to 0;
+    ' Valore is clamped to 0..1 and Perc to 0..100. With Perc = 70, a channel of 200 gives 140
+    ' at Valore 0, 170 at 0.5 and 200 at 1. The r and b names swap twice, so every byte ends
+    ' where it started.
     Private Function ScalaColoreRGB(ByVal Colore As Integer, ByVal Valore As Double, ByVal Perc As Double) As Integer
         Dim r, G, b As Integer
         Dim r1, G1, b1 As Double
@@ -2747,9 +2745,9 @@ Errore:
 
         Scomponi_RGB(Colore, r, G, b)
 
-        r1 = CDbl(b) * CDbl(Perc) / 100
-        G1 = CDbl(G) * CDbl(Perc) / 100
-        b1 = CDbl(r) * CDbl(Perc) / 100
+        r1 = CDbl(b) * Perc / 100
+        G1 = CDbl(G) * Perc / 100
+        b1 = CDbl(r) * Perc / 100
 
         r2 = CInt(Riscala(Valore, 0, 1, r1, b))
         G2 = CInt(Riscala(Valore, 0, 1, G1, G))

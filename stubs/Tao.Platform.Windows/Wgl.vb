@@ -77,7 +77,7 @@ Namespace Tao.Platform.Windows
                         Next
                     Next
                     Glx.glNewList(listBase + i, &H1300)   ' GL_COMPILE
-                    Glx.glBitmap(w, h, 0, CSng(desc), adv, 0, bits)
+                    Glx.glBitmap(w, h, 0, desc, adv, 0, bits)
                     Glx.glEndList()
                 Next
             End Using
