@@ -184,127 +184,127 @@ Partial Public Class ArchiLAB
                 Exit Sub
             End Try
             Try
-            dxf_open_file_schema(n_file)
-            ' n_handle goes up by one after every call, so each record written gets its own
-            ' increasing number. The starting value is kept as it stands.
-            Dim n_handle As Integer = 173
-            Dim x_x As Double
-            Dim y_y As Double
-            Dim z_z As Double
-            Dim angolo As Double
-            For Each PoliVANO_exp In SCHEMA
-                '
-                'disegno dell'ambiente
-                '
-                dxf_open_poly_vano(n_file, n_handle, PoliVANO_exp.Nome, PoliVANO_exp.Spessore, 0)
-                n_handle += 1
-                For Each Vertice_poly_vano_exp In PoliVANO_exp.Vertici
-                    x_x = Vertice_poly_vano_exp.X
-                    y_y = Vertice_poly_vano_exp.Y
-                    z_z = 0.0
-                    angolo = 0.0
-                    dxf_vertex_vano(n_file, n_handle, x_x, y_y, z_z, angolo)
+                dxf_open_file_schema(n_file)
+                ' n_handle goes up by one after every call, so each record written gets its own
+                ' increasing number. The starting value is kept as it stands.
+                Dim n_handle As Integer = 173
+                Dim x_x As Double
+                Dim y_y As Double
+                Dim z_z As Double
+                Dim angolo As Double
+                For Each PoliVANO_exp In SCHEMA
+                    '
+                    'disegno dell'ambiente
+                    '
+                    dxf_open_poly_vano(n_file, n_handle, PoliVANO_exp.Nome, PoliVANO_exp.Spessore, 0)
                     n_handle += 1
-                Next
-                ' The first vertex is written again to close the outline, so a square of 4
-                ' vertices gives 5 vertex records. This needs at least one vertex; an empty list
-                ' throws here.
-                x_x = PoliVANO_exp.Vertici.Item(0).X
-                y_y = PoliVANO_exp.Vertici.Item(0).Y
-                z_z = 0.0
-                angolo = 0.0
-                dxf_vertex_vano(n_file, n_handle, x_x, y_y, z_z, angolo)
-                n_handle += 1
-                dxf_close_poly_vano(n_file, n_handle)
-                n_handle += 1
-                '
-                'disegno Arredamento 
-                '
-                For Each Arredo_exp In PoliVANO_exp.Arredi
-                    For Each Polilinea_arredo_exp In Arredo_exp.Polilinee
-                        If Polilinea_arredo_exp.Vertici.Count = 0 Then Continue For
-                        ' Furniture, opening and footprint outlines all use the room's name and
-                        ' differ only in the last argument: 252, 3 and 2.
-                        dxf_open_poly_vano(n_file, n_handle, PoliVANO_exp.Nome, 0, 252)
-                        n_handle += 1
-                        For Each Vertice_polilinea_arredo_exp In Polilinea_arredo_exp.Vertici
-                            x_x = Vertice_polilinea_arredo_exp.X
-                            y_y = Vertice_polilinea_arredo_exp.Y
-                            z_z = 0.0
-                            angolo = 0.0
-                            dxf_vertex_vano(n_file, n_handle, x_x, y_y, z_z, angolo)
-                            n_handle += 1
-                        Next
-                        x_x = Polilinea_arredo_exp.Vertici.Item(0).X
-                        y_y = Polilinea_arredo_exp.Vertici.Item(0).Y
-                        z_z = 0.0
-                        angolo = 0.0
-                        dxf_vertex_vano(n_file, n_handle, x_x, y_y, z_z, angolo)
-                        n_handle += 1
-                        dxf_close_poly_vano(n_file, n_handle)
-                        n_handle += 1
-                    Next
-                Next
-
-                '
-                'disegno infisso 
-                '
-                For Each infisso_exp In PoliVANO_exp.Infissi
-                    For Each polilinea_infisso_exp In infisso_exp.Polilinee
-                        If polilinea_infisso_exp.Vertici.Count = 0 Then Continue For
-                        dxf_open_poly_vano(n_file, n_handle, PoliVANO_exp.Nome, 0, 3)
-                        n_handle += 1
-                        For Each Vertice_polilinea_infisso_exp In polilinea_infisso_exp.Vertici
-                            x_x = Vertice_polilinea_infisso_exp.X
-                            y_y = Vertice_polilinea_infisso_exp.Y
-                            z_z = 0.0
-                            angolo = 0.0
-                            dxf_vertex_vano(n_file, n_handle, x_x, y_y, z_z, angolo)
-                            n_handle += 1
-                        Next
-                        x_x = polilinea_infisso_exp.Vertici.Item(0).X
-                        y_y = polilinea_infisso_exp.Vertici.Item(0).Y
-                        z_z = 0.0
-                        angolo = 0.0
-                        dxf_vertex_vano(n_file, n_handle, x_x, y_y, z_z, angolo)
-                        n_handle += 1
-                        dxf_close_poly_vano(n_file, n_handle)
-                        n_handle += 1
-                    Next
-                    If infisso_exp.Ingombro IsNot Nothing AndAlso infisso_exp.Ingombro.Vertici.Count > 0 Then
-                    dxf_open_poly_vano(n_file, n_handle, PoliVANO_exp.Nome, 0, 2)
-                    n_handle += 1
-                    ' A footprint is written only when the opening has one with at least one vertex.
-                    ' The read only sets Ingombro when an "Ingombro_INF" table exists.
-                    For Each Vertice_infisso_ingombro_exp In infisso_exp.Ingombro.Vertici
-                        x_x = Vertice_infisso_ingombro_exp.X
-                        y_y = Vertice_infisso_ingombro_exp.Y
+                    For Each Vertice_poly_vano_exp In PoliVANO_exp.Vertici
+                        x_x = Vertice_poly_vano_exp.X
+                        y_y = Vertice_poly_vano_exp.Y
                         z_z = 0.0
                         angolo = 0.0
                         dxf_vertex_vano(n_file, n_handle, x_x, y_y, z_z, angolo)
                         n_handle += 1
                     Next
-                    x_x = infisso_exp.Ingombro.Vertici.Item(0).X
-                    y_y = infisso_exp.Ingombro.Vertici.Item(0).Y
+                    ' The first vertex is written again to close the outline, so a square of 4
+                    ' vertices gives 5 vertex records. This needs at least one vertex; an empty list
+                    ' throws here.
+                    x_x = PoliVANO_exp.Vertici.Item(0).X
+                    y_y = PoliVANO_exp.Vertici.Item(0).Y
                     z_z = 0.0
                     angolo = 0.0
                     dxf_vertex_vano(n_file, n_handle, x_x, y_y, z_z, angolo)
                     n_handle += 1
                     dxf_close_poly_vano(n_file, n_handle)
                     n_handle += 1
-                    End If
+                    '
+                    'disegno Arredamento 
+                    '
+                    For Each Arredo_exp In PoliVANO_exp.Arredi
+                        For Each Polilinea_arredo_exp In Arredo_exp.Polilinee
+                            If Polilinea_arredo_exp.Vertici.Count = 0 Then Continue For
+                            ' Furniture, opening and footprint outlines all use the room's name and
+                            ' differ only in the last argument: 252, 3 and 2.
+                            dxf_open_poly_vano(n_file, n_handle, PoliVANO_exp.Nome, 0, 252)
+                            n_handle += 1
+                            For Each Vertice_polilinea_arredo_exp In Polilinea_arredo_exp.Vertici
+                                x_x = Vertice_polilinea_arredo_exp.X
+                                y_y = Vertice_polilinea_arredo_exp.Y
+                                z_z = 0.0
+                                angolo = 0.0
+                                dxf_vertex_vano(n_file, n_handle, x_x, y_y, z_z, angolo)
+                                n_handle += 1
+                            Next
+                            x_x = Polilinea_arredo_exp.Vertici.Item(0).X
+                            y_y = Polilinea_arredo_exp.Vertici.Item(0).Y
+                            z_z = 0.0
+                            angolo = 0.0
+                            dxf_vertex_vano(n_file, n_handle, x_x, y_y, z_z, angolo)
+                            n_handle += 1
+                            dxf_close_poly_vano(n_file, n_handle)
+                            n_handle += 1
+                        Next
+                    Next
+
+                    '
+                    'disegno infisso 
+                    '
+                    For Each infisso_exp In PoliVANO_exp.Infissi
+                        For Each polilinea_infisso_exp In infisso_exp.Polilinee
+                            If polilinea_infisso_exp.Vertici.Count = 0 Then Continue For
+                            dxf_open_poly_vano(n_file, n_handle, PoliVANO_exp.Nome, 0, 3)
+                            n_handle += 1
+                            For Each Vertice_polilinea_infisso_exp In polilinea_infisso_exp.Vertici
+                                x_x = Vertice_polilinea_infisso_exp.X
+                                y_y = Vertice_polilinea_infisso_exp.Y
+                                z_z = 0.0
+                                angolo = 0.0
+                                dxf_vertex_vano(n_file, n_handle, x_x, y_y, z_z, angolo)
+                                n_handle += 1
+                            Next
+                            x_x = polilinea_infisso_exp.Vertici.Item(0).X
+                            y_y = polilinea_infisso_exp.Vertici.Item(0).Y
+                            z_z = 0.0
+                            angolo = 0.0
+                            dxf_vertex_vano(n_file, n_handle, x_x, y_y, z_z, angolo)
+                            n_handle += 1
+                            dxf_close_poly_vano(n_file, n_handle)
+                            n_handle += 1
+                        Next
+                        If infisso_exp.Ingombro IsNot Nothing AndAlso infisso_exp.Ingombro.Vertici.Count > 0 Then
+                            dxf_open_poly_vano(n_file, n_handle, PoliVANO_exp.Nome, 0, 2)
+                            n_handle += 1
+                            ' A footprint is written only when the opening has one with at least one vertex.
+                            ' The read only sets Ingombro when an "Ingombro_INF" table exists.
+                            For Each Vertice_infisso_ingombro_exp In infisso_exp.Ingombro.Vertici
+                                x_x = Vertice_infisso_ingombro_exp.X
+                                y_y = Vertice_infisso_ingombro_exp.Y
+                                z_z = 0.0
+                                angolo = 0.0
+                                dxf_vertex_vano(n_file, n_handle, x_x, y_y, z_z, angolo)
+                                n_handle += 1
+                            Next
+                            x_x = infisso_exp.Ingombro.Vertici.Item(0).X
+                            y_y = infisso_exp.Ingombro.Vertici.Item(0).Y
+                            z_z = 0.0
+                            angolo = 0.0
+                            dxf_vertex_vano(n_file, n_handle, x_x, y_y, z_z, angolo)
+                            n_handle += 1
+                            dxf_close_poly_vano(n_file, n_handle)
+                            n_handle += 1
+                        End If
+                    Next
                 Next
-            Next
-            '
-            'disegno testo
-            '
-            For Each PoliVANO_indice_exp In SCHEMA
-                ' Labels are written after all geometry. Each uses the room name as both text and
-                ' layer, with colour 1 and height 10, at the room's Posizione.
-                dxf_testo(n_file, PoliVANO_indice_exp.Nome, PoliVANO_indice_exp.Nome, 1, 10, PoliVANO_indice_exp.Posizione)
-            Next
-            dxf_close_file_schema(n_file)
-            ' The DXF section is closed first, then the file number is released.
+                '
+                'disegno testo
+                '
+                For Each PoliVANO_indice_exp In SCHEMA
+                    ' Labels are written after all geometry. Each uses the room name as both text and
+                    ' layer, with colour 1 and height 10, at the room's Posizione.
+                    dxf_testo(n_file, PoliVANO_indice_exp.Nome, PoliVANO_indice_exp.Nome, 1, 10, PoliVANO_indice_exp.Posizione)
+                Next
+                dxf_close_file_schema(n_file)
+                ' The DXF section is closed first, then the file number is released.
             Finally
                 FileClose(n_file)
             End Try

@@ -265,22 +265,22 @@ Module DXF
             ' Codes and values are read in pairs, so the group code is always in line1 and its
             ' value in line2.
             Try
-            Do
+                Do
 
-                GetLineCouple(theReader, line1, line2)
-                If line1 = "0" And line2 = "LWPOLYLINE" Then
-                    LWPolylineModule(theReader)
+                    GetLineCouple(theReader, line1, line2)
+                    If line1 = "0" And line2 = "LWPOLYLINE" Then
+                        LWPolylineModule(theReader)
 
-                End If
-                If line1 = "0" And line2 = "POLYLINE" Then
-                    PolylineModule(theReader)
+                    End If
+                    If line1 = "0" And line2 = "POLYLINE" Then
+                        PolylineModule(theReader)
 
-                End If
-            Loop Until line2 = "EOF" OrElse line1 Is Nothing
+                    End If
+                Loop Until line2 = "EOF" OrElse line1 Is Nothing
             Finally
-            theReader.DiscardBufferedData()
-            theSourceFile = Nothing
-            theReader.Close()
+                theReader.DiscardBufferedData()
+                theSourceFile = Nothing
+                theReader.Close()
             End Try
         End If
 

@@ -41,67 +41,67 @@ Public Class Form_sezioni
             fattore = e.Graphics.Transform.Elements(0)
             Using font As New Font("arial", 8 / fattore, FontStyle.Regular)
 
-            'disegno il punto della sezione nel nuovo sistema di riferimento
-            ReDim punti_sezione(GrigliaCoordinate.RowCount - 1)
-            Dim i As Integer
-            For i = 0 To GrigliaCoordinate.RowCount - 1
-                punti_sezione(i).X = GrigliaCoordinate.Item(1, i).Value
-                ' Y is negated because screen Y grows downward while section Y grows upward.
-                punti_sezione(i).Y = -GrigliaCoordinate.Item(2, i).Value
-            Next
-
-            e.Graphics.FillPolygon(Brushes.Gainsboro, punti_sezione)
-            Using penBordo As New Pen(Color.Black, 3 / fattore)
-                e.Graphics.DrawPolygon(penBordo, punti_sezione)
-            End Using
-            If btnvertici.Checked = True Then
-                For k As Integer = 0 To GrigliaCoordinate.RowCount - 1 'disegno il numero dei punti poligonali
-                    ' Labels are 1-based row positions, not the values in the N° column.
-                    e.Graphics.DrawString(k + 1, font, Brushes.Black, punti_sezione(k).X, punti_sezione(k).Y)
+                'disegno il punto della sezione nel nuovo sistema di riferimento
+                ReDim punti_sezione(GrigliaCoordinate.RowCount - 1)
+                Dim i As Integer
+                For i = 0 To GrigliaCoordinate.RowCount - 1
+                    punti_sezione(i).X = GrigliaCoordinate.Item(1, i).Value
+                    ' Y is negated because screen Y grows downward while section Y grows upward.
+                    punti_sezione(i).Y = -GrigliaCoordinate.Item(2, i).Value
                 Next
-            End If
-            Using pen1 As New Pen(Color.Black, 0.001)
-            Dim dash() As Single = {15 / fattore, 5 / fattore, 3 / fattore, 5 / fattore, 15 / fattore}
-            pen1.DashPattern = dash
-            Dim rxc As Single
-            Dim ryc As Single
 
-            ' These are radii of gyration, sqrt(I/A). With A = 100, Iξ = 900 and Iη = 400, rxc = 3
-            ' and ryc = 2.
-            ryc = Math.Sqrt(Proprietà(13) / Proprietà(1))
-            rxc = Math.Sqrt(Proprietà(12) / Proprietà(1))
-
-            Try
-
-
-                e.Graphics.TranslateTransform(xG, -zG)
-
-                ' The angle is negated because the Y axis was flipped.
-                e.Graphics.RotateTransform(-THrot)
-
-                Dim rx As Single
-                Dim ry As Single
-                ' The axes are drawn 10% longer than the ellipse semi-axes. They are swapped on
-                ' purpose: the semi-axis along ξ is sqrt(Iη/A).
-                rx = ryc * 1.1
-                ry = rxc * 1.1
-
-                e.Graphics.DrawLine(pen1, -rx, 0, rx, 0)
-                e.Graphics.DrawLine(pen1, 0, -ry, 0, ry)
-
-
-                Using penEllisse As New Pen(Color.Red, 0.01)
-                    e.Graphics.DrawEllipse(penEllisse, -ryc, -rxc, 2 * ryc, 2 * rxc)
+                e.Graphics.FillPolygon(Brushes.Gainsboro, punti_sezione)
+                Using penBordo As New Pen(Color.Black, 3 / fattore)
+                    e.Graphics.DrawPolygon(penBordo, punti_sezione)
                 End Using
+                If btnvertici.Checked = True Then
+                    For k As Integer = 0 To GrigliaCoordinate.RowCount - 1 'disegno il numero dei punti poligonali
+                        ' Labels are 1-based row positions, not the values in the N° column.
+                        e.Graphics.DrawString(k + 1, font, Brushes.Black, punti_sezione(k).X, punti_sezione(k).Y)
+                    Next
+                End If
+                Using pen1 As New Pen(Color.Black, 0.001)
+                    Dim dash() As Single = {15 / fattore, 5 / fattore, 3 / fattore, 5 / fattore, 15 / fattore}
+                    pen1.DashPattern = dash
+                    Dim rxc As Single
+                    Dim ryc As Single
 
-                ' The rotation and the translation are undone in reverse order to their
-                ' application.
-                e.Graphics.RotateTransform(THrot)
-                e.Graphics.TranslateTransform(-xG, zG)
-            Catch ex As Exception
+                    ' These are radii of gyration, sqrt(I/A). With A = 100, Iξ = 900 and Iη = 400, rxc = 3
+                    ' and ryc = 2.
+                    ryc = Math.Sqrt(Proprietà(13) / Proprietà(1))
+                    rxc = Math.Sqrt(Proprietà(12) / Proprietà(1))
 
-            End Try
-            End Using
+                    Try
+
+
+                        e.Graphics.TranslateTransform(xG, -zG)
+
+                        ' The angle is negated because the Y axis was flipped.
+                        e.Graphics.RotateTransform(-THrot)
+
+                        Dim rx As Single
+                        Dim ry As Single
+                        ' The axes are drawn 10% longer than the ellipse semi-axes. They are swapped on
+                        ' purpose: the semi-axis along ξ is sqrt(Iη/A).
+                        rx = ryc * 1.1
+                        ry = rxc * 1.1
+
+                        e.Graphics.DrawLine(pen1, -rx, 0, rx, 0)
+                        e.Graphics.DrawLine(pen1, 0, -ry, 0, ry)
+
+
+                        Using penEllisse As New Pen(Color.Red, 0.01)
+                            e.Graphics.DrawEllipse(penEllisse, -ryc, -rxc, 2 * ryc, 2 * rxc)
+                        End Using
+
+                        ' The rotation and the translation are undone in reverse order to their
+                        ' application.
+                        e.Graphics.RotateTransform(THrot)
+                        e.Graphics.TranslateTransform(-xG, zG)
+                    Catch ex As Exception
+
+                    End Try
+                End Using
             End Using
 
         Catch ex As Exception

@@ -188,23 +188,23 @@ Public Class PROFILARIO
         prf = Nothing
         prf = New Profilato      'Inserisco un nuovo profilo
         Try
-        Do
+            Do
 
-            GetLineCouple(reader, line1, line2)
+                GetLineCouple(reader, line1, line2)
 
-            If line1 = "0" And line2 = "LWPOLYLINE" Then
-                LWPolylineModule(reader)
-            End If
-            If line1 = "0" And line2 = "POLYLINE" Then
-                PolylineModule(reader)
-            End If
-        Loop While line2 <> "EOF" AndAlso line2 IsNot Nothing
+                If line1 = "0" And line2 = "LWPOLYLINE" Then
+                    LWPolylineModule(reader)
+                End If
+                If line1 = "0" And line2 = "POLYLINE" Then
+                    PolylineModule(reader)
+                End If
+            Loop While line2 <> "EOF" AndAlso line2 IsNot Nothing
 
 
         Finally
-        reader.DiscardBufferedData()
-        theSourceFile = Nothing
-        reader.Close()
+            reader.DiscardBufferedData()
+            theSourceFile = Nothing
+            reader.Close()
         End Try
     End Sub
     Private Sub GetLineCouple(ByVal theReader As System.IO.StreamReader, ByRef line1 As String, ByRef line2 As String)

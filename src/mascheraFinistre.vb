@@ -130,11 +130,10 @@ Public Class mascheraFinistre
 
             Crea_finestra(INF, ArchiLAB.spessore_lato) 'chiamo la  routine di disegno 
 
-            ' If Add throws, the error is shown, the result becomes Cancel, and the button is still unchecked below.
+            ' If Add throws, the error is shown and the button is still unchecked below.
             Try
                 _topVano.Infissi.Add(INF)
             Catch EX As Exception
-                Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
                 MsgBox(EX.Message, MsgBoxStyle.Exclamation)
             End Try
             ArchiLAB.btnFinestre.Checked = False
