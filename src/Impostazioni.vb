@@ -105,62 +105,62 @@ Public Class Impostazioni
     End Sub
 
     ''' <summary>
-    ''' The text is converted implicitly, so non-numeric text throws. A maximum below Value clamps
-    ''' Value without a Scroll event, so scalaFORZE keeps its old value until the slider moves.
+    ''' Text that is not a number leaves the limit as it was. A maximum below Value clamps Value
+    ''' without a Scroll event, so scalaFORZE keeps its old value until the slider moves.
     ''' </summary>
     Private Sub FORZEmax_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles FORZEmax.Leave
-        TrackFORZE.Maximum = FORZEmax.Text
+        If IsNumeric(FORZEmax.Text) Then TrackFORZE.Maximum = FORZEmax.Text
     End Sub
 
     Private Sub FORZEmin_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles FORZEmin.Leave
-        TrackFORZE.Minimum = FORZEmin.Text
+        If IsNumeric(FORZEmin.Text) Then TrackFORZE.Minimum = FORZEmin.Text
     End Sub
 
     Private Sub MOMmin_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MOMmin.Leave
-        TrackMOM.Minimum = MOMmin.Text
+        If IsNumeric(MOMmin.Text) Then TrackMOM.Minimum = MOMmin.Text
     End Sub
 
     Private Sub MOMmax_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MOMmax.Leave
-        TrackMOM.Maximum = MOMmax.Text
+        If IsNumeric(MOMmax.Text) Then TrackMOM.Maximum = MOMmax.Text
     End Sub
 
     Private Sub Umax_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Umax.Leave
-        TrackU.Maximum = Umax.Text
+        If IsNumeric(Umax.Text) Then TrackU.Maximum = Umax.Text
     End Sub
 
     Private Sub Umin_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Umin.Leave
-        TrackU.Minimum = Umin.Text
+        If IsNumeric(Umin.Text) Then TrackU.Minimum = Umin.Text
     End Sub
 
     Private Sub nodiMIN_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles nodiMIN.Leave
-        TrackNODI.Minimum = nodiMIN.Text
+        If IsNumeric(nodiMIN.Text) Then TrackNODI.Minimum = nodiMIN.Text
     End Sub
 
     Private Sub nodiMAX_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles nodiMAX.Leave
-        TrackNODI.Maximum = nodiMAX.Text
+        If IsNumeric(nodiMAX.Text) Then TrackNODI.Maximum = nodiMAX.Text
     End Sub
 
     Private Sub RisultatiMin_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles RisultatiMin.Leave
-        TrackRisultati.Minimum = RisultatiMin.Text
+        If IsNumeric(RisultatiMin.Text) Then TrackRisultati.Minimum = RisultatiMin.Text
     End Sub
 
     Private Sub RisultatiMax_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles RisultatiMax.Leave
-        TrackRisultati.Maximum = RisultatiMax.Text
+        If IsNumeric(RisultatiMax.Text) Then TrackRisultati.Maximum = RisultatiMax.Text
     End Sub
 
     Private Sub carichiMIN_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles carichiMIN.Leave
-        TrackCARICHI.Minimum = carichiMIN.Text
+        If IsNumeric(carichiMIN.Text) Then TrackCARICHI.Minimum = carichiMIN.Text
     End Sub
 
     Private Sub carichiMAX_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles carichiMAX.Leave
-        TrackCARICHI.Maximum = carichiMAX.Text
+        If IsNumeric(carichiMAX.Text) Then TrackCARICHI.Maximum = carichiMAX.Text
     End Sub
 
     Private Sub PuntiMax_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles PuntiMax.Leave
-        TrackPunti.Maximum = PuntiMax.Text
+        If IsNumeric(PuntiMax.Text) Then TrackPunti.Maximum = PuntiMax.Text
     End Sub
 
     Private Sub PuntiMin_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles PuntiMin.Leave
-        TrackPunti.Minimum = PuntiMin.Text
+        If IsNumeric(PuntiMin.Text) Then TrackPunti.Minimum = PuntiMin.Text
     End Sub
 End Class

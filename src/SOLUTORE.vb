@@ -344,10 +344,11 @@ Friend Module SOLUTORE
                     If EFREE(MKE) = 0 Then GoTo 304
                     ' Banded storage: global entry (row, col) is kept at FSTIFF(row, col - row +
                     ' 1), so column 1 is the diagonal. For example, equations 4 and 7 go to
-                    ' FSTIFF(4, 4). BAND ends as the largest such column index, which is the half
-                    ' bandwidth including the diagonal.
-                    L = EFREE(NKE)
-                    M = EFREE(MKE) - L + 1
+                    ' FSTIFF(4, 4). The matrix is symmetric, so when Nodo_j has the lower
+                    ' equations the entry goes to its mirror above the diagonal. BAND ends as the
+                    ' largest such column index, which is the half bandwidth including the diagonal.
+                    L = Math.Min(EFREE(NKE), EFREE(MKE))
+                    M = Math.Abs(EFREE(MKE) - EFREE(NKE)) + 1
                     If M > BAND Then
                         BAND = M
                     End If
@@ -357,20 +358,20 @@ Friend Module SOLUTORE
         Next k
 
         'Calcolo della rigidezza dei vincoli
-        For k = 1 To NMEMB
-            INN = MEMB(k, 1)
-            JNN = MEMB(k, 2)
+        ' Each node's springs go once onto the diagonal of its own free DOFs.
+        For Each Nodo As Nodo In LISTA_NODI
+            INN = Nodo.j
+            YY(1) = Nodo.Kx
+            YY(2) = Nodo.Ky
+            YY(3) = Nodo.Kr
 
             EFREE(1) = FREE(3 * INN - 2)
             EFREE(2) = FREE(3 * INN - 1)
             EFREE(3) = FREE(3 * INN)
-            EFREE(4) = FREE(3 * JNN - 2)
-            EFREE(5) = FREE(3 * JNN - 1)
-            EFREE(6) = FREE(3 * JNN)
 
-            For NKE = 1 To 6
+            For NKE = 1 To 3
                 If EFREE(NKE) = 0 Then GoTo 103
-                For MKE = NKE To 6
+                For MKE = NKE To 3
                     If EFREE(MKE) = 0 Then GoTo 104
                     L = EFREE(NKE)
                     M = EFREE(MKE) - L + 1
@@ -381,7 +382,7 @@ Friend Module SOLUTORE
                     GoTo 103
 104:            Next MKE
 103:        Next NKE
-        Next k
+        Next
     End Sub
 
     'Coefficienti rigidezza legati al vincolo asta-nodi

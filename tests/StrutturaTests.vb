@@ -124,6 +124,31 @@ Public Class StrutturaTests
     End Sub
 
     <Fact>
+    Public Sub Asta_percorsa_a_ritroso_e_molla_al_nodo_comune()
+        Usa_cartella_dati()
+        CALNEVEX.My.MyProject.Forms.Form_sezioni.Apri_archivio()
+        Try
+            ' A 6 m cantilever in two members, the second drawn from its tip back to node 2.
+            NODI.Add(New Nodo(1, 0, 0, 123, 0, 0, 0))
+            NODI.Add(New Nodo(2, 3, 0, 0, 0, 0, 0))
+            NODI.Add(New Nodo(3, 6, 0, 0, 0, 0, 0))
+            ASTE.Add(New Asta(1, 1, 2, 1, 1, "Acciaio", 1))
+            ASTE.Add(New Asta(2, 3, 2, 1, 1, "Acciaio", 1))
+            CONCENTRATI.Add(New NLOAD(3, "G1", 1, 0, -10, 0))
+            Calcola(1)
+            Assert.Equal(10, REST(1, 4), 3)
+            Assert.Equal(6000, REST(1, 5), 1)
+            ' A spring at node 2, where both members meet, carries k·v of the load, and the
+            ' support the rest.
+            NODI(1).Ky = 1
+            Calcola(1)
+            Assert.Equal(10, REST(1, 4) - NODI(1).Ky * SPOST(2, 2), 3)
+        Finally
+            Pulisci()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Sezione_e_materiale_ripristinati_e_cambio_famiglia_dal_primo()
         Usa_cartella_dati()
         Sezione_selezionata = 1
@@ -171,6 +196,22 @@ Public Class StrutturaTests
         Finally
             Pulisci()
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub Limite_vuoto_lascia_lo_slider_e_un_numero_lo_sposta()
+        Inizializzazione.Inizializzazione_dati()
+        Using f As New Impostazioni
+            f.Show()
+            Dim Esci = GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Dim massimo = f.TrackFORZE.Maximum
+            f.FORZEmax.Text = ""
+            Esci.Invoke(f.FORZEmax, {EventArgs.Empty})
+            Assert.Equal(massimo, f.TrackFORZE.Maximum)
+            f.FORZEmax.Text = "40"
+            Esci.Invoke(f.FORZEmax, {EventArgs.Empty})
+            Assert.Equal(40, f.TrackFORZE.Maximum)
+        End Using
     End Sub
 
     <Fact>
