@@ -234,13 +234,14 @@ Partial Public Class ArchiLAB
             End If
 
             ' List.Remove does nothing when the item, or Nothing, is not in the list, so only a
-            ' current piece or room is deleted.
+            ' current piece or room is deleted. A click on an infisso also makes the room of the
+            ' wall under it current; then only the infisso goes.
             If btnCancella.Checked = True Then
                 ARREDAMENTO.Remove(DICHIARAZIONE_VARIABILI._topArredo)
                 For Each vano As PoliVANO In SCHEMA
                     vano.Arredi.Remove(DICHIARAZIONE_VARIABILI._topArredo)
                 Next
-                SCHEMA.Remove(DICHIARAZIONE_VARIABILI._topVano)
+                If DICHIARAZIONE_VARIABILI._topInfisso Is Nothing Then SCHEMA.Remove(DICHIARAZIONE_VARIABILI._topVano)
                 ProprietàVani.PropertyGrid1.SelectedObject = 0
                 Box1.Invalidate()
             End If
@@ -433,10 +434,9 @@ Partial Public Class ArchiLAB
             ' With no window area the label stays "-" and its colour is left as it was.
             If area_refs <> 0 Then
                 Dim RAI As Integer
-                ' Int floors the quotient: 20 mq of floor with 3 mq of windows gives 6.67, shown
-                ' as 1/6 OK, and with 2 mq gives 1/10, flagged. Any quotient from 8 up to just
-                ' under 9 floors to 8 and passes.
-                RAI = Int(vano.Area / area_refs)
+                ' The quotient is rounded up: 20 mq of floor with 3 mq of windows gives 6.67, shown
+                ' as 1/7 OK, and with 2 mq gives 1/10, flagged. Only a quotient up to 8 passes.
+                RAI = Math.Ceiling(vano.Area / area_refs)
                 If RAI <= 8 Then
                     ProprietàVani.lblRAI.ForeColor = Color.Green
                     ProprietàVani.lblRAI.Text = "1/" & CStr(RAI) & " OK"
@@ -524,7 +524,7 @@ Partial Public Class ArchiLAB
                     Arredo_preview.Polilinee.Add(poli)
                 End If
             End If
-        Loop While value <> "EOF"
+        Loop While value <> "EOF" AndAlso value IsNot Nothing
         'release resources
         dxfFile.DiscardBufferedData()
         theSourceFile = Nothing
@@ -603,7 +603,7 @@ Partial Public Class ArchiLAB
                     arredo.Polilinee.Add(poli)
                 End If
             End If
-        Loop While value <> "EOF"
+        Loop While value <> "EOF" AndAlso value IsNot Nothing
         'release resources
         dxfFile.DiscardBufferedData()
         theSourceFile = Nothing
@@ -639,8 +639,8 @@ Partial Public Class ArchiLAB
     End Sub
     ''' <summary>
     ''' Code 90 gives the vertex count, each 10 sets X and each 20 adds a vertex with the last X, so
-    ''' X must come before Y. Reading stops once that many vertices are added; with no 90 before the
-    ''' first 20 it stops after one. Numbering starts at 1.
+    ''' X must come before Y. Reading stops once that many vertices are added, or at the end of the
+    ''' file; with no 90 before the first 20 it stops after one. Numbering starts at 1.
     ''' </summary>
     Private Sub LWPolylineModule(ByVal reader As StreamReader, ByVal poli As Polilinea)
         'Variabili di comodo
@@ -673,13 +673,12 @@ Partial Public Class ArchiLAB
                 schemavertex = schemavertex + 1
                 poli.Vertici.Add(New Vertice(schemavertex, X, Y))
             End If
-        Loop While schemavertex < numVertici
+        Loop While schemavertex < numVertici AndAlso value IsNot Nothing
         'Fine legge polilinea
     End Sub
     ''' <summary>
-    ''' Collects a vertex at every code 20 until a pair whose value is "ENDSEC", so the points of
-    ''' later entities in the same section land here too. Numbering starts at 2, and the ENDSEC pair
-    ''' is consumed.
+    ''' Collects a vertex at every code 20 until the polyline's SEQEND, a pair whose value is
+    ''' "ENDSEC" or the end of the file. Numbering starts at 2, and the ending pair is consumed.
     ''' </summary>
     Private Sub PolylineModule(ByVal reader As StreamReader, ByVal poli As Polilinea)
         'Variabili di comodo
@@ -700,7 +699,7 @@ Partial Public Class ArchiLAB
                 numVertici = numVertici + 1
                 poli.Vertici.Add(New Vertice(numVertici, X1, Y1))
             End If
-        Loop While value <> "ENDSEC"
+        Loop Until (pcode = "0" AndAlso value = "SEQEND") OrElse value = "ENDSEC" OrElse value Is Nothing
     End Sub
 
     Private Sub TrackBar1_MouseDown(sender As Object, e As MouseEventArgs) Handles TrackBar1.MouseDown

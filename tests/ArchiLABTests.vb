@@ -243,11 +243,45 @@ Public Class ArchiLABTests
     End Sub
 
     <Fact>
-    Public Sub Cancella_toglie_l_ambiente_cliccato()
+    Public Sub Arredo_da_un_DXF_troncato_tiene_ogni_polilinea_per_se()
+        Apri()
+        ' A POLYLINE of 2 vertices, then an LWPOLYLINE that announces 3 and is cut after 2.
+        File.WriteAllText(dxf, String.Join(vbLf, {"0", "SECTION", "2", "ENTITIES",
+            "0", "POLYLINE", "5", "1", "100", "AcDbEntity", "8", "0", "100", "AcDb2dPolyline",
+            "0", "VERTEX", "8", "0", "10", "0", "20", "0", "0", "VERTEX", "8", "0", "10", "50", "20", "0", "0", "SEQEND",
+            "0", "LWPOLYLINE", "5", "2", "100", "AcDbEntity", "8", "0", "100", "AcDbPolyline",
+            "90", "3", "10", "0", "20", "40", "10", "50", "20", "40"}))
+        Dim importa = GetType(ArchiLAB).GetMethod("Importa_dxf", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Assert.True(Task.Run(Sub() importa.Invoke(frm, {dxf})).Wait(5000), "the read never ends")
+        Dim arredo = Assert.Single(frm.ARREDAMENTO)
+        Assert.Equal({2, 2}, arredo.Polilinee.Select(Function(p) p.Vertici.Count).ToArray())
+        Assert.Equal(40.0F, arredo.Polilinee(1).Vertici(0).Y)
+    End Sub
+
+    <Fact>
+    Public Sub Cancella_toglie_la_finestra_cliccata_poi_l_ambiente()
         DICHIARAZIONE_VARIABILI.Cursore_quadrato = Path.Combine(Cartella_dati_progetto(), "quadrato1.cur")
         Apri()
         Ambiente(0, 100, 300, 300)
+        frm.btnFinestre.PerformClick()
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               t.Stop()
+                               Dim m As mascheraFinistre = CALNEVEX.My.MyProject.Forms.mascheraFinistre
+                               m.txtH1.Text = "1" : m.txtB1.Text = "1.06"
+                               m.OK_Button.PerformClick()
+                           End Sub
+        t.Start()
+        Clic(150, 100)
+        t.Dispose()
+        ' 9 mq of floor over 1.06 mq of window is 8.5, under one eighth.
+        Clic(150, 250)
+        Assert.StartsWith("1/9 <", CALNEVEX.My.MyProject.Forms.ProprietàVani.lblRAI.Text)
+        ' In delete mode a click on the window on the wall takes only the window; the next one,
+        ' on the bare wall, takes the room.
         frm.btnCancella.PerformClick()
+        Clic(150, 100)
+        Assert.Empty(Assert.Single(frm.SCHEMA).Infissi)
         Clic(150, 100)
         Assert.Empty(frm.SCHEMA)
     End Sub
