@@ -90,13 +90,14 @@ Partial Public Class BARICENTRI
         'CALCOLO LE INERZIE OMOGENEIZZATE
         For Each poligono_singolo As DominioPoligonale In POLIGONI
             ' This is the parallel-axis transfer from each part's own centroid to the composite
-            ' centroid, weighted by the modulus ratio.
-            Ixg_O += poligono_singolo.ModuloElastico / E_omo * (poligono_singolo.Ixg + poligono_singolo.Area * ((Yg_O - poligono_singolo.yg) ^ 2))
-            Iyg_O += poligono_singolo.ModuloElastico / E_omo * (poligono_singolo.Iyg + poligono_singolo.Area * ((Xg_O - poligono_singolo.xg) ^ 2))
-            IxyG_O += poligono_singolo.ModuloElastico / E_omo * (poligono_singolo.Ixyg + poligono_singolo.Area * (Xg_O - poligono_singolo.xg) * (Yg_O - poligono_singolo.yg))
-            Ix_O += poligono_singolo.ModuloElastico / E_omo * (poligono_singolo.Ix)
-            Iy_O += poligono_singolo.ModuloElastico / E_omo * (poligono_singolo.Iy)
-            Ixy_O += poligono_singolo.ModuloElastico / E_omo * (poligono_singolo.Ixy)
+            ' centroid, weighted by the modulus ratio, which is 1 for a Foro as in its area.
+            Dim rapporto As Single = If(poligono_singolo.Foro, 1, poligono_singolo.ModuloElastico / E_omo)
+            Ixg_O += rapporto * (poligono_singolo.Ixg + poligono_singolo.Area * ((Yg_O - poligono_singolo.yg) ^ 2))
+            Iyg_O += rapporto * (poligono_singolo.Iyg + poligono_singolo.Area * ((Xg_O - poligono_singolo.xg) ^ 2))
+            IxyG_O += rapporto * (poligono_singolo.Ixyg + poligono_singolo.Area * (Xg_O - poligono_singolo.xg) * (Yg_O - poligono_singolo.yg))
+            Ix_O += rapporto * (poligono_singolo.Ix)
+            Iy_O += rapporto * (poligono_singolo.Iy)
+            Ixy_O += rapporto * (poligono_singolo.Ixy)
         Next
         'CALCOLO IL TETA (ANGOLO DI INCLINAZIONE DEGLI ASSI PRINCIPALI CENTRALI DI INERZIA)
         If (Ixg_O - Iyg_O) = 0 And IxyG_O = 0 Then
@@ -264,6 +265,8 @@ Partial Public Class BARICENTRI
                 Yg_O = Sx_O / A_O
                 'CALCOLO LE INERZIE OMOGENEIZZATE
                 For Each poligono_singolo As DominioPoligonale In POLIGONI
+                    moltiplicatore = poligono_singolo.ModuloElastico
+                    If poligono_singolo.Foro Then moltiplicatore = E_omo
                     Ixg_O += moltiplicatore / E_omo * (poligono_singolo.Ixg + poligono_singolo.Area * ((Yg_O - poligono_singolo.yg) ^ 2))
                     Iyg_O += moltiplicatore / E_omo * (poligono_singolo.Iyg + poligono_singolo.Area * ((Xg_O - poligono_singolo.xg) ^ 2))
                     IxyG_O += moltiplicatore / E_omo * (poligono_singolo.Ixyg + poligono_singolo.Area * (Xg_O - poligono_singolo.xg) * (Yg_O - poligono_singolo.yg))

@@ -109,6 +109,10 @@ Public Class BaricentriTests
         Dim A_O As Single = Campo("A_O")
         ' Homogenised on E = 30000 the steel strip counts 7 times.
         Assert.Equal(1500 - 100 + 300 * 7, A_O, 1)
+        ' The hole, of E 210000 too, comes off once in the inertia as in the area.
+        Dim y = (1500 * 25 - 100 * 15 - 2100 * 5) / A_O
+        Dim Ixg = 30 * 50 ^ 3 / 12 + 1500 * (25 - y) ^ 2 - 10 ^ 4 / 12 - 100 * (15 - y) ^ 2 + 7 * (30 * 10 ^ 3 / 12 + 300 * (5 + y) ^ 2)
+        Assert.InRange(Campo("Ixg_O") / Ixg, 0.9999, 1.0001)
     End Sub
 
     <Fact>
