@@ -165,19 +165,21 @@ Module DISEGNO
                 y_avanti = -punti_sezione(i + 1).Y
                 x_indietro = punti_sezione(i - 1).X
                 y_indietro = -punti_sezione(i - 1).Y
-                If y_indietro >= y And y <= y_avanti Then      'quadrante 1
-                    gammapiu = Atan((y_indietro - y) / (x_indietro - x))
-                    gammameno = Atan((y_avanti - y) / (x_avanti - x))
-                    ' Double division by zero yields Infinity or NaN rather than throwing.
-                    ' Coincident points would give Atan(NaN), so their angle is forced to 0.
+                If (y_indietro >= y And y <= y_avanti) Or (y_indietro <= y And y >= y_avanti) Then      'quadranti 1 e 3
+                    ' Both neighbours lie on one side. Atan2 keeps the direction of each, and the
+                    ' vertex moves along their bisector.
+                    gammapiu = Atan2(y_indietro - y, x_indietro - x)
+                    gammameno = Atan2(y_avanti - y, x_avanti - x)
+                    ' Coincident points are given angle 0.
                     If y_indietro - y = 0 And x_indietro - x = 0 Then gammapiu = 0
                     If y_avanti - y = 0 And x_avanti - x = 0 Then gammameno = 0
-                    ' Example: the previous vertex is straight above and the next one straight
-                    ' right. Then gammapiu = π/2, gammameno = 0 and Beta = π/4, so the vertex
-                    ' moves by (offset, offset), which is 1.414·offset along the bisector.
-                    Beta = (PI + gammameno - gammapiu) / 2
-                    punti_staffa(i).X = x + offset / Sin(Beta) * Cos(Beta - gammameno)
-                    punti_staffa(i).Y = -y + offset / Sin(Beta) * Sin(Beta - gammameno)
+                    ' Example: the apex of a triangle with the previous vertex 5 left and 8 below
+                    ' and the next one 5 right and 8 below. Then gammapiu = -122°, gammameno =
+                    ' -58° and Beta = 32°, so the vertex moves straight down by offset/sin(32°),
+                    ' which is 1.887·offset.
+                    Beta = (gammameno - gammapiu) / 2
+                    punti_staffa(i).X = x + offset / Sin(Beta) * Cos(Beta + gammapiu)
+                    punti_staffa(i).Y = -y - offset / Sin(Beta) * Sin(Beta + gammapiu)
                 End If
                 ' The quadrant tests can overlap, for example with equal Y values. The last
                 ' matching block wins.

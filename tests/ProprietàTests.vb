@@ -48,6 +48,15 @@ Public Class ProprietàTests
     End Sub
 
     <Fact>
+    Public Sub Staffa_di_un_rombo_rientra_anche_ai_vertici_in_alto_e_in_basso()
+        ' Vertices 1 to 4 run clockwise on screen; 0 and 5 repeat the last and the first.
+        Dim rombo = {New PointF(0, 5), New PointF(5, 0), New PointF(10, 5), New PointF(5, 10), New PointF(0, 5), New PointF(5, 0)}
+        Dim staffa(5) As PointF
+        DISEGNO.Poligono_offset(4, rombo, staffa, 1)
+        Assert.Equal({5, 1.414, 8.586, 5, 5, 8.586, 1.414, 5}, staffa.Skip(1).Take(4).SelectMany(Function(p) {Math.Round(p.X, 3), Math.Round(p.Y, 3)}))
+    End Sub
+
+    <Fact>
     Public Sub Meno_di_tre_punti_danno_valori_finiti()
         For Each punti As PointF() In {New PointF() {}, New PointF() {New PointF(3, 4)}, New PointF() {New PointF(0, 0), New PointF(2, 2)}}
             Dim p = Calcola(punti)
