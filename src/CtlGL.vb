@@ -1980,7 +1980,7 @@ Imports System.Drawing.Imaging
         Glu.gluTessCallback(tobj.t, Glu.GLU_TESS_BEGIN, New Glu.TessBeginCallback(AddressOf gluTessBegin))
         Glu.gluTessCallback(tobj.t, Glu.GLU_TESS_END, New Glu.TessEndCallback(AddressOf gluTessEnd))
         Glu.gluTessCallback(tobj.t, Glu.GLU_TESS_ERROR, New Glu.TessErrorCallback(AddressOf gluTessErrorCB))
-        Glu.gluTessCallback(tobj.t, Glu.GLU_TESS_COMBINE, New Glu.TessCombineCallback1(AddressOf gluTessCombineCallback))
+        gluTessCallback(tobj.t, Glu.GLU_TESS_COMBINE, New TessCombineCallback(AddressOf gluTessCombineCallback))
     End Sub
 
     ''' <summary>
@@ -2008,14 +2008,17 @@ Imports System.Drawing.Imaging
         Gl.glEnd()
     End Sub
 
-    Private Sub gluTessCombineCallback(ByVal coords() As Double, ByVal vertexData() As Double, ByVal weight() As Single, ByVal dataOut() As Double)
+    ''' <summary>
+    ''' Where edges cross, GLU asks for a new vertex at coords; its address goes back through
+    ''' dataOut, and it stays pinned with the others until gluTessEndPolygon.
+    ''' </summary>
+    Private Sub gluTessCombineCallback(ByVal coords As IntPtr, ByVal vertexData As IntPtr, ByVal weight As IntPtr, ByVal dataOut As IntPtr)
         Dim vertex(7) As Double
 
-        vertex(0) = vertexData(0)
-        vertex(1) = vertexData(1)
-        vertex(2) = vertexData(2)
+        Marshal.Copy(coords, vertex, 0, 3)
+        TessPins.Add(GCHandle.Alloc(vertex, GCHandleType.Pinned))
 
-        dataOut = vertex
+        Marshal.WriteIntPtr(dataOut, TessPins(TessPins.Count - 1).AddrOfPinnedObject)
     End Sub
 
     Private Sub gluTessErrorCB(ByVal errorCode As Integer)
@@ -2411,6 +2414,16 @@ Imports System.Drawing.Imaging
 
     <DllImport("glu32.dll", EntryPoint:="gluTessVertex", ExactSpelling:=True), System.Security.SuppressUnmanagedCodeSecurity()> _
     Public Shared Sub gluTessVertex(<[In]()> ByVal tess As Tao.OpenGl.Glu.GLUtesselator, ByRef location As Double, ByRef data As Double)
+    End Sub
+
+    ''' <summary>
+    ''' The combine callback with its pointers as they are, so the new vertex can be handed back:
+    ''' Tao's own combine delegates marshal dataOut as an array.
+    ''' </summary>
+    Private Delegate Sub TessCombineCallback(ByVal coords As IntPtr, ByVal vertexData As IntPtr, ByVal weight As IntPtr, ByVal dataOut As IntPtr)
+
+    <DllImport("glu32.dll", EntryPoint:="gluTessCallback", ExactSpelling:=True), System.Security.SuppressUnmanagedCodeSecurity()> _
+    Private Shared Sub gluTessCallback(<[In]()> ByVal tess As Tao.OpenGl.Glu.GLUtesselator, ByVal which As Integer, ByVal callback As TessCombineCallback)
     End Sub
 
     <CLSCompliant(False)> _

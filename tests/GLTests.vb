@@ -22,6 +22,22 @@ Public Class GLTests
                 Assert.Equal(sfondo.ToArgb(), b.GetPixel(2, 2).ToArgb())
                 Assert.Equal(Color.Yellow.ToArgb(), b.GetPixel(80, 60).ToArgb())
             End Using
+            ' A contour that crosses itself: GLU asks the combine callback for the crossing point,
+            ' and both lobes of the bow tie are filled.
+            c.NewList(0)
+            Dim t = c.gluNewTess()
+            c.GluTessCallBack(t)
+            c.gluTessBeginPolygon(t) : c.gluTessBeginContour(t)
+            For Each v As Double() In {New Double() {-50, 0, -50}, New Double() {50, 0, 50}, New Double() {50, 0, -50}, New Double() {-50, 0, 50}}
+                c.TessVertex(t, v)
+            Next
+            c.gluTessEndContour(t) : c.gluTessEndPolygon(t)
+            c.EndList(0)
+            Using b = c.GrabImage()
+                Assert.Equal(Color.Yellow.ToArgb(), b.GetPixel(62, 60).ToArgb())
+                Assert.Equal(Color.Yellow.ToArgb(), b.GetPixel(100, 60).ToArgb())
+                Assert.Equal(sfondo.ToArgb(), b.GetPixel(80, 42).ToArgb())
+            End Using
             c.chiudi_GL()
         End Using
     End Sub
