@@ -223,7 +223,7 @@ Partial Public Class BARICENTRI
 
                 Next
                 'CALCOLO IL TETA (ANGOLO DI INCLINAZIONE DEGLI ASSI PRINCIPALI CENTRALI DI INERZIA)
-                If (Ixg_N - Iyg_N) = 0 Then
+                If (Ixg_N - Iyg_N) = 0 And IxyG_N = 0 Then
                     Teta_N = Math.Atan(1) * 2
                 Else
                     Teta_N = 0.5 * Math.Atan((2 * IxyG_N) / (Iyg_N - Ixg_N))
@@ -275,7 +275,7 @@ Partial Public Class BARICENTRI
                     Ixy_O += moltiplicatore / E_omo * (poligono_singolo.Ixy)
                 Next
                 'CALCOLO IL TETA (ANGOLO DI INCLINAZIONE DEGLI ASSI PRINCIPALI CENTRALI DI INERZIA)
-                If (Ixg_O - Iyg_O) = 0 Then
+                If (Ixg_O - Iyg_O) = 0 And IxyG_O = 0 Then
                     Teta_O = Math.Atan(1) * 2
                 Else
                     Teta_O = 0.5 * Math.Atan((2 * IxyG_O) / (Iyg_O - Ixg_O))
