@@ -268,7 +268,7 @@ Public Class ArchiLABTests
         AddHandler t.Tick, Sub()
                                t.Stop()
                                Dim m As mascheraFinistre = CALNEVEX.My.MyProject.Forms.mascheraFinistre
-                               m.txtH1.Text = "1" : m.txtB1.Text = "1.06"
+                               m.txtH1.Text = "1" : m.txtB1.Text = "1.06" : m.txtD1.Text = "0"
                                m.OK_Button.PerformClick()
                            End Sub
         t.Start()
@@ -277,10 +277,10 @@ Public Class ArchiLABTests
         ' 9 mq of floor over 1.06 mq of window is 8.5, under one eighth.
         Clic(150, 250)
         Assert.StartsWith("1/9 <", CALNEVEX.My.MyProject.Forms.ProprietàVani.lblRAI.Text)
-        ' In delete mode a click on the window on the wall takes only the window; the next one,
-        ' on the bare wall, takes the room.
+        ' In delete mode a click on the wall, inside the sweep of the window with no sill, takes
+        ' only the window; the next one, on the bare wall, takes the room.
         frm.btnCancella.PerformClick()
-        Clic(150, 100)
+        Clic(175, 97)
         Assert.Empty(Assert.Single(frm.SCHEMA).Infissi)
         Clic(150, 100)
         Assert.Empty(frm.SCHEMA)
