@@ -170,9 +170,6 @@ Module DISEGNO
                     ' vertex moves along their bisector.
                     gammapiu = Atan2(y_indietro - y, x_indietro - x)
                     gammameno = Atan2(y_avanti - y, x_avanti - x)
-                    ' Coincident points are given angle 0.
-                    If y_indietro - y = 0 And x_indietro - x = 0 Then gammapiu = 0
-                    If y_avanti - y = 0 And x_avanti - x = 0 Then gammameno = 0
                     ' Example: the apex of a triangle with the previous vertex 5 left and 8 below
                     ' and the next one 5 right and 8 below. Then gammapiu = -122°, gammameno =
                     ' -58° and Beta = 32°, so the vertex moves straight down by offset/sin(32°),

@@ -256,7 +256,7 @@ Friend Module SOLUTORE
         Next i
 
         BAND = 0 'inizializzazione della semilarghezza di banda
-        Dim YY(6) As Single 'rigidezze dei vincoli elastici dei nodi
+        Dim YY(3) As Single 'rigidezze dei vincoli elastici dei nodi
 
         'inizio della soluzione
         For k = 1 To NMEMB 'ciclo per le membrature
@@ -270,16 +270,10 @@ Friend Module SOLUTORE
                 If Nodo.j = INN Then
                     XI = Nodo.X * 100
                     YI = Nodo.Y * 100
-                    YY(1) = Nodo.Kx
-                    YY(2) = Nodo.Ky
-                    YY(3) = Nodo.Kr
                 End If
                 If Nodo.j = JNN Then
                     XJ = Nodo.X * 100
                     YJ = Nodo.Y * 100
-                    YY(4) = Nodo.Kx
-                    YY(5) = Nodo.Ky
-                    YY(6) = Nodo.Kr
                 End If
             Next
 
